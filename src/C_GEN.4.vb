@@ -1,7 +1,5 @@
 Partial Module C_GEN
 
-    Public Const LVA As UInt16 = &H2
-    Public Const LVB As UInt16 = &H0
 
     '--- VxPx command record 
 

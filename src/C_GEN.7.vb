@@ -1,11 +1,4 @@
 Partial Module C_GEN
-    ''' <summary>
-    ''' This constant is 4096 (&amp;H1000). The Select Case branches compare against Modultyp.CPU80,
-    ''' not this constant, so changing it moves no branch.
-    ''' </summary>
-    Public Const CPU80 As UInt16 = &H1000
-    Public Const LVA As UInt16 = &H2
-    Public Const LVB As UInt16 = &H0
 
 #Region "==== Modul Parameter/Status for PC-Display ===="
 

@@ -1,4 +1,4 @@
-Module C_GEN
+Partial Module C_GEN
 
     ' **********************************************************************************************
     ' FUNCTIONS
@@ -2685,41 +2685,6 @@ Module C_GEN
     ' MENU definitions
     ' **********************************************************************************************
 
-    ' Parameter type stored in flash
-    Structure Param_Header '  define P_header[4],C2flash   '    2.5Kbyte
-        ''' <summary>
-        ''' The byte counts in the trailing comments add up to 40. Offsets are rev_n 0, pcb_n 8,
-        ''' sw_nr 10, sw_min 14, res_byte 15, sw_typ 16, t_error 24, n_wSW_f 28, sernr1 30, sernr2
-        ''' 34 and swname 38. Field order is the layout, so reordering or resizing a field shifts
-        ''' every later offset.
-        ''' </summary>
-        Dim rev_n As UShort        '   2
-        Dim cpl_d As UShort        '   2
-        Dim mac_n As UShort        '   2
-        Dim mac_z As UShort        '   2
-        Dim pcb_n As UShort        '   2
-        ''' <summary>
-        ''' sw_nr starts at offset 10, which is not a multiple of 4. The structure carries no
-        ''' StructLayout Pack setting, so default marshaling aligns every UInt32 to 4 bytes and pads
-        ''' before sw_nr, sw_typ and sernr1. A marshaled copy comes out at 48 bytes rather than the
-        ''' 40 counted in the comments, and its offsets differ from the flash layout.
-        ''' </summary>
-        Dim sw_nr As UInt32        '   4
-        Dim sw_min As Byte         '   1
-        ''' <summary>
-        ''' res_byte pads sw_min so that sw_typ starts at offset 16. Removing it moves every later
-        ''' field down by one byte.
-        ''' </summary>
-        Dim res_byte As Byte 'alignment   1
-        Dim sw_typ As UInt32       '   4 software type
-        Dim n_rSW_f As UShort      '   2 Name read file
-        Dim n_eSW_f As UShort      '   2 Name error file
-        Dim t_error As UInt32      '   4 Day of error
-        Dim n_wSW_f As UShort      '   2 Name of write file
-        Dim sernr1 As UInt32       '   4 first SERIAL NUMBER
-        Dim sernr2 As UInt32       '   4 second SERIAL NUMBER
-        Dim swname As UShort       '   2 Software name
-    End Structure
 
 
     ''' <summary>
