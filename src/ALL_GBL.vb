@@ -213,6 +213,7 @@ Partial Module ALL_GBL
 
     Public MELLALIO_rights As Boolean = False
     Public RALVERIO_rights As Boolean = False
+    Public CAG_rights As Boolean = False
     Public movable As Boolean = True
     Public do_exit As Boolean = False
     Public do_update As Boolean = False

@@ -136,6 +136,22 @@ Module K_GRAPH
     End Sub
 
     ''' <summary>
+    ''' Draws both graphs of the active procedure into their bitmaps and shows them in GrField0 and
+    ''' GrField1, as K_CURVE.Refresh_Screen_Curve does for the curve.
+    ''' </summary>
+    Public Sub Refresh_Screen_Graph()
+        Dim cd As Integer = gd_Screen_Graph
+        On Error Resume Next
+        For dest As Integer = 0 To 1
+            Graph_Grf(cd, dest).Clear(ALL_GBL.cMainForm)
+            Graph_Grf(cd, dest).FillRectangle(Brushes.White, Graph_Rect(cd))
+            Graph_Grf(cd, dest).DrawRectangle(Pens.Black, Graph_Rect(cd))
+            Draw_Screen_Graph(Graph_Grf(cd, dest), dest)
+        Next
+        K_MAIN.GrField0.Image = Graph_Bmp(cd, 0)
+        K_MAIN.GrField1.Image = Graph_Bmp(cd, 1)
+    End Sub
+    ''' <summary>
     ''' Draws one graph of the current process to obj with the screen layout. dest 0 uses the Pic1
     ''' axis types, 1 the Pic2 ones. On Error Resume Next means a failing step leaves the graph
     ''' partly drawn.

@@ -299,7 +299,7 @@ Partial Friend Class K_MAIN
 
         ' Pv, Pz and RTD are hidden for the service level but never made visible again here, so
         ' they stay hidden after a later user change.
-        If myUser.power = AUTHORIZATION_SERVICE Then
+        If myUser.power = power.pService Then
             Sbp_Comm.Text = "  " & xInfo(185) & "  "
             Sbp_Pv.Visible = False
             Sbp_Pz.Visible = False

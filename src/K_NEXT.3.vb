@@ -282,6 +282,11 @@ Partial Friend Class K_NEXT
         End If
     End Sub
 
+    ' Appends a run-time error to Error.log in the program folder.
+    Private Sub WriteLog(ByVal msg As String, ByVal e As ErrObject)
+        My.Computer.FileSystem.WriteAllText(myPath & "Error.log", Now.ToString & " " & msg & " " & e.Number & ": " & e.Description & vbCrLf, True)
+    End Sub
+
     Private Sub Trigger_BackColorChanged(ByVal EventSender As System.Object, ByVal EventArgs As System.EventArgs) Handles Trigger.BackColorChanged
         Dim Now2 As Date
         On Error Resume Next

@@ -449,7 +449,7 @@ Partial Class K_NEXT
     ''' cmd 1 shows arrow image 0 for any type and leaves the label text unchanged. An unknown type
     ''' hides the picture and label.
     ''' </summary>
-    Private Sub Show_PV_image(ByVal visi As Boolean, ByVal PvType As Short, ByVal cmd As Integer)
+    Private Sub Show_PV_image(ByVal visi As Boolean, Optional ByVal PvType As Short = 0, Optional ByVal cmd As Integer = 0)
         If visi And cmd = 1 Then
             Pic_PV.Image = ImageList_Arrows.Images(0)
         ElseIf visi Then
@@ -481,7 +481,7 @@ Partial Class K_NEXT
     ''' <summary>
     ''' Only types 4 and 5 have pictures. Any other type hides both controls.
     ''' </summary>
-    Private Sub Show_PZ_image(ByVal visi As Boolean, ByVal PzType As Short, ByVal cmd As Integer)
+    Private Sub Show_PZ_image(ByVal visi As Boolean, Optional ByVal PzType As Short = 0, Optional ByVal cmd As Integer = 0)
         If visi And cmd = 1 Then
             Pic_PZ.Image = ImageList_Arrows.Images(0)
         ElseIf visi Then

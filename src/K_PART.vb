@@ -44,8 +44,8 @@ Friend Class K_PART
         K_GBL.psw = 170
         Me.Top = K_USER.MainTop
 		Me.Left = ALL_GBL.MainRight - Me.Width
-		ALL_GBL.Init_Panel_Color(Me.PnlMe, ALL_GBL.cSettMe, ALL_GBL.cSettMeEnd, , 4)
-        ALL_GBL.Init_Panel_Color(Me.PnlCmd, ALL_GBL.cSettMe, ALL_GBL.cSettMeEnd, , 7)
+		ALL_GBL.Init_Panel_Color(Me.PnlMe, ALL_GBL.cSettMe, ALL_GBL.cSettMeEnd, 4)
+        ALL_GBL.Init_Panel_Color(Me.PnlCmd, ALL_GBL.cSettMe, ALL_GBL.cSettMeEnd, 7)
 
 		' The exit button is placed against the right edge of the title panel, 6 px in.
 		CmdExit.Left = Me.PnlMe.Width - CmdExit.Width - 6

@@ -172,6 +172,11 @@ Partial Friend Class K_SETT
 		End If
 	End Sub
 
+	' Sets the pneumatic code that the shown panel stands for: 1 for the 311 panel, else 0.
+	Private Sub SetCode(ByVal pnl As Panel)
+		tmpPnType = If(pnl Is PnlSetup5_311, 1, 0)
+	End Sub
+
 	Private Sub Opt310_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Opt310.CheckedChanged
 		On Error Resume Next
 		If tmpVessel_type <> 0 Then

@@ -1022,6 +1022,12 @@ Fehler:
         End If
     End Function
 
+    Function Get_MELLALIO_rights(ByVal txt As String) As Boolean
+        If Len(txt) > 1 Then
+            Get_MELLALIO_rights = InStr(txt.Replace(" ", "").Replace("-", "").ToUpper, "MELLALIO") > 0
+        End If
+    End Function
+
     Function Get_RALVERIO_rights(ByVal txt As String) As Boolean
         Dim NN As Boolean = False
         ' The same rules as Get_CAG_rights apply: at least two characters, with spaces, hyphens

@@ -397,6 +397,7 @@ Module K_USER
 
             ALL_GBL.MELLALIO_rights = False             'SB 3.191224
             ALL_GBL.RALVERIO_rights = False           'SE 3.191224
+            ALL_GBL.CAG_rights = False
 
             USER_Read = False
             User_modified = False
@@ -498,6 +499,7 @@ Module K_USER
                 userUI = datPlant.Trim.ToUpper
                 MELLALIO_rights = Get_MELLALIO_rights(userUI)             'SB 3.190227
                 RALVERIO_rights = Get_RALVERIO_rights(userUI)
+                CAG_rights = Get_CAG_rights(userUI)
                 If Not MELLALIO_rights Then Debug_info = False
             Else
                 UserOK = False
