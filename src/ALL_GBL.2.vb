@@ -377,4 +377,67 @@ Partial Module ALL_GBL
         btm.MakeTransparent(Color.FromArgb(255, 0, 255))
         pic.Image = btm
     End Sub
+    ''' <summary>
+    ''' Creates the grid cell styles that the forms share, and the bottom margin bus. Runs once at
+    ''' the start, before the first form opens.
+    ''' </summary>
+    Public Sub Init_Cell_Styles()
+        Style_empty = New_Cell_Style(cMainForm, DataGridViewContentAlignment.MiddleCenter)
+        Style_empty_gray = New_Cell_Style(cMainForm, DataGridViewContentAlignment.MiddleCenter)
+        Style_white = New_Cell_Style(Color.White, DataGridViewContentAlignment.MiddleCenter)
+        Style_white_left = New_Cell_Style(Color.White, DataGridViewContentAlignment.MiddleLeft)
+        Style_white_right = New_Cell_Style(Color.White, DataGridViewContentAlignment.MiddleRight)
+        Style_gray = New_Cell_Style(cMainTitel, DataGridViewContentAlignment.MiddleCenter)
+        Style_gray_left = New_Cell_Style(cMainTitel, DataGridViewContentAlignment.MiddleLeft)
+        Style_gray_right = New_Cell_Style(cMainTitel, DataGridViewContentAlignment.MiddleRight)
+        Style_gray_bold_right = New_Cell_Style(cMainTitel, DataGridViewContentAlignment.MiddleRight, True)
+        Style_dgray = New_Cell_Style(cMainMe, DataGridViewContentAlignment.MiddleCenter)
+        Style_dgray_left = New_Cell_Style(cMainMe, DataGridViewContentAlignment.MiddleLeft)
+        Style_dgray_right = New_Cell_Style(cMainMe, DataGridViewContentAlignment.MiddleRight)
+        Style_green_bold = New_Cell_Style(cBackOK, DataGridViewContentAlignment.MiddleCenter, True)
+        Style_green_right = New_Cell_Style(cBackOK, DataGridViewContentAlignment.MiddleRight)
+        Style_Lgreen_right = New_Cell_Style(cNextEsLight, DataGridViewContentAlignment.MiddleRight)
+        Style_yellow_right = New_Cell_Style(Color.LightYellow, DataGridViewContentAlignment.MiddleRight)
+        Style_orange = New_Cell_Style(cNextIeLight, DataGridViewContentAlignment.MiddleCenter)
+        Style_orange_left = New_Cell_Style(cNextIeLight, DataGridViewContentAlignment.MiddleLeft)
+        Style_orange_bold = New_Cell_Style(cNextIeLight, DataGridViewContentAlignment.MiddleCenter, True)
+        Style_orange_right = New_Cell_Style(cNextIeLight, DataGridViewContentAlignment.MiddleRight)
+        Style_curve_selected = New_Cell_Style(cSel, DataGridViewContentAlignment.MiddleCenter)
+        Style_curve_unselected = New_Cell_Style(cUnsel, DataGridViewContentAlignment.MiddleCenter)
+        Style_sBlue = New_Cell_Style(cBackInfo, DataGridViewContentAlignment.MiddleCenter)
+        Style_sBlue_left = New_Cell_Style(cBackInfo, DataGridViewContentAlignment.MiddleLeft)
+        Style_sEmpty = New_Cell_Style(cSettPanel, DataGridViewContentAlignment.MiddleCenter)
+        Style_sEmpty_left = New_Cell_Style(cSettPanel, DataGridViewContentAlignment.MiddleLeft)
+        Style_sEmpty_right = New_Cell_Style(cSettPanel, DataGridViewContentAlignment.MiddleRight)
+        Style_sGray_left = New_Cell_Style(cSettTitel, DataGridViewContentAlignment.MiddleLeft)
+        Style_sGray_right = New_Cell_Style(cSettTitel, DataGridViewContentAlignment.MiddleRight)
+        Style_CanMback = New_Cell_Style(cSettPanel, DataGridViewContentAlignment.MiddleCenter)
+        Style_CanMmod = New_Cell_Style(cBackOK, DataGridViewContentAlignment.MiddleCenter)
+        Style_CanPback = New_Cell_Style(cSettPanel, DataGridViewContentAlignment.MiddleCenter)
+        Style_CanPmod = New_Cell_Style(cBackOK, DataGridViewContentAlignment.MiddleCenter)
+        Style_CaliH_left = New_Cell_Style(cSettTitel, DataGridViewContentAlignment.MiddleLeft)
+        Style_TestL_left = New_Cell_Style(cSettTitel, DataGridViewContentAlignment.MiddleLeft)
+        Style_TestV_left = New_Cell_Style(Color.White, DataGridViewContentAlignment.MiddleLeft)
+        Style_PropV = New_Cell_Style(Color.White, DataGridViewContentAlignment.MiddleCenter)
+        Style_empty_gray.ForeColor = Color.Gray
+        Style_white_sel = New_Cell_Style(Color.White, DataGridViewContentAlignment.MiddleCenter)
+        Style_white_sel.SelectionBackColor = cSettSel
+        Style_white_sel.SelectionForeColor = Color.White
+        Style_CanMsel = New_Cell_Style(cSettSel, DataGridViewContentAlignment.MiddleCenter)
+        Style_CanMsel.ForeColor = Color.White
+        Style_CanMsel.SelectionForeColor = Color.White
+        Style_CanPsel = Style_CanMsel.Clone
+        bus = 6
+    End Sub
+
+    Private Function New_Cell_Style(ByVal back As Color, ByVal align As DataGridViewContentAlignment, Optional ByVal bold As Boolean = False) As DataGridViewCellStyle
+        New_Cell_Style = New DataGridViewCellStyle
+        New_Cell_Style.Alignment = align
+        New_Cell_Style.BackColor = back
+        New_Cell_Style.ForeColor = Color.Black
+        New_Cell_Style.SelectionBackColor = back
+        New_Cell_Style.SelectionForeColor = Color.Black
+        If bold Then New_Cell_Style.Font = New Font("Segoe UI", 9.0!, FontStyle.Bold)
+    End Function
+
 End Module
