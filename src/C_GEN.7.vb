@@ -1,5 +1,26 @@
 Partial Module C_GEN
 
+    ''' <summary>
+    ''' Module types of the Pc/Ps/Pl/Pf assignments. The five with labels carry the board number
+    ''' K_VARS passes as mm (SIP, MMC, MTC, TORDAVEX, KXW); the others follow NA.
+    ''' </summary>
+    Public Enum Modultyp
+        CPU80 = SIP
+        MIKE_CPU = MMC
+        K334 = MTC
+        K333 = TORDAVEX
+        K321 = KXW
+        MIO230 = NA + 1
+        CAN_MB
+        hv_15kv
+        A521
+        A522
+        A531
+        K330
+        K330_e
+        K331
+    End Enum
+
 #Region "==== Modul Parameter/Status for PC-Display ===="
 
     '=========================================================================================
@@ -588,6 +609,168 @@ Partial Module C_GEN
 
 
                 'par 5-9
+
+            Case Modultyp.K330
+
+            Case Modultyp.K330_e
+
+            Case Modultyp.K331
+
+        End Select
+
+    End Sub
+
+#End Region
+
+
+#Region "==== Modul Float Parameters for PC-Display ===="
+
+    '=========================================================================================
+    '== assign mnemonics and descriptions to PC-float-parameters ==============================
+    '=========================================================================================
+    Public Sub Pf_Assignments(ByVal mm As Integer)
+
+        Select Case mm
+            Case Modultyp.MIO230
+
+            Case Modultyp.CAN_MB
+
+            Case Modultyp.hv_15kv
+
+            Case Modultyp.CPU80
+                VxPx(0).mnemo = "Tref_offset" : VxPx(0).descr = "Tref cal offset"
+                VxPx(1).mnemo = "T1_offset" : VxPx(1).descr = "T1   cal offset"
+                VxPx(2).mnemo = "T2_offset" : VxPx(2).descr = "T2   cal offset"
+                VxPx(3).mnemo = "T3_offset" : VxPx(3).descr = "T3   cal offset"
+                VxPx(4).mnemo = "T4_offset" : VxPx(4).descr = "T4   cal offset"
+                VxPx(5).mnemo = "T5_offset" : VxPx(5).descr = "T5   cal offset"
+                VxPx(6).mnemo = "T6_offset" : VxPx(6).descr = "T6   cal offset"
+                VxPx(7).mnemo = "T7_offset" : VxPx(7).descr = "T7   cal offset"
+                VxPx(8).mnemo = "T8_offset" : VxPx(8).descr = "T8   cal offset"
+                VxPx(9).mnemo = "T9_offset" : VxPx(9).descr = "T9   cal offset"
+                VxPx(10).mnemo = "T10_offset" : VxPx(10).descr = "T10  cal offset"
+                VxPx(11).mnemo = "T11_offset" : VxPx(11).descr = "T11  cal offset"
+                VxPx(12).mnemo = "T12_offset" : VxPx(12).descr = "T12  cal offset"
+                VxPx(13).mnemo = "T13_offset" : VxPx(13).descr = "T13  cal offset"
+                VxPx(14).mnemo = "T14_offset" : VxPx(14).descr = "T14  cal offset"
+                VxPx(15).mnemo = "T15_offset" : VxPx(15).descr = "T15  cal offset"
+                VxPx(16).mnemo = "T16_offset" : VxPx(16).descr = "T16  cal offset"
+                VxPx(17).mnemo = "P1_BS" : VxPx(17).descr = "P1 begin scale"
+                VxPx(18).mnemo = "P2_BS" : VxPx(18).descr = "P2 begin scale"
+                VxPx(19).mnemo = "Tref_fix" : VxPx(19).descr = "Tref fixed"
+                VxPx(20).mnemo = "Tref_gain" : VxPx(20).descr = "Tref cal gain"
+                VxPx(21).mnemo = "T1_gain" : VxPx(21).descr = "T1   cal gain"
+                VxPx(22).mnemo = "T2_gain" : VxPx(22).descr = "T2   cal gain"
+                VxPx(23).mnemo = "T3_gain" : VxPx(23).descr = "T3   cal gain"
+                VxPx(24).mnemo = "T4_gain" : VxPx(24).descr = "T4   cal gain"
+                VxPx(25).mnemo = "T5_gain" : VxPx(25).descr = "T5   cal gain"
+                VxPx(26).mnemo = "T6_gain" : VxPx(26).descr = "T6   cal gain"
+                VxPx(27).mnemo = "T7_gain" : VxPx(27).descr = "T7   cal gain"
+                VxPx(28).mnemo = "T8_gain" : VxPx(28).descr = "T8   cal gain"
+                VxPx(29).mnemo = "T9_gain" : VxPx(29).descr = "T9   cal gain"
+                VxPx(30).mnemo = "T10_gain" : VxPx(30).descr = "T10  cal gain"
+                VxPx(31).mnemo = "T11_gain" : VxPx(31).descr = "T11  cal gain"
+                VxPx(32).mnemo = "T12_gain" : VxPx(32).descr = "T12  cal gain"
+                VxPx(33).mnemo = "T13_gain" : VxPx(33).descr = "T13  cal gain"
+                VxPx(34).mnemo = "T14_gain" : VxPx(34).descr = "T14  cal gain"
+                VxPx(35).mnemo = "T15_gain" : VxPx(35).descr = "T15  cal gain"
+                VxPx(36).mnemo = "T16_gain" : VxPx(36).descr = "T16  cal gain"
+                VxPx(37).mnemo = "P1_FS" : VxPx(37).descr = "P1 full scale"
+                VxPx(38).mnemo = "P2_FS" : VxPx(38).descr = "P2 full scale"
+                VxPx(40).mnemo = "cP_1" : VxPx(40).descr = "cP ctrl 1 [°C]"
+                VxPx(41).mnemo = "cP_2" : VxPx(41).descr = "cP ctrl 2 [°C]"
+                VxPx(42).mnemo = "cP_3" : VxPx(42).descr = "cP ctrl 3 [°C]"
+                VxPx(43).mnemo = "cP_4" : VxPx(43).descr = "cP ctrl 4 [°C]"
+                VxPx(45).mnemo = "Incr_1" : VxPx(45).descr = "increment 1 [°C/s]"
+                VxPx(46).mnemo = "Incr_2" : VxPx(46).descr = "increment 2 [°C/s]"
+                VxPx(47).mnemo = "Incr_3" : VxPx(47).descr = "increment 3 [°C/s]"
+                VxPx(48).mnemo = "Incr_4" : VxPx(48).descr = "increment 4 [°C/s]"
+                VxPx(50).mnemo = "Wiso_1" : VxPx(50).descr = "W iso     1 [°C]"
+                VxPx(51).mnemo = "Wiso_2" : VxPx(51).descr = "W iso     2 [°C]"
+                VxPx(52).mnemo = "Wiso_3" : VxPx(52).descr = "W iso     3 [°C]"
+                VxPx(53).mnemo = "Wiso_4" : VxPx(53).descr = "W iso     4 [°C]"
+                VxPx(55).mnemo = "P1_20mA" : VxPx(55).descr = "P1 raw @ 20mA"
+                VxPx(56).mnemo = "P2_20mA" : VxPx(56).descr = "P2 raw @ 20mA"
+
+            Case Modultyp.A521
+
+            Case Modultyp.A522
+
+            Case Modultyp.MIKE_CPU
+                VxPx(0).mnemo = "Iload_gain" : VxPx(0).descr = "Iload   gain"
+                VxPx(1).mnemo = "U24S_gain" : VxPx(1).descr = "24V-HV  gain"
+                VxPx(3).mnemo = "P0_20mA" : VxPx(3).descr = "P0 raw @ 20mA"
+                VxPx(4).mnemo = "P0_BS" : VxPx(4).descr = "P0 begin scale"
+                VxPx(5).mnemo = "P0_FS" : VxPx(5).descr = "P0 full scale"
+
+            Case Modultyp.K333
+                VxPx(0).mnemo = "LVA_sens_set" : VxPx(0).descr = "LVA sensitivity set"
+                VxPx(1).mnemo = "LVB_sens_set" : VxPx(1).descr = "LVB sensitivity set"
+                VxPx(2).mnemo = "LVA_range" : VxPx(2).descr = "LVA range"
+                VxPx(3).mnemo = "LVB_range" : VxPx(3).descr = "LVB range"
+                VxPx(4).mnemo = "LVA_analog" : VxPx(4).descr = "LVA analog output"
+                VxPx(5).mnemo = "LVB_analog" : VxPx(5).descr = "LVB analog output"
+                VxPx(6).mnemo = "LVA_gain" : VxPx(6).descr = "LVA gain"
+                VxPx(7).mnemo = "LVB_gain" : VxPx(7).descr = "LVB gain"
+                VxPx(8).mnemo = "LVA_offset" : VxPx(8).descr = "LVA offset"
+                VxPx(9).mnemo = "LVB_offset" : VxPx(9).descr = "LVB offset"
+                VxPx(10).mnemo = "LVA_sens_impulse" : VxPx(10).descr = "LVA sensitivity impulse"
+                VxPx(11).mnemo = "LVB_sens_impulse" : VxPx(11).descr = "LVB sensitivity impulse"
+                VxPx(13).mnemo = "VREF_gain" : VxPx(13).descr = "VREF gain"
+                VxPx(14).mnemo = "RTD_gain" : VxPx(14).descr = "RTD gain"
+                VxPx(15).mnemo = "RTD_offset" : VxPx(15).descr = "RTD offset"
+                VxPx(17).mnemo = "TwSett" : VxPx(17).descr = "wall temperature set"
+                VxPx(18).mnemo = "ThSett" : VxPx(18).descr = "TW off time"
+
+            Case Modultyp.K321
+                VxPx(0).mnemo = "VMON_gain" : VxPx(0).descr = "VMON gain"
+                VxPx(1).mnemo = "VMON_ctrl" : VxPx(1).descr = "VMON ctrl"
+
+            Case Modultyp.K334
+                VxPx(0).mnemo = "T_back_gain" : VxPx(0).descr = "T back gain"
+                VxPx(1).mnemo = "T_back_offset" : VxPx(1).descr = "T back offset"
+                VxPx(2).mnemo = "T_back_corr" : VxPx(2).descr = "T back correction"
+                VxPx(3).mnemo = "T_back_cal_A" : VxPx(3).descr = "T back cal A"
+                VxPx(4).mnemo = "T_back_cal_B" : VxPx(4).descr = "T back cal B"
+                VxPx(5).mnemo = "T_front_gain" : VxPx(5).descr = "T front gain"
+                VxPx(6).mnemo = "T_front_offset" : VxPx(6).descr = "T front offset"
+                VxPx(7).mnemo = "T_front_corr" : VxPx(7).descr = "T front correction"
+                VxPx(8).mnemo = "T_front_cal_A" : VxPx(8).descr = "T front cal A"
+                VxPx(9).mnemo = "T_front_cal_B" : VxPx(9).descr = "T front cal B"
+                VxPx(10).mnemo = "T_base_gain" : VxPx(10).descr = "T base gain"
+                VxPx(11).mnemo = "T_base_offset" : VxPx(11).descr = "T base offset"
+                VxPx(12).mnemo = "T_base_corr" : VxPx(12).descr = "T base correction"
+                VxPx(13).mnemo = "T_base_cal_A" : VxPx(13).descr = "T base cal A"
+                VxPx(14).mnemo = "T_base_cal_B" : VxPx(14).descr = "T base cal B"
+                VxPx(15).mnemo = "T_tube_gain" : VxPx(15).descr = "T tube gain"
+                VxPx(16).mnemo = "T_tube_offset" : VxPx(16).descr = "T tube offset"
+                VxPx(17).mnemo = "T_tube_corr" : VxPx(17).descr = "T tube correction"
+                VxPx(18).mnemo = "T_tube_cal_A" : VxPx(18).descr = "T tube cal A"
+                VxPx(19).mnemo = "T_tube_cal_B" : VxPx(19).descr = "T tube cal B"
+                VxPx(20).mnemo = "W_tube" : VxPx(20).descr = "W tube"
+                VxPx(21).mnemo = "cI_tube" : VxPx(21).descr = "Tn tube [s]"
+                VxPx(22).mnemo = "cD_tube" : VxPx(22).descr = "Tv tube [s]"
+                VxPx(25).mnemo = "W_base" : VxPx(25).descr = "W base"
+                VxPx(26).mnemo = "cP_base" : VxPx(26).descr = "cP base [°C]"
+                VxPx(27).mnemo = "cI_base" : VxPx(27).descr = "Tn base [s]"
+                VxPx(28).mnemo = "cD_base" : VxPx(28).descr = "Tv base [s]"
+                VxPx(30).mnemo = "P1_BS" : VxPx(30).descr = "P1 begin scale"
+                VxPx(31).mnemo = "P2_BS" : VxPx(31).descr = "P2 begin scale"
+                VxPx(32).mnemo = "P1_FS" : VxPx(32).descr = "P1 full scale"
+                VxPx(33).mnemo = "P2_FS" : VxPx(33).descr = "P2 full scale"
+                VxPx(34).mnemo = "P2_20mA" : VxPx(34).descr = "P2 raw @ 20mA"
+                VxPx(35).mnemo = "T1_CS_gain" : VxPx(35).descr = "tube 1 gain"
+                VxPx(36).mnemo = "T2_CS_gain" : VxPx(36).descr = "tube 2 gain"
+                VxPx(37).mnemo = "B1_CS_gain" : VxPx(37).descr = "base 1 gain"
+                VxPx(38).mnemo = "B2_CS_gain" : VxPx(38).descr = "base 2 gain"
+                VxPx(40).mnemo = "dW_heat" : VxPx(40).descr = "dW heat [°C]"
+                VxPx(41).mnemo = "cP_heat" : VxPx(41).descr = "cP heat [°C]"
+                VxPx(42).mnemo = "cI_heat" : VxPx(42).descr = "Tn heat [s]"
+                VxPx(43).mnemo = "cD_heat" : VxPx(43).descr = "Tv heat [s]"
+                VxPx(44).mnemo = "T_safety" : VxPx(44).descr = "safety limit"
+                VxPx(45).mnemo = "T_U50" : VxPx(45).descr = "heating @ W= 50°C"
+
+            Case Modultyp.A531
 
             Case Modultyp.K330
 

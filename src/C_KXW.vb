@@ -125,6 +125,26 @@ Partial Friend Class C_KXW
   ''' </summary>
   Private Const bit_GATE As UInt16 = 256
   Private Const bit_ENA As UInt16 = 512
+  ''' <summary>
+  ''' bN is bit N of a port word, as used with BitisH, BitisL and SetBit.
+  ''' </summary>
+  Private Const b0 As UInt16 = &H1
+  Private Const b1 As UInt16 = &H2
+  Private Const b2 As UInt16 = &H4
+  Private Const b3 As UInt16 = &H8
+  Private Const b4 As UInt16 = &H10
+  Private Const b6 As UInt16 = &H40
+  Private Const b7 As UInt16 = &H80
+  Private Const b8 As UInt16 = &H100
+  Private Const b9 As UInt16 = &H200
+  Private Const bit0 As UInt16 = b0
+  Private Const bit1 As UInt16 = b1
+  ''' <summary>
+  ''' Type bits of a FUN code (And &amp;H7000).
+  ''' </summary>
+  Private Enum Special
+    FloatingPoint = FUN_F
+  End Enum
 
   '********************************************************************************************************
   ' Calibration VARIABLES both in K321 and this program

@@ -332,7 +332,7 @@ Partial Friend Class C_TORDAVEX
                 ElseIf Tstep > 0 Then
                     ' The status is read on every tick, before the current step. The leak value is
                     ' read only while the air-for-leak-detection bit is set; otherwise 0 is shown.
-                    TORDAVEX_status = I_CAN.GetFunInt(cTORDAVEX_STATUS, cTORDAVEX_PROCTIME)
+                    TORDAVEX_status = I_CAN.GetFunInt(mi, cTORDAVEX_STATUS)
                     If BitisH(cTORDAVEX_Luft_fuer_LD, TORDAVEX_status) Then
                         If I_CAN.ReadFunTask(mi, cLEAK_DETECT) Then
                             Show_status(TORDAVEX_status, I_CAN.comShort)

@@ -242,7 +242,7 @@ Partial Friend Class C_TORDAVEX
         write_pcb = True
     End Sub
     '++
-    Private Sub Txt_rev_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Txt_rev_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Txt_rev.KeyDown
         write_pcb = True
     End Sub
     '++
@@ -639,10 +639,10 @@ Partial Friend Class C_TORDAVEX
     End Sub
     '++
     Private Sub CmdLVcali_start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdLVcali_start.Click
-        ' A second click while calibrating jumps to sub-step 70; otherwise calibration starts from
-        ' sub-step 0.
+        ' A second click while calibrating jumps to the restoring sub-steps from cReset; otherwise
+        ' calibration starts from sub-step 0.
         If Tstep = cCali_LV Then
-            LV_step = 70
+            LV_step = cReset
             Tstep = cCali_LV
         Else
             LV_step = 0

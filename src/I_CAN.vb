@@ -195,6 +195,31 @@ Module I_CAN
 
     Public commState As Integer
 
+    ''' <summary>
+    ''' Off_line: the PC works a module directly over the open link, outside the controller's
+    ''' cycle (C_TEC).
+    ''' </summary>
+    Public Enum State
+        Off_line = COM_is_open
+    End Enum
+
+    ''' <summary>
+    ''' States of commState and comm in which K_COM runs its write/read cycle.
+    ''' </summary>
+    Public Enum K_CAN_MODULE_INTERFACE
+        SENDING_READING_CYCLE = COM_is_open
+        WAITING = COM_simulated
+        OK_FOR_RECEPTION_ACKNOWLEDGMENT = ok
+    End Enum
+
+    Public Const ID_N80 As Integer = 80
+
+    ''' <summary>
+    ''' Local image of the FUN values: FunAll(Get_mno(mi), FUN And &amp;HFFF, byte). Bytes 0..3 hold the
+    ''' value little-endian, byte 4 the mark set by a simulated write.
+    ''' </summary>
+    Public FunAll(6, FUN_All_max, 4) As Byte
+
 
     Public Sub CommOpen_CAN(ByVal myID As Integer)
         On Error Resume Next
@@ -1617,7 +1642,7 @@ Module I_CAN
 
             ' The local copy changes only after the adapter reports success.
             If comm = 1 Then
-                SetFun(mi, sFUN, sng)
+                SetFun(mi, sFUN, vnum)
             End If
 
             'Else Put variable in my ControlFile after signing with vref from different module
@@ -1762,6 +1787,7 @@ Module I_CAN
             i32 = CInt(sng2)
         Else
             i32 = CInt(vnum)
+            sng = i32
         End If
 
         'Find module number and kxy number

@@ -7,6 +7,12 @@ Module I_PEAK
     Public Peak_count As Integer
     Public pVersion As String
 
+    Public Const comm_noActivity = no_data
+    Public Const comm_activity = ok
+    Public Const comm_failCan = failCAN
+    Public Const comm_failUSB = failUSB
+    Public Const do_nothing = do_scan
+
     ''' <summary>
     ''' Returns the PCANBasic API version, or an empty string when it cannot be read.
     ''' </summary>

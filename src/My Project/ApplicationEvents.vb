@@ -5,13 +5,13 @@ Namespace My
     Partial Friend Class MyApplication
 
         Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As ApplicationServices.StartupEventArgs) Handles Me.Startup
-            If Not Start_Program() Then e.Cancel = True
+            If Not Start_Program(System.Windows.Forms.Application.StartupPath) Then e.Cancel = True
         End Sub
 
-        Friend Shared Function Start_Program() As Boolean
-            ALL_GBL.myPath = System.Windows.Forms.Application.StartupPath & "\"
+        Friend Shared Function Start_Program(ByVal folder As String) As Boolean
+            ALL_GBL.myPath = folder & "\"
             ' The translation readers open their files without myPath.
-            System.IO.Directory.SetCurrentDirectory(System.Windows.Forms.Application.StartupPath)
+            System.IO.Directory.SetCurrentDirectory(folder)
             ALL_GBL.Init_Cell_Styles()
             K_USER.USER_Read()
             K_TRANS.Setup_Translations()

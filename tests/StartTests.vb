@@ -1,0 +1,56 @@
+' The program keeps its state in modules, so the tests run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class StartTests
+
+    ' Makes a new program folder with the shipped translation file, as an installation has it.
+    Public Shared Function New_Program_Folder() As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "teltefen_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(dir)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TELTEFEN8_English_ENU.txt"), Path.Combine(dir, "TELTEFEN8_English_ENU.txt"))
+        Return dir
+    End Function
+
+    <Fact>
+    Public Sub Start_from_a_new_folder_writes_User_dat_logs_in_and_translates()
+        Dim dir As String = New_Program_Folder()
+        ALL_GBL.myPath = dir & "\"
+        K_USER.USER_Read()
+        Assert.True(File.Exists(Path.Combine(dir, "User.dat")))
+        Assert.NotEqual(K_GBL.cDatRun, K_USER.datStatus)
+        ' As the first-run setup leaves it: setup done, simulated apparatus, automatic login.
+        K_USER.datStatus = K_GBL.cDatRun
+        K_USER.simulated = True
+        K_USER.auto_login = True
+        K_USER.USER_Write_File()
+
+        Assert.True(Global.TELTEFEN.My.MyApplication.Start_Program(dir))
+        Assert.Equal(ALL_GBL.allUser(K_USER.usrLogin).username, ALL_GBL.myUser.username)
+        Assert.Equal(CInt(K_USER.usrLogin), CInt(ALL_GBL.myUser_index))
+        Assert.Equal("Password", K_TRANS.xInfo(355))
+        Assert.Equal(I_CAN.COM_simulated, I_CAN.commState)
+        Assert.NotNull(ALL_GBL.Style_gray_right)
+    End Sub
+
+    <Fact>
+    Public Sub Login_refuses_a_wrong_password_an_expired_user_and_the_setup_account_of_another_computer()
+        ALL_GBL.allUser(3).username = "Tester"
+        ALL_GBL.allUser(3).password = "secret"
+        ALL_GBL.allUser(3).status = ALL_GBL.cUserActive
+        ALL_GBL.allUser(3).activated = True
+        ALL_GBL.allUser(3).date_expired = Today.AddDays(1)
+        Assert.Equal(3, Global.TELTEFEN.My.MyApplication.Find_User("tester", "secret"))
+        Assert.Equal(-1, Global.TELTEFEN.My.MyApplication.Find_User("Tester", "wrong"))
+        ALL_GBL.allUser(3).date_expired = Today.AddDays(-1)
+        Assert.Equal(-1, Global.TELTEFEN.My.MyApplication.Find_User("Tester", "secret"))
+        ALL_GBL.allUser(0).username = "Setup"
+        ALL_GBL.allUser(0).password = "pw"
+        ALL_GBL.allUser(0).status = ALL_GBL.cUserActive
+        ALL_GBL.allUser(0).activated = True
+        ALL_GBL.allUser(0).date_expired = ALL_GBL.forEver
+        ALL_GBL.allUser(0).coCode = ALL_GBL.Code_Computername() + 1
+        Assert.Equal(-1, Global.TELTEFEN.My.MyApplication.Find_User("Setup", "pw"))
+        ALL_GBL.allUser(0).coCode = ALL_GBL.Code_Computername()
+        Assert.Equal(0, Global.TELTEFEN.My.MyApplication.Find_User("Setup", "pw"))
+    End Sub
+End Class
