@@ -789,6 +789,7 @@ Partial Friend Class K_SETT
 	End Sub
 
 	Private Sub FgRights_Scroll(ByVal eventSender As Object, ByVal eventArgs As ScrollEventArgs) Handles FgRights.Scroll
+		On Error Resume Next
 		FgRights.FirstDisplayedCell = FgRights.Rows(0).Cells(0)
 	End Sub
 

@@ -19,6 +19,10 @@ Namespace My
             K_TRANS.Translate_Repo(K_USER.RepoWIN3)
             K_TRANS.Setup_Info_Culture(K_USER.InfoForm)
             K_TRANS.Setup_Repo_Culture(K_USER.RepoForm)
+            ' The setup is centred on the screen, as no main window is open yet.
+            ALL_GBL.ParentTop = Screen.PrimaryScreen.WorkingArea.Top
+            ALL_GBL.ParentLeft = Screen.PrimaryScreen.WorkingArea.Left
+            ALL_GBL.ParentWidth = Screen.PrimaryScreen.WorkingArea.Width
             Do While K_USER.datStatus <> K_GBL.cDatRun
                 Dim before As Integer = K_USER.datStatus
                 K_SETT.ShowDialog()
