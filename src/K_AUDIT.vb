@@ -50,6 +50,20 @@ Module K_AUDIT
     ''' </summary>
     Public acoList() As acoList_Record = New acoList_Record(30) {}
 
+    ''' <summary>
+    ''' The audit trail of the open file, entries 1 to Kglobal.last_audit.
+    ''' </summary>
+    Public Structure Audit_Record
+        Public date_time As Date
+        Public audit_type As Integer
+        Public user_index As Integer
+        Public audit_code As Integer
+        Public value_1 As Integer
+        Public value_2 As Integer
+        Public disp As Integer
+    End Structure
+    Public Audit(audit_max) As Audit_Record
+
     Public Const aNone As Short = 0
     Public Const aOK As Short = 1
     Public Const aYN As Short = 2
@@ -670,4 +684,44 @@ Module K_AUDIT
             End If
         End With
     End Sub
+
+    '-------------------------------------------------------------------------------
+    ''' <summary>
+    ''' Adds an entry to the audit trail of the open file; save writes it at once. The user of a
+    ''' command is entered in the file's user list. The last free entry records the end of the
+    ''' trail.
+    ''' </summary>
+    Public Sub Write_AuditEvent(ByVal kind As Integer, ByVal code As Integer, ByVal disp As Integer, Optional ByVal value_1 As Integer = 0, Optional ByVal value_2 As Integer = 0, Optional ByVal save As Boolean = False)
+        If Not Kglobal.with_audit Or Kglobal.last_audit >= audit_max Then Exit Sub
+        If Kglobal.last_audit = audit_max - 1 Then
+            kind = atySystem
+            code = acoAuditEnd
+            disp = aNone
+        End If
+        Kglobal.last_audit += 1
+        With Audit(Kglobal.last_audit)
+            .date_time = Now
+            .audit_type = kind
+            .user_index = If(kind = atyUserCmd, Audit_User(), 0)
+            .audit_code = code
+            .value_1 = value_1
+            .value_2 = value_2
+            .disp = disp
+        End With
+        If save Then KeyFile_Update(True, False, False, True, False, False, Kglobal.last_audit)
+    End Sub
+
+    Private Function Audit_User() As Integer
+        If myUser.username Is Nothing OrElse myUser.username.Trim = "" Then Return 0
+        For j As Integer = 1 To 9
+            If Kuser(j).username = myUser.username Then Return j
+        Next
+        For j As Integer = 1 To 9
+            If Kuser(j).username Is Nothing OrElse Kuser(j).username.Trim = "" Then
+                Update_Kuser(j)
+                Return j
+            End If
+        Next
+        Return 0
+    End Function
 End Module
