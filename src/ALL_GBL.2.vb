@@ -378,8 +378,8 @@ Partial Module ALL_GBL
         pic.Image = btm
     End Sub
     ''' <summary>
-    ''' Creates the grid cell styles that the forms share, and the bottom margin bus. Runs once at
-    ''' the start, before the first form opens.
+    ''' Creates the grid cell styles that the forms share, the grid row heights and the bottom margin
+    ''' bus. Runs once at the start, before the first form opens.
     ''' </summary>
     Public Sub Init_Cell_Styles()
         Style_empty = New_Cell_Style(cMainForm, DataGridViewContentAlignment.MiddleCenter)
@@ -428,6 +428,8 @@ Partial Module ALL_GBL
         Style_CanMsel.SelectionForeColor = Color.White
         Style_CanPsel = Style_CanMsel.Clone
         bus = 6
+        layer_height = 20
+        row_height = layer_height
     End Sub
 
     Private Function New_Cell_Style(ByVal back As Color, ByVal align As DataGridViewContentAlignment, Optional ByVal bold As Boolean = False) As DataGridViewCellStyle
