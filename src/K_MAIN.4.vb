@@ -463,7 +463,8 @@ Partial Friend Class K_MAIN
                 Else
                     Refresh_Remote(False)
                 End If
-                If Not MnuSystem.Enabled Then
+                ' Under Mono a modal dialog disables this form, and the menu item then reads as disabled.
+                If Not MnuSystem.Enabled And Me.Enabled Then
                     MnuSystem.Enabled = (CanMod(88).valid Or CanMod(0).valid)
                 End If
 
