@@ -788,8 +788,8 @@ Friend Class K_PROC
 
         CboFuel.Items.Clear()
         CboFuel.Items.Add(" -")
-        CboFuel.Items.Add(" " + K_TRANS.xInfo(140))
         CboFuel.Items.Add(" " + K_TRANS.xInfo(222))
+        CboFuel.Items.Add(" " + K_TRANS.xInfo(140))
 
         CboSource.Items.Clear()
         CboSource.Items.Add("  -")
