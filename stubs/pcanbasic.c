@@ -1,0 +1,359 @@
+/* pcanbasic.c - stand-in for PEAK's PCANBasic.dll and the apparatus behind the adapter.
+ *
+ * Not PEAK's library and no device: a plain native library with only the entry points that
+ * src/I_PEAK.vb declares, so the program's own CAN code (I_PEAK, I_CAN) runs unchanged with
+ * "Apparatus is simulated" off. Mono finds it through the dllmap in TELTEFEN.exe.config.
+ * Build: gcc -shared -fPIC -o stubs/libpcanbasic.so stubs/pcanbasic.c
+ *
+ * One adapter is present: PCAN_USBBUS1 (handle 81), device number 1, or the number in the
+ * environment variable PCAN_DEVICE_NUMBER. Behind it sit module 80 (controller with the IO-Link
+ * master) and module 88 (ignition module). Each holds the FUN table, the eight FAN tables, a
+ * data memory, IO-Link parameters (command 900) and a byte channel (commands 902, 815, 901),
+ * starting from the identity and firmware values below. Frames are answered as I_CAN decodes
+ * them: every write is stored and every read answered from what is stored; flash frames are
+ * echoed. While the bus is idle each module sends its status frames (CAN_STAT) every 200 ms,
+ * which is how the program finds it. Other module numbers never answer.
+ */
+#include <stdint.h>
+#include <stdio.h>
+#include <stdlib.h>
+#include <string.h>
+#include <time.h>
+
+typedef struct { uint32_t ID; uint8_t MSGTYPE; uint8_t LEN; uint8_t DATA[8]; } TPCANMsg;
+typedef struct { uint32_t millis; uint16_t millis_overflow; uint16_t micros; } TPCANTimestamp;
+
+#define ERR_OK 0x0u
+#define ERR_QRCVEMPTY 0x20u
+#define ERR_ILLHW 0x1400u
+#define ERR_ILLPARAMTYPE 0x4000u
+#define ERR_INITIALIZE 0x40000u
+#define USBBUS1 81
+
+enum { DEVICE_NUMBER = 1, API_VERSION = 5, CHANNEL_VERSION = 6, CHANNEL_CONDITION = 13 };
+
+typedef struct { uint32_t addr; uint8_t v[4]; } cell;
+
+typedef struct {
+    int mi;
+    uint8_t fun[4096][4];       /* little-endian, as the program's FunAll */
+    uint8_t fan[8][256][4];     /* Vc Vs Vl Vf Pc Ps Pl Pf */
+    cell mem[256]; int nmem;    /* data memory written by SendData */
+    cell isdu[256]; int nisdu;  /* IO-Link parameters, addr = port << 16 | index */
+    uint8_t req[48], resp[48]; int nreq, nresp, presp;  /* byte channel (commands 902/815/901) */
+    const int (*stat)[2];       /* status frames: value FUN, FUN holding its status byte */
+} module;
+
+static const int stat80[][2] = { {4131, 4192}, {8234, 5230}, {8235, 5254}, {13494, 5230},
+    {13495, 5254}, {9299, 5448}, {9304, 5452}, {17547, 5269}, {17562, 5284}, {17583, 5300}, {8251, 4192}, {0, 0} };
+static const int stat88[][2] = { {4131, 4193}, {8234, 4193}, {8235, 4193}, {13734, 4193},
+    {13735, 4193}, {0, 0} };
+
+static module mods[2];
+static int started, open_;
+static uint32_t devno = 1;
+static TPCANMsg rxq[256];
+static unsigned rxhead, rxtail;
+static double last_stat;
+
+static double now_s(void)
+{
+    struct timespec t;
+    clock_gettime(CLOCK_MONOTONIC, &t);
+    return t.tv_sec + t.tv_nsec / 1e9;
+}
+
+static int fun_len(int fun)
+{
+    switch (fun & 0x7000) {
+    case 0x1000: return 1;
+    case 0x2000: return 2;
+    default: return 4;
+    }
+}
+
+static void set_fun(module *m, int fun, double val)
+{
+    uint32_t u;
+    if ((fun & 0x7000) == 0x4000) { float f = (float)val; memcpy(&u, &f, 4); } else u = (uint32_t)(int32_t)val;
+    for (int k = 0; k < 4; k++) m->fun[fun & 0xFFF][k] = (uint8_t)(u >> (8 * k));
+}
+
+static uint32_t get_fun(module *m, int fun)
+{
+    uint8_t *p = m->fun[fun & 0xFFF];
+    return p[0] | p[1] << 8 | p[2] << 16 | (uint32_t)p[3] << 24;
+}
+
+/* bus order is high byte first; storage is little-endian */
+static void from_bus(uint8_t *store, const uint8_t *bus, int n)
+{
+    for (int k = 0; k < n; k++) store[n - 1 - k] = bus[k];
+}
+
+static void to_bus(uint8_t *bus, const uint8_t *store, int n)
+{
+    for (int k = 0; k < n; k++) bus[k] = store[n - 1 - k];
+}
+
+static cell *find_cell(cell *c, int *n, uint32_t addr, int add)
+{
+    for (int i = 0; i < *n; i++) if (c[i].addr == addr) return &c[i];
+    if (!add || *n >= 256) return NULL;
+    memset(&c[*n], 0, sizeof(cell));
+    c[*n].addr = addr;
+    return &c[(*n)++];
+}
+
+static void start(void)
+{
+    const char *e = getenv("PCAN_DEVICE_NUMBER");
+    static const int status1[] = { 4192, 4193, 5230, 5254, 5269, 5284, 5300, 5448, 5452 };
+    module *m = &mods[0];
+    started = 1;
+    if (e && atoi(e) > 0) devno = (uint32_t)atoi(e);
+    /* module 80: controller, identity, firmware, IO-Link ready, ambient readings */
+    m->mi = 80; m->stat = stat80;
+    set_fun(m, 4128, 1); set_fun(m, 4129, 196);
+    set_fun(m, 8234, 0x3B00); set_fun(m, 8235, 0x2529); set_fun(m, 8251, 0x2529);
+    set_fun(m, 8790, 2112); set_fun(m, 8791, 1); set_fun(m, 9301, 4095); set_fun(m, 9302, 1023);
+    set_fun(m, 13494, 22001); set_fun(m, 13495, 1);
+    set_fun(m, 13496, 44335); set_fun(m, 13497, 538985283); set_fun(m, 13498, 44335); set_fun(m, 13499, 538985283);
+    set_fun(m, 5291, 3); set_fun(m, 17580, 0.00122); set_fun(m, 5297, 3); set_fun(m, 17586, 1.01); set_fun(m, 17587, 2);
+    set_fun(m, 17577, 4.096);
+    set_fun(m, 17547, 1013.25); set_fun(m, 17562, 1013.25); set_fun(m, 17583, 21.45);
+    set_fun(m, 5232, 0x40); set_fun(m, 5256, 0x40); set_fun(m, 5271, 0x40); set_fun(m, 5286, 0x40);  /* IO-Link devices operating */
+    /* module 88: ignition module, identity and firmware */
+    m = &mods[1];
+    m->mi = 88; m->stat = stat88;
+    set_fun(m, 4128, 1); set_fun(m, 4129, 196);
+    set_fun(m, 8234, 0x3B20); set_fun(m, 8235, 0x2529);
+    set_fun(m, 8790, 2112); set_fun(m, 8791, 12);
+    set_fun(m, 13734, 22002); set_fun(m, 13735, 1);
+    for (unsigned i = 0; i < sizeof status1 / sizeof status1[0]; i++) {
+        set_fun(&mods[0], status1[i], 1);
+        set_fun(&mods[1], status1[i], 1);
+    }
+}
+
+static module *find_module(int mi)
+{
+    for (int i = 0; i < 2; i++) if (mods[i].mi == mi) return &mods[i];
+    return NULL;
+}
+
+static void queue(uint32_t id, const uint8_t *d, int len)
+{
+    TPCANMsg *r = &rxq[rxtail++ & 255];
+    memset(r, 0, sizeof *r);
+    r->ID = id; r->LEN = (uint8_t)len;
+    memcpy(r->DATA, d, len);
+}
+
+static void queue_status(void)
+{
+    for (int i = 0; i < 2; i++) {
+        module *m = &mods[i];
+        for (int s = 0; m->stat[s][0]; s++) {
+            int fun = m->stat[s][0], n = fun_len(fun);
+            uint8_t d[8] = { 0 };
+            d[0] = (uint8_t)(n == 1 ? 2 : n == 2 ? 4 : (fun & 0x7000) == 0x4000 ? 8 : 6);
+            d[1] = m->fun[m->stat[s][1] & 0xFFF][0];
+            d[2] = (uint8_t)(fun >> 8); d[3] = (uint8_t)fun;
+            to_bus(d + 4, m->fun[fun & 0xFFF], n);
+            queue(0x400 + (m->mi % 8) * 16 + m->mi / 8, d, 4 + n);
+        }
+    }
+}
+
+/* commands arrive on CAN_CMD: byte 2 the module, bytes 5-6 the command, 7-8 the value */
+static void command(module *m, int cmd, int val)
+{
+    static const int rfun[] = { 5464, 9562, 13660, 17758 }, wfun[] = { 5465, 9563, 13661, 17759 };
+    cell *c;
+    switch (cmd) {
+    case 600:                                       /* setup / test: status 4126 shows test and setup bits */
+        set_fun(m, 4126, get_fun(m, 4126) | 0x90);
+        break;
+    case 616:                                       /* reset */
+        set_fun(m, 4126, 0);
+        break;
+    case 900:                                       /* IO-Link master */
+        if (val >= 14 && val <= 17) {               /* typed ISDU read from port 5460, index 9558 */
+            c = find_cell(m->isdu, &m->nisdu, (get_fun(m, 5460) & 0xFF) << 16 | (get_fun(m, 9558) & 0xFFFF), 0);
+            set_fun(m, rfun[val - 14], 0);
+            if (c) memcpy(m->fun[rfun[val - 14] & 0xFFF], c->v, 4);
+        } else if (val >= 18 && val <= 21) {        /* typed ISDU write to port 5461, index 9559 */
+            c = find_cell(m->isdu, &m->nisdu, (get_fun(m, 5461) & 0xFF) << 16 | (get_fun(m, 9559) & 0xFFFF), 1);
+            if (c) {
+                memset(c->v, 0, 4);
+                memcpy(c->v, m->fun[wfun[val - 18] & 0xFFF], fun_len(wfun[val - 18]));
+            }
+        }
+        set_fun(m, 5454, 0);                        /* not busy */
+        set_fun(m, 5455, 0);                        /* no error */
+        break;
+    case 902:                                       /* byte channel: one request byte */
+        if (m->nreq < 48) m->req[m->nreq++] = (uint8_t)val;
+        break;
+    case 815:                                       /* byte channel: the device answers the request */
+        memcpy(m->resp, m->req, m->nreq);
+        m->nresp = m->nreq; m->presp = 0; m->nreq = 0;
+        break;
+    case 901:                                       /* byte channel: next answer byte, 85 when idle */
+        set_fun(m, 8208, m->presp < m->nresp ? m->resp[m->presp++] : 85);
+        break;
+    }
+    set_fun(m, 12303, 0);                           /* command done */
+}
+
+static void answer(const TPCANMsg *t)
+{
+    uint32_t kind = t->ID & 0xF80;
+    const uint8_t *d = t->DATA;
+    uint8_t r[8] = { 0 };
+    module *m;
+    int node = t->ID & 0x7F, sub = d[0], n;
+    uint8_t *p = NULL;
+    static uint8_t zero[4];
+    cell *c;
+
+    if (kind == 0x280) {                            /* CAN_CMD */
+        if (t->LEN == 8 && (m = find_module(d[1]))) command(m, d[4] << 8 | d[5], d[6] << 8 | d[7]);
+        return;
+    }
+    m = find_module((node >> 4) + 8 * (node & 15));
+    if (!m) return;                                 /* no module there: no answer */
+    if (kind == 0x700 || kind == 0x780) {           /* flash frames are acknowledged by echo */
+        queue(t->ID, d, t->LEN);
+        return;
+    }
+    if (kind != 0x480 || t->LEN < 4) return;        /* only PC_TX requests are answered */
+    n = (sub & 0x0C) == 0x00 ? 1 : (sub & 0x0C) == 0x04 ? 2 : 4;
+    switch (sub & 0xF0) {
+    case 0x00: case 0x40:                           /* FUN write / read */
+        p = m->fun[(d[2] << 8 | d[3]) & 0xFFF];
+        break;
+    case 0x10: case 0x50:                           /* FAN V tables */
+        p = m->fan[(sub & 0x0C) >> 2][d[3]];
+        break;
+    case 0x20: case 0x60:                           /* FAN P tables */
+        p = m->fan[4 + ((sub & 0x0C) >> 2)][d[3]];
+        break;
+    case 0x30: case 0x70:                           /* data memory, bank in SUBiD */
+        c = find_cell(m->mem, &m->nmem, (uint32_t)((sub & 0x0C) >> 2) << 16 | d[2] << 8 | d[3], sub < 0x70);
+        n = 4;
+        p = c ? c->v : sub < 0x70 ? NULL : zero;
+        break;
+    }
+    if (!p) return;
+    if (sub < 0x40) {
+        if (t->LEN < 4 + n) return;
+        from_bus(p, d + 4, n);
+        if (n == 1) p[1] = p[2] = p[3] = 0;
+        if (n == 2) p[2] = p[3] = 0;
+    }
+    r[0] = (uint8_t)(sub | 0x80); r[1] = d[1]; r[2] = d[2]; r[3] = d[3];
+    to_bus(r + 4, p, n);
+    queue(0x500 + (t->ID & 0x7F), r, 4 + n);
+}
+
+uint32_t CAN_Initialize(uint8_t Channel, uint16_t Btr0Btr1, uint8_t HwType, uint32_t IOPort, uint16_t Interrupt)
+{
+    (void)Btr0Btr1; (void)HwType; (void)IOPort; (void)Interrupt;
+    if (!started) start();
+    if (Channel != USBBUS1) return ERR_ILLHW;
+    open_ = 1;
+    return ERR_OK;
+}
+
+uint32_t CAN_Uninitialize(uint8_t Channel)
+{
+    if (Channel != USBBUS1 || !open_) return ERR_INITIALIZE;
+    open_ = 0;
+    rxhead = rxtail = 0;
+    return ERR_OK;
+}
+
+uint32_t CAN_Reset(uint8_t Channel)
+{
+    if (Channel != USBBUS1 || !open_) return ERR_INITIALIZE;
+    rxhead = rxtail = 0;
+    return ERR_OK;
+}
+
+uint32_t CAN_GetStatus(uint8_t Channel)
+{
+    return Channel == USBBUS1 && open_ ? ERR_OK : ERR_INITIALIZE;
+}
+
+uint32_t CAN_Read(uint8_t Channel, TPCANMsg *MessageBuffer, TPCANTimestamp *TimestampBuffer)
+{
+    double t = now_s();
+    if (Channel != USBBUS1 || !open_) return ERR_INITIALIZE;
+    if (rxhead == rxtail && t - last_stat >= 0.2) {
+        last_stat = t;
+        queue_status();
+    }
+    if (rxhead == rxtail) return ERR_QRCVEMPTY;
+    *MessageBuffer = rxq[rxhead++ & 255];
+    if (TimestampBuffer) {
+        uint64_t us = (uint64_t)(t * 1e6);
+        TimestampBuffer->millis = (uint32_t)(us / 1000);
+        TimestampBuffer->millis_overflow = (uint16_t)(us / 1000 >> 32);
+        TimestampBuffer->micros = (uint16_t)(us % 1000);
+    }
+    return ERR_OK;
+}
+
+uint32_t CAN_Write(uint8_t Channel, TPCANMsg *MessageBuffer)
+{
+    if (Channel != USBBUS1 || !open_) return ERR_INITIALIZE;
+    answer(MessageBuffer);
+    return ERR_OK;
+}
+
+uint32_t CAN_FilterMessages(uint8_t Channel, uint32_t FromID, uint32_t ToID, uint8_t Mode)
+{
+    (void)FromID; (void)ToID; (void)Mode;
+    return Channel == USBBUS1 && open_ ? ERR_OK : ERR_INITIALIZE;
+}
+
+uint32_t CAN_GetValue(uint8_t Channel, uint8_t Parameter, void *Buffer, uint32_t BufferLength)
+{
+    if (!started) start();
+    switch (Parameter) {
+    case API_VERSION:
+        snprintf(Buffer, BufferLength, "1.0.0.0");
+        return ERR_OK;
+    case CHANNEL_VERSION:
+        if (Channel != USBBUS1) return ERR_ILLHW;
+        snprintf(Buffer, BufferLength, "PCAN-USB stand-in (stubs/pcanbasic.c)\nno device");
+        return ERR_OK;
+    case CHANNEL_CONDITION:
+        if (BufferLength < 4) return ERR_ILLPARAMTYPE;
+        *(uint32_t *)Buffer = Channel == USBBUS1;
+        return ERR_OK;
+    case DEVICE_NUMBER:
+        if (Channel != USBBUS1) return ERR_ILLHW;
+        if (BufferLength < 4) return ERR_ILLPARAMTYPE;
+        *(uint32_t *)Buffer = devno;
+        return ERR_OK;
+    }
+    return ERR_ILLPARAMTYPE;
+}
+
+uint32_t CAN_SetValue(uint8_t Channel, uint8_t Parameter, void *Buffer, uint32_t BufferLength)
+{
+    if (Channel != USBBUS1) return ERR_ILLHW;
+    if (Parameter == DEVICE_NUMBER && BufferLength >= 4) devno = *(uint32_t *)Buffer;
+    return ERR_OK;
+}
+
+uint32_t CAN_GetErrorText(uint32_t Error, uint16_t Language, char *Buffer)
+{
+    (void)Language;
+    snprintf(Buffer, 256, Error == ERR_OK ? "No error" : Error == ERR_QRCVEMPTY ? "Receive queue is empty"
+             : Error == ERR_INITIALIZE ? "Channel is not initialized" : "Error 0x%X", Error);
+    return ERR_OK;
+}
