@@ -681,6 +681,18 @@ Partial Friend Class K_MAIN
 		If FormLoaded = False Then Exit Sub
 		If Product_Save_Dialog Then Show_KeyFile()
 	End Sub
+	Private Sub CmdImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdImport.Click
+		If FormLoaded = False Then Exit Sub
+		Kinfo(2) = Kinfo(1)
+		Kglobal.FileVersion = 8000
+		Kglobal.locked = False
+		Kglobal.imported = True
+		Kglobal.with_audit = True
+		Write_AuditEvent(atyUserCmd, acoImport80, aNone)
+		' A cancelled save reopens the source file unchanged.
+		If Not Product_Save_Dialog() Then Product_Start()
+		Show_KeyFile()
+	End Sub
     Private Sub CmdPrint_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdPrint.Click
         If FormLoaded = False Then Exit Sub
 
@@ -695,6 +707,27 @@ Partial Friend Class K_MAIN
 
         Menu_Branch(90) 'printing dialog
 
+    End Sub
+
+    Private Sub myPrinter_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles myPrinter.PrintPage
+        Select Case myDocument
+            Case cReport
+                Select Case PageType(PageIndex)
+                    Case cFrontPage : Print_FrontPage(cFrontPage, e.Graphics)
+                    Case cTestsPage : Print_TestsPage(cTestsPage, e.Graphics)
+                    Case cAuditPage : Print_AuditPage(cAuditPage, e.Graphics)
+                    Case cCurvePage : Print_CurvePage(cCurvePage, e.Graphics)
+                End Select
+                Print_Logo(e.Graphics)
+                Print_Footer(e.Graphics, myPrintPage, myPrint_total_Pages)
+                myPrintPage += 1
+                PageIndex += 1
+                e.HasMorePages = PageIndex <= PrToPage
+            Case cTORDAVEX_Parameters
+                e.HasMorePages = Print_TORDAVEX_parameters(e.Graphics)
+            Case cKXW_Parameters
+                e.HasMorePages = Print_KXW_parameters(e.Graphics)
+        End Select
     End Sub
 
     '^********************************************************************************************************

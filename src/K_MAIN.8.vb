@@ -191,6 +191,19 @@ Partial Friend Class K_MAIN
 		CmdPart.Visible = False
 	End Sub
 	
+	Private Sub CmdPrep_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdPrep.Click
+		If FormLoaded = False Then Exit Sub
+		PnlPrep.Visible = Not PnlPrep.Visible
+		PnlEval.Visible = Not PnlPrep.Visible
+	End Sub
+	
+	Private Sub Cmd_dPdt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_dPdt.Click
+		If FormLoaded = False Then Exit Sub
+		Curve_dPdt = Not Curve_dPdt
+		User_modified = True
+		Refresh_Screen_Curve()
+	End Sub
+	
 	Private Sub CmdEval_A_Click(ByVal sender As Object, _
 		ByVal e As System.EventArgs) Handles CmdEval_A.Click
 		

@@ -3,7 +3,7 @@ Partial Class K_MAIN
 
     ''' <summary>
     ''' In autostart, Bu2 queues code 40 and marks itself with ImageIndex 3; Bu2PC blocks
-    ''' repeats until a mode change or hiding the panel clears it.
+    ''' repeats until the release, a mode change or hiding the panel clears it.
     ''' </summary>
     Private Sub Bu2_Pushed()
         Select Case RemoteCtrl
@@ -40,6 +40,56 @@ Partial Class K_MAIN
         End Select
     End Sub
 
+    Private Sub Bu3_Pushed()
+        Select Case RemoteCtrl
+            Case 1, 2  ' VAC, AIR
+                If Bu3PC = 0 Then
+                    Bu3.ImageIndex = 3
+                    Bu3Valve = If(RemoteCtrl = 1, 10, 30)
+                    Bu3PC = 1
+                End If
+        End Select
+    End Sub
+
+    Private Sub Bu3_Released()
+        If Bu3PC = 1 Then
+            Bu3.ImageIndex = 1
+            Bu3Valve = If(RemoteCtrl = 1, 11, 31)
+            Bu3PC = 0
+        End If
+    End Sub
+
+    Private Sub Bu2_Released()
+        If Bu2PC = 1 Then
+            Bu2.ImageIndex = 1
+            Bu2Valve = 41
+            Bu2PC = 0
+        End If
+    End Sub
+
+    Private Sub Bu1_Released()
+        ' OUT is released by the timed release in Refresh_Remote.
+    End Sub
+
+    Private Sub Bu1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bu1.MouseDown
+        Bu1_Pushed()
+    End Sub
+    Private Sub Bu1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bu1.MouseUp
+        Bu1_Released()
+    End Sub
+    Private Sub Bu2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bu2.MouseDown
+        Bu2_Pushed()
+    End Sub
+    Private Sub Bu2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bu2.MouseUp
+        Bu2_Released()
+    End Sub
+    Private Sub Bu3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bu3.MouseDown
+        Bu3_Pushed()
+    End Sub
+    Private Sub Bu3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bu3.MouseUp
+        Bu3_Released()
+    End Sub
+
     ''' <summary>
     ''' Called repeatedly; it decodes the remote mode, turns button edges into output commands
     ''' and sends pending commands until each one succeeds.
@@ -64,15 +114,15 @@ Partial Class K_MAIN
             ' prevRemote is 4 after the panel was hidden and no decoded mode is 4, so the
             ' first visible call always runs this block and relabels the buttons.
             If prevRemote <> RemoteCtrl Then
-                ' The mask &HA01 keeps only bits 1, 512 and 2048 of kxw_StateOut; every other
+                ' The mask &HA01 keeps only bits 1, 512 and 2048 of TORDAVEX_StateOut; every other
                 ' output is dropped on a mode change.
-                NewStateOut = kxw_StateOut And &HA01
-                If NewStateOut <> kxw_StateOut Then
+                NewStateOut = TORDAVEX_StateOut And &HA01
+                If NewStateOut <> TORDAVEX_StateOut Then
                     ' prevRemote advances only when the send succeeds, so a failed send is
                     ' retried on the next call, and this block, including the reset below,
                     ' runs again until it does.
                     If SendFunTask(80, 9300, NewStateOut) Then
-                        kxw_StateOut = NewStateOut
+                        TORDAVEX_StateOut = NewStateOut
                         prevRemote = RemoteCtrl
                     End If
                 Else
