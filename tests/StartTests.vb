@@ -18,7 +18,12 @@ Public Class StartTests
         K_USER.USER_Read()
         Assert.True(File.Exists(Path.Combine(dir, "User.dat")))
         Assert.NotEqual(K_GBL.cDatRun, K_USER.datStatus)
-        ' As the first-run setup leaves it: setup done, simulated apparatus, automatic login.
+        ' As the first-run setup leaves it: an administrator, setup done, simulated apparatus,
+        ' automatic login.
+        ALL_GBL.allUser(1).username = "AM"
+        ALL_GBL.allUser(1).signature = "Anna Meier"
+        ALL_GBL.allUser(1).password = "secret1"
+        K_USER.usrLogin = 1
         K_USER.datStatus = K_GBL.cDatRun
         K_USER.simulated = True
         K_USER.auto_login = True
