@@ -8,6 +8,8 @@ Public Class PcanStubTests
         prevState = I_CAN.commState
         K_USER.simulated = False
         K_GBL.viewer = False
+        ' A flash session of an earlier test holds module expiry off for 5 s.
+        I_CAN.flashing_active = False
         I_PEAK.Check_Peak()
         I_CAN.CommOpen_CAN(1)
         Assert.Equal(I_CAN.COM_is_open, I_CAN.commState)
