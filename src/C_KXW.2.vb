@@ -94,7 +94,7 @@ Partial Friend Class C_KXW
         If TriggerBusy Then Exit Sub
         TriggerBusy = True
 
-        If commState = 2 Or commState = 0 Then
+        If commState = 2 Or commState = cIdle Then
             ' Reached only after a cancelled close. If either send fails, nothing is cleared and
             ' the whole sequence repeats on the next run.
             If reset_request Then
@@ -111,7 +111,7 @@ Partial Friend Class C_KXW
                 GoTo Trigger_False
             End If
 
-            If Sstep > 0 Then
+            If Sstep > cIdle Then
                 Select Case Sstep
                     Case 1
                         If ReadFunTask(mi, 4126) Then

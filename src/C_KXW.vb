@@ -153,7 +153,7 @@ Partial Friend Class C_KXW
   ''' <summary>
   ''' caliState holds one of these values at a time, so every state constant must stay distinct.
   ''' </summary>
-  Private Const cIdle As Integer = 10
+  Private Const cIdle As Integer = 0
   Private Const cCharge As Integer = 20
   Private Const cValue As Integer = 30
   Private Const cCalibrate As Integer = 40

@@ -84,7 +84,7 @@ Friend Class K_COM
         FormLoaded = False
     End Sub
 
-    Private Sub K_COM_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+    Private Sub K_COM_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated, MyBase.Shown
         ' Activated fires on every focus change, and only the first one matters.
         If FormLoaded Then Exit Sub ' do not reload
         FormLoaded = True

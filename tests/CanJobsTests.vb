@@ -1,0 +1,299 @@
+' The CAN module map and the Check menu, each through its own form as the program opens it, with
+' simulation off: the forms talk through I_CAN/I_PEAK to the adapter stand-in stubs/pcanbasic.c.
+Public Class CanJobsTests
+    Implements IDisposable
+
+    Private ReadOnly prevSimulated As Boolean = K_USER.simulated
+    Private ReadOnly prevState As Integer = I_CAN.commState
+    Private ReadOnly prevPsw As Integer = K_GBL.psw
+    Private ReadOnly prevRight As Integer = ALL_GBL.MainRight
+    Private ReadOnly messages As New List(Of String)
+    Private WithEvents answer As New Timer With {.Interval = 50}
+    Private inputValue As String
+
+    Public Sub New()
+        K_USER.simulated = False
+        K_GBL.viewer = False
+        K_GBL.psw = 10
+        ' Menu_Branch places the forms at the main window's right edge.
+        ALL_GBL.MainRight = Screen.PrimaryScreen.Bounds.Width
+        I_PEAK.Check_Peak()
+        I_CAN.CommOpen_CAN(1)
+        Assert.Equal(I_CAN.COM_is_open, I_CAN.commState)
+        ' The modules report themselves every 200 ms.
+        Dim t As Long = ALL_GBL.RealTime(1)
+        Do While Now.Ticks < t And Not (I_CAN.CanMod(80).valid And I_CAN.CanMod(88).valid And K_GBL.IOL_ready = 1)
+            I_CAN.CAN_ReadBuffer()
+            Threading.Thread.Sleep(20)
+        Loop
+        ' No module is left in setup mode by an earlier screen.
+        I_CAN.SendCommand(80, 3, 616, 0)
+        I_CAN.SendCommand(88, 3, 616, 0)
+        answer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        answer.Stop()
+        I_CAN.CommClose_CAN()
+        I_CAN.commState = prevState
+        K_USER.simulated = prevSimulated
+        K_GBL.psw = prevPsw
+        ALL_GBL.MainRight = prevRight
+    End Sub
+
+    ' Stands in for the operator: message boxes are acknowledged, the input dialog gets inputValue.
+    Private Sub Answer_Tick(sender As Object, e As EventArgs) Handles answer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If TypeOf f Is ALL_INP And inputValue IsNot Nothing Then
+                Dim inp As ALL_INP = CType(f, ALL_INP)
+                inp.TxtInput.Text = inputValue
+                inputValue = Nothing
+                inp.BeginInvoke(New MethodInvoker(AddressOf inp.CmdOk.PerformClick))
+            ElseIf f.GetType().Name.Contains("MessageBox") Then
+                Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                messages.Add(If(fi Is Nothing, f.Text, CStr(fi.GetValue(f))))
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    ' What K_MAIN's Timer_Main does while psw is the form's code: read the CAN buffer and toggle
+    ' the form's Trigger label. Runs until done or the time is up.
+    Private Shared Function Run(ByVal trigger As Label, ByVal done As Func(Of Boolean), Optional ByVal seconds As Double = 20) As Boolean
+        Dim t As Long = ALL_GBL.RealTime(seconds)
+        Do Until done() OrElse Now.Ticks > t
+            trigger.BackColor = If(trigger.BackColor = Color.Yellow, Color.Gray, Color.Yellow)
+            I_CAN.CAN_ReadBuffer()
+            Application.DoEvents()
+        Loop
+        Return done()
+    End Function
+
+    ' The value the module itself holds: the local copy is cleared first.
+    Private Shared Function ModuleValue(ByVal mi As Integer, ByVal fun As Integer) As Integer
+        I_CAN.SetFun(mi, fun, 0)
+        Assert.True(I_CAN.ReadFunTask(mi, fun))
+        Return I_CAN.comInt32
+    End Function
+
+    Private Shared Function Member(ByVal o As Object, ByVal name As String) As Object
+        Return o.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(o)
+    End Function
+
+    Private Shared Sub Handler(ByVal o As Object, ByVal name As String, ByVal e As EventArgs)
+        o.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, {o, e})
+    End Sub
+
+    ' Setup screens leave setup mode on close: the module is reset, then the form closes.
+    Private Shared Sub Close_Setup(ByVal f As Form, ByVal trigger As Label)
+        f.Close()
+        Assert.True(Run(trigger, Function() f.IsDisposed Or Not f.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub Module_map_shows_the_modules_on_the_bus()
+        Dim f As New K_CAN()
+        f.Show()
+        Try
+            Assert.True(Run(f.Trigger, Function() f.FgCAN.Rows(11).Cells(0).Value IsNot Nothing, 5))
+            Assert.Equal("TORDAVEX  " & K_SUBS.GetModuleRev(80), f.FgCAN.Rows(10).Cells(0).Value)
+            Assert.Equal("KXW  " & K_SUBS.GetModuleRev(88), f.FgCAN.Rows(11).Cells(0).Value)
+            Dim shown As Integer = 0
+            For Each r As DataGridViewRow In f.FgCAN.Rows
+                For Each c As DataGridViewCell In r.Cells
+                    If c.Value IsNot Nothing Then shown += 1
+                Next
+            Next
+            Assert.Equal(2, shown)
+            ' The first module in slot order is selected: row 10, column 0.
+            Assert.Equal(10S, I_CAN.mSel)
+            Assert.Equal(0S, I_CAN.lSel)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Communication_test_cycles_on_module_80_without_timeouts()
+        I_CAN.mSel = 10 : I_CAN.lSel = 0
+        Dim f As New K_COM()
+        f.Show()
+        Try
+            Assert.True(Run(f.Trigger, Function() Val(f.Lb_read.Text) >= 10))
+            Assert.Equal("0", f.Lb_wfail.Text)
+            Assert.Equal("0", f.Lb_rfail.Text)
+            Assert.Equal("0", f.Lb_failures.Text)
+            Assert.Equal("0", f.LbTimeout.Text)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Edited_module_variable_is_written_and_read_back()
+        I_CAN.mSel = 10 : I_CAN.lSel = 0
+        Dim f As New K_VARS()
+        f.Show()
+        Try
+            Assert.True(Run(f.Trigger, Function() Not f.Cnt.Visible))
+            Dim row As DataGridViewRow = f.Fg.Rows(2)
+            Assert.Equal("0", row.Cells(2).Value)
+            Dim addr As Integer = Convert.ToInt32(Mid(row.Cells(1).Value.ToString, 4, 2), 16)
+            Assert.Equal("4f", row.Cells(0).Value)
+            row.Cells(2).Value = "12.5"
+            Handler(f, "Fg_CellEndEdit", New DataGridViewCellEventArgs(2, 2))
+            Assert.Equal("12.5", row.Cells(2).Value)
+            Assert.Equal("41480000", row.Cells(3).Value)
+            Assert.True(I_CAN.ReadFanTask(80, 7, addr))
+            Assert.Equal(12.5!, I_CAN.comSingle)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Controller_setup_writes_a_new_serial_that_reads_back()
+        I_CAN.Clay = 0
+        Dim f As New C_TORDAVEX()
+        f.Show()
+        Assert.True(Run(f.Trigger, Function() f.PnlTELTEFEN.Enabled))
+        Assert.Equal("22001", f.TxtSerial.Text)
+        f.TxtSerial.Text = "22077"
+        f.CmdNow.PerformClick()
+        f.CmdWriteTELTEFEN.PerformClick()
+        Assert.True(Run(f.Trigger, Function() messages.Count > 0))
+        Assert.Equal("Data written to TELTEFEN !", messages(0))
+        Assert.Equal(22077, ModuleValue(80, C_GEN.FUN_K333_serial))
+        Close_Setup(f, f.Trigger)
+        ' Opened again, the screen reads the new serial from the module.
+        f = New C_TORDAVEX()
+        f.Show()
+        Assert.True(Run(f.Trigger, Function() f.PnlTELTEFEN.Enabled))
+        Assert.Equal("22077", f.TxtSerial.Text)
+        Close_Setup(f, f.Trigger)
+    End Sub
+
+    <Fact>
+    Public Sub Ignition_setup_writes_a_new_serial_that_reads_back()
+        I_CAN.Clay = 0
+        Dim f As New C_KXW()
+        f.Show()
+        Assert.True(Run(f.Trigger, Function() f.PnlK321.Enabled))
+        Assert.Equal("22002", f.TxtSerial.Text)
+        ' Setup switched every output off, as its boxes show.
+        Assert.Equal(0, ModuleValue(88, 9300))
+        f.TxtSerial.Text = "22078"
+        f.CmdNow.PerformClick()
+        f.CmdWriteK321.PerformClick()
+        Assert.True(Run(f.Trigger, Function() messages.Count > 0))
+        Assert.Equal("Data written to K321 !", messages(0))
+        Assert.Equal(22078, ModuleValue(88, 13734))
+        Close_Setup(f, f.Trigger)
+        f = New C_KXW()
+        f.Show()
+        Assert.True(Run(f.Trigger, Function() f.PnlK321.Enabled))
+        Assert.Equal("22078", f.TxtSerial.Text)
+        Close_Setup(f, f.Trigger)
+    End Sub
+
+    <Fact>
+    Public Sub IO_Link_parameter_written_is_read_back()
+        I_CAN.Clay = 0
+        Dim f As New C_IOL()
+        f.Show()
+        Try
+            Dim refresh As Boolean() = CType(Member(f, "myRefresh"), Boolean())
+            Assert.True(Run(f.Trigger, Function() K_GBL.IOL_control = 1 And Not refresh(0)))
+            ' Row 2 of LV-A is its range in bar.
+            Dim cell As DataGridViewCell = f.FgVarLVA.Rows(2).Cells(1)
+            inputValue = "2500"
+            Handler(f, "FgVarLVA_CellClick", New DataGridViewCellEventArgs(1, 2))
+            Assert.Equal("2500", cell.Value)
+            ' After the ISDU write the device is read again and fills the cell.
+            cell.Value = ""
+            Assert.True(Run(f.Trigger, Function() refresh(0)))
+            Assert.True(Run(f.Trigger, Function() Not refresh(0)))
+            Assert.Equal("2500", cell.Value)
+            Assert.Empty(messages)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ' The form opens from K_CAN only with CAG_rights, but its own code needs none: not set here.
+    <Fact>
+    Public Sub IO_Link_master_request_gets_its_reply_shown()
+        I_CAN.Clay = 0
+        Dim f As New C_TEC()
+        f.Show()
+        Try
+            Assert.True(Run(f.Trigger, Function() K_GBL.IOL_control = 1, 5))
+            f.CboMaster.SelectedIndex = 0
+            f.CmdOK.PerformClick()
+            f.CmdRefresh.PerformClick()
+            Dim len As Integer = CInt(f.FgReq.Rows(0).Cells(2).Value)
+            Assert.True(len >= 3)
+            Assert.Equal("OK", CStr(f.FgResp.Rows(0).Cells(len).Value))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub IO_port_test_switches_an_output_on_the_controller()
+        I_CAN.Clay = 0
+        Dim f As New K_IO311()
+        f.Show()
+        ' The outputs are offered once the inputs were read three times.
+        Assert.True(Run(f.Trigger, Function() f.Enabled And Member(f, "IO_valid") = 3 And f.Chk_PUMP.Enabled))
+        f.Chk_PUMP.Checked = True
+        ' Master bit and pump.
+        Assert.True(Run(f.Trigger, Function() ModuleValue(80, 9300) = 1025))
+        f.Chk_PUMP.Checked = False
+        Assert.True(Run(f.Trigger, Function() ModuleValue(80, 9300) = 1))
+        Close_Setup(f, f.Trigger)
+    End Sub
+
+    <Fact>
+    Public Sub Piezo_check_resets_the_charge_amplifiers()
+        I_CAN.Clay = 0
+        Dim f As New K_PIEZO()
+        f.Show()
+        Try
+            Run(f.Trigger, Function() False, 1)
+            Assert.Equal(0, ModuleValue(80, 5210))
+            f.CmdReset.PerformClick()
+            ' The reset flag is raised, and the screen's handshake clears it again.
+            Assert.Equal(1, ModuleValue(80, 5210))
+            Assert.True(Run(f.Trigger, Function() ModuleValue(80, 5210) = 0, 5))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Flow_run_on_the_sphere_starts_and_is_cancelled()
+        I_CAN.Clay = 0
+        ' The ball valves are open and the pump is off: the sphere may be used.
+        Assert.True(I_CAN.SendFunTask(80, 9299, CShort(32)))
+        Dim f As New K_FLOW()
+        f.Show()
+        Try
+            Assert.True(Run(f.Trigger, Function() f.CmdStartSphere.Visible))
+            f.CmdStartSphere.PerformClick()
+            Assert.True(Run(f.Trigger, Function() f.CmdCancelSphere.Visible))
+            Assert.Equal(1, ModuleValue(80, 5492))
+            Assert.Equal(100, ModuleValue(80, 9586))
+            Assert.Equal(2, ModuleValue(80, 5453))
+            Assert.Equal(30, ModuleValue(80, 5494))
+            f.CmdCancelSphere.PerformClick()
+            Assert.True(Run(f.Trigger, Function() f.CmdStartSphere.Visible))
+            Assert.Equal(0, ModuleValue(80, 5453))
+            Assert.Equal(1, ModuleValue(80, 5448))
+        Finally
+            f.CmdExit.PerformClick()
+            Run(f.Trigger, Function() f.IsDisposed Or Not f.Visible, 5)
+            I_CAN.SendFunTask(80, 9299, CShort(0))
+        End Try
+    End Sub
+End Class
