@@ -162,7 +162,7 @@ Partial Friend Class C_KXW
   Private Const cReset As Integer = 60
   Private Const cSpark As Integer = 70
   ''' <summary>
-  ''' The write, load and save states are set far apart from the step values 10 to 70.
+  ''' The write, load and save states are set far apart from the step values 0 to 70.
   ''' </summary>
   Private Const cWrite_Setup As Integer = 800
   Private Const cWrite_Pcb As Integer = 900
