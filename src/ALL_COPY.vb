@@ -216,7 +216,7 @@ Public Class ALL_COPY
         End With
 
         LbDefFiles.Text = CStr(i)
-        fgDefSelection = False
+        fgDefSelection = FgDefFiles.CurrentCell IsNot Nothing
     End Sub
     Private Sub FgDefFiles_SortCompare(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewSortCompareEventArgs) Handles FgDefFiles.SortCompare
         On Error Resume Next
@@ -313,7 +313,7 @@ Public Class ALL_COPY
         End With
 
         LbUsrFiles.Text = CStr(i)
-        fgUsrSelection = False
+        fgUsrSelection = FgUsrFiles.CurrentCell IsNot Nothing
     End Sub
     Private Sub FgDefFiles_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FgDefFiles.SelectionChanged
         ' After Init or a refresh, the first selection change is treated as automatic and undone.

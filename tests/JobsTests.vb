@@ -1,0 +1,307 @@
+Imports System.Reflection
+
+' The jobs of the program, each through the form or routine the menu reaches, on the simulated
+' apparatus after the start-up sequence.
+Public Class JobsTests
+
+    ' Start_Program on a new folder (simulated apparatus, automatic login), then a new test file.
+    Private Shared Function Started() As String
+        Dim dir As String = StartTests.New_Program_Folder()
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SimCurve.dat"), Path.Combine(dir, "SimCurve.dat"))
+        ALL_GBL.myPath = dir & "\"
+        K_USER.USER_Read()
+        K_USER.datStatus = K_GBL.cDatRun
+        K_USER.simulated = True
+        K_USER.auto_login = True
+        K_USER.Windows_Dialog = False
+        K_USER.usrLogin = 1
+        ALL_GBL.allUser(1).username = "Tester"
+        ALL_GBL.allUser(1).signature = "T"
+        ALL_GBL.allUser(1).password = "pw"
+        K_USER.USER_Write_File()
+        Assert.True(Global.TELTEFEN.My.MyApplication.Start_Program(dir))
+        K_GBL.viewer = False
+        Assert.True(K_FILE_8.Product_New())
+        Return dir
+    End Function
+
+    ' The main form on the file, its first tick done and its timer stopped.
+    Private Shared Function Main_Form() As K_MAIN
+        Dim f As K_MAIN = Global.TELTEFEN.My.MyProject.Forms.K_MAIN
+        K_GBL.psw = 10
+        f.Show()
+        f.Timer_Main.Enabled = True
+        Assert.True(Poll(Nothing, Function() CBool(Field(f, "FormLoaded"))))
+        f.Timer_Main.Enabled = False
+        f.Show_KeyFile()
+        Return f
+    End Function
+
+    ' One test on the simulated apparatus as CmdNext runs it: K_NEXT polled through its Trigger
+    ' label, the concentration set, every OK confirmed, until the form closes itself.
+    Private Shared Sub Run_Next(ByVal conc As String)
+        K_FILE_8.SimCurve_valid = K_FILE_8.SimCurve_Read()
+        Assert.True(K_FILE_8.SimCurve_valid)
+        Dim f As K_NEXT = Global.TELTEFEN.My.MyProject.Forms.K_NEXT
+        f.Show()
+        f.Cbogm3.Text = conc
+        Assert.True(Poll(f.Trigger, Function() f.IsDisposed OrElse Not f.Visible,
+                         Sub() If f.Bu1.ImageIndex >= 2 Then Raise(f.Bu1, "OnMouseClick")))
+    End Sub
+
+    ' Toggles trigger as Timer_Main does and lets the forms work until cond holds (at most 60 s).
+    Private Shared Function Poll(ByVal trigger As Label, ByVal cond As Func(Of Boolean), Optional ByVal onTick As Action = Nothing) As Boolean
+        Dim till As Date = Now.AddSeconds(60)
+        Do Until cond()
+            If Now > till Then Return False
+            If trigger IsNot Nothing AndAlso Not trigger.IsDisposed Then trigger.BackColor = If(trigger.BackColor = Color.Red, Color.Green, Color.Red)
+            If onTick IsNot Nothing Then onTick()
+            Application.DoEvents()
+            Threading.Thread.Sleep(2)
+        Loop
+        Return True
+    End Function
+
+    ' Runs act while each dialog that opens is handed once to answer; message boxes not taken
+    ' by answer get OK.
+    Private Shared Sub Answering(ByVal answer As Func(Of Form, Boolean), ByVal act As Action)
+        Dim seen As New HashSet(Of Form)
+        Dim t As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each d As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                   If d.Visible AndAlso seen.Add(d) AndAlso Not answer(d) AndAlso d.GetType.Name = "MessageBoxForm" Then d.DialogResult = DialogResult.OK
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            act()
+        Finally
+            t.Stop()
+        End Try
+    End Sub
+
+    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, Optional ByVal arg As EventArgs = Nothing)
+        Dim m As MethodInfo = c.GetType.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+        m.Invoke(c, {If(arg, If(name = "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0), EventArgs.Empty))})
+    End Sub
+
+    Private Shared Function Field(ByVal o As Object, ByVal name As String) As Object
+        Return o.GetType.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
+    End Function
+
+    <Fact>
+    Public Sub Next_test_on_the_simulated_apparatus_appends_an_evaluated_test_to_the_file()
+        Started()
+        Run_Next("  500")
+        Assert.Equal(1, Kglobal.TestCnt)
+        With Ktests(1)
+            Assert.True(.valid And .with_curve)
+            Assert.Equal(500.0F, .Conc)
+            Assert.True(.Pm > 0 And .dPdt > 0)
+            Assert.True(.pressure_A.Max > 1000)
+        End With
+        Assert.Equal(301, Audit(Kglobal.last_audit).audit_code)
+        Dim pm As Single = Ktests(1).Pm
+        Ktests(1).valid = False
+        Assert.True(K_FILE_8.K78_File_Read(K_GBL.DefPathFile))
+        Assert.True(Ktests(1).valid)
+        Assert.Equal(pm, Ktests(1).Pm)
+    End Sub
+
+    <Fact>
+    Public Sub Curve_evaluation_of_channel_A_B_or_both_gives_Pex_dPdt_and_Kmax()
+        Started()
+        Dim f As K_MAIN = Main_Form()
+        Run_Next("  500")
+        f.Show_KeyFile()
+        K_GBL.ti = 1
+        Dim t As K_FILE_8.Test_Record = Ktests(1)
+        ' Pm from the explosion pressure as the 20-l sphere corrects it (Pex >= 5.5 bar).
+        Dim pmA As Single = 0.775 * t.cA_Pex ^ 1.15, pmB As Single = 0.775 * t.cB_Pex ^ 1.15
+        Raise(f.CmdEval_A, "OnClick")
+        Assert.Equal(1, CInt(Ktests(1).Evaluation))
+        Assert.Equal(t.cA_Pex, Ktests(1).Pex)
+        Assert.Equal(pmA, Ktests(1).Pm, 3)
+        Assert.Equal(Math.Max(t.cA_dPdta, t.cA_dPdtb), Ktests(1).dPdt)
+        Assert.Equal(pmA, Kproc(K_GBL.fs).Pmax, 3)
+        Assert.Equal(0.27144 * Ktests(1).dPdt, Kproc(K_GBL.fs).Kmax, 2)
+        Raise(f.CmdEval_B, "OnClick")
+        Assert.Equal(t.cB_Pex, Ktests(1).Pex)
+        Assert.Equal(pmB, Ktests(1).Pm, 3)
+        Assert.Equal(Math.Max(t.cB_dPdta, t.cB_dPdtb), Ktests(1).dPdt)
+        Raise(f.CmdEval_AB, "OnClick")
+        Assert.Equal((t.cA_Pex + t.cB_Pex) / 2, Ktests(1).Pex, 4)
+        Assert.Equal((pmA + pmB) / 2, Ktests(1).Pm, 3)
+        Assert.Equal(0.27144 * Kproc(K_GBL.fs).dPdt, Kproc(K_GBL.fs).Kmax, 2)
+        ' Channel B's evaluation stays in the file.
+        Raise(f.CmdEval_B, "OnClick")
+        Assert.True(K_FILE_8.K78_File_Read(K_GBL.DefPathFile))
+        Assert.Equal(2, CInt(Ktests(1).Evaluation))
+        Assert.Equal(t.cB_Pex, Ktests(1).Pex)
+    End Sub
+
+    <Fact>
+    Public Sub Table_Calculation_flag_takes_a_test_out_of_the_results_and_is_saved()
+        Started()
+        Dim f As K_MAIN = Main_Form()
+        Run_Next("  500")
+        f.Show_KeyFile()
+        Dim row As Integer = f.FgTable.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(2).Value IsNot Nothing AndAlso CInt(r.Cells(2).Value) = 1).Index
+        Dim click As New DataGridViewCellEventArgs(1, row)
+        Assert.True(Kproc(K_GBL.fs).Pmax > 0)
+        Raise(f.FgTable, "OnCellClick", click)
+        Assert.False(Ktests(1).Calculation)
+        Assert.Equal(0.0F, Kproc(K_GBL.fs).Pmax)
+        Assert.True(K_FILE_8.K78_File_Read(K_GBL.DefPathFile))
+        Assert.False(Ktests(1).Calculation)
+        Raise(f.FgTable, "OnCellClick", click)
+        Assert.True(Ktests(1).Calculation)
+        Assert.Equal(Ktests(1).Pm, Kproc(K_GBL.fs).Pmax)
+        Assert.True(K_FILE_8.K78_File_Read(K_GBL.DefPathFile))
+        Assert.True(Ktests(1).Calculation)
+    End Sub
+
+    <Fact>
+    Public Sub Export_saves_the_curves_to_a_text_file_and_copies_the_tables()
+        Dim dir As String = Started()
+        Run_Next("  500")
+        K_USER.ExpPath = dir & "\"
+        Dim f As K_EXPORT = Global.TELTEFEN.My.MyProject.Forms.K_EXPORT
+        f.Show()
+        Answering(Function(d)
+                      If TypeOf d IsNot ALL_SAVE Then Return False
+                      Raise(CType(d, ALL_SAVE).CmdSave, "OnClick")
+                      Return True
+                  End Function, Sub() Raise(f.CmdCurveSave, "OnClick"))
+        Dim txt As String = File.ReadAllText(Path.Combine(dir, "Export_" & xRepo(645) & xRepo(619) & ".txt"))
+        Assert.Contains("[ms]", txt)
+        Assert.True(txt.Split(ControlChars.Lf).Length > 100)
+        f.Opt_Tests.Checked = True
+        Raise(f.CmdTablesExcel, "OnClick")
+        Assert.Contains(Ktests(1).Conc.ToString, Clipboard.GetText())
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Influential_parameters_correct_Pmax_for_the_temperature()
+        Started()
+        Dim f As K_CCTR = Global.TELTEFEN.My.MyProject.Forms.K_CCTR
+        f.Show()
+        f.OptPmaxTemp.Checked = True
+        f.Txt_3.Text = "8"
+        f.Txt_4.Text = "50"
+        Raise(f.CmdCalculate, "OnClick")
+        ' 8 * (257.84 / 323 + 0.12) = 7.346, to one decimal 7.3
+        Assert.Equal(CStr(7.3), f.Result.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Partial_pressures_for_gas_air_and_inert_gas()
+        Started()
+        Dim f As K_PART = Global.TELTEFEN.My.MyProject.Forms.K_PART
+        f.Show()
+        f.Opt2.Checked = True
+        f.TxtPi.Text = "1013"
+        f.TxtO2.Text = "15"
+        f.TxtFuel.Text = "5"
+        Raise(f.CmdCalculate, "OnClick")
+        ' fuel 5 % of 1013 = 50.65; inert 1013 * (1 - 15 / 20.94) - 50.65 = 236.71
+        Assert.Equal(K_SUBS.NumInfo(725.64), f.Px_0.Text)
+        Assert.Equal(K_SUBS.NumInfo(776.29), f.Px_1.Text)
+        Assert.Equal(K_SUBS.NumInfo(1013), f.Px_2.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Extrapolation_to_another_ignition_energy_is_log_linear()
+        Started()
+        Dim f As E_ESTIM = Global.TELTEFEN.My.MyProject.Forms.E_ESTIM
+        f.Show()
+        f.Txt_IEL.Text = "1000" : f.Txt_IEH.Text = "2000" : f.Txt_IEE.Text = "10000"
+        f.Txt_PL.Text = "7" : f.Txt_PH.Text = "8"
+        f.Txt_KL.Text = "100" : f.Txt_KH.Text = "150"
+        Raise(f.cmdCalculate, "OnClick")
+        ' (log 10000 - log 1000) / (log 2000 - log 1000) = 3.3219
+        Assert.Equal((10.32).ToString("##0.0", InfoCi), f.result_Pmax.Text)
+        Assert.Equal((266.1).ToString("####0", InfoCi), f.result_Kmax.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Procedure_edit_of_the_open_file_is_saved_with_an_audit_entry()
+        Started()
+        Dim f As K_MAIN = Main_Form()
+        Answering(Function(d)
+                      If TypeOf d IsNot K_PROC Then Return False
+                      Dim p As K_PROC = CType(d, K_PROC)
+                      p.CboSource.SelectedIndex = 2
+                      p.BeginInvoke(Sub() Raise(p.CmdOK, "OnClick"))
+                      Return True
+                  End Function, Sub() f.MnuProc.PerformClick())
+        Assert.True(K_FILE_8.K78_File_Read(K_GBL.DefPathFile))
+        Assert.Equal(WIRE, Kproc(K_GBL.fs).IgnSource)
+        Assert.Equal(1060, Audit(Kglobal.last_audit).audit_code)
+    End Sub
+
+    <Fact>
+    Public Sub Copy_puts_a_data_file_into_the_user_folder_and_Open_reads_a_listed_file()
+        Dim dir As String = Started()
+        Dim first As String = K_USER.DefFile
+        Kproduct = "Corn starch"
+        K_FILE_8.KeyFile_Write(False)
+        Assert.True(K_FILE_8.Product_New())
+        Assert.NotEqual(first, K_USER.DefFile)
+
+        K_USER.UsrPath = dir & "\usr\"
+        Directory.CreateDirectory(K_USER.UsrPath)
+        Dim c As ALL_COPY = Global.TELTEFEN.My.MyProject.Forms.ALL_COPY
+        c.Show()
+        ' A click on the file's row, as the mouse gives it.
+        Dim rc As Rectangle = c.FgDefFiles.GetCellDisplayRectangle(0, c.FgDefFiles.Rows.Cast(Of DataGridViewRow).First(Function(x) x.Cells(0).Value.ToString.Trim = first).Index, False)
+        Dim m As New MouseEventArgs(MouseButtons.Left, 1, rc.X + 5, rc.Y + 5, 0)
+        Raise(c.FgDefFiles, "OnMouseDown", m) : Raise(c.FgDefFiles, "OnMouseUp", m)
+        Answering(Function(d) False, Sub() Raise(c.CmdUser, "OnClick"))
+        c.Close()
+        Assert.True(File.Exists(K_USER.UsrPath & first))
+        Assert.Equal(1, Directory.GetFiles(K_USER.UsrPath).Length)
+
+        Dim o As K_OPEN = Global.TELTEFEN.My.MyProject.Forms.K_OPEN
+        o.Show()
+        Assert.Equal(2, o.FgFiles.Rows.Count)
+        o.FgFiles.CurrentCell = o.FgFiles.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString.Trim = first).Cells(0)
+        Raise(o.CmdOpen, "OnClick")
+        Assert.True(o.IsDisposed OrElse Not o.Visible)
+        Assert.Equal(first, K_USER.DefFile)
+        Assert.Equal(K_USER.DefPath & first, K_GBL.DefPathFile)
+        Assert.Equal("Corn starch", Kproduct.Trim)
+    End Sub
+
+    <Fact>
+    Public Sub Update_from_an_intranet_folder_brings_the_newer_updater()
+        Dim dir As String = Started()
+        Dim share As String = dir & "\share\"
+        Directory.CreateDirectory(share)
+        File.WriteAllText(share & "Update_c.txt", "Update_c.exe := 2400;" & vbCrLf & "[TELTEFEN80]" & vbCrLf & "B000_920.pdf := 2600;" & vbCrLf)
+        File.WriteAllText(share & "Update_c.exe", "new updater")
+        ALL_GBL.Update_Read()
+        ALL_GBL.intranet = share
+        ALL_GBL.use_ftp = 0
+        ALL_GBL.Update_Write_File()
+        Dim f As ALL_UPD = Global.TELTEFEN.My.MyProject.Forms.ALL_UPD
+        Try
+            Answering(Function(d) False,
+                      Sub()
+                          f.Show()
+                          Assert.True(Poll(Nothing, Function() f.CmdStart.Visible))
+                          Raise(f.CmdStart, "OnClick")
+                          Assert.True(Poll(Nothing, Function() f.IsDisposed OrElse Not f.Visible))
+                      End Sub)
+            Assert.Equal("new updater", File.ReadAllText(dir & "\Update_c.exe"))
+            Assert.Equal(&H2400S, ALL_GBL.myFile(1).ActVer)
+            Assert.True(ALL_GBL.do_update)
+        Finally
+            ALL_GBL.do_update = False
+        End Try
+    End Sub
+End Class
