@@ -141,6 +141,27 @@ Public Class JobsTests
     End Sub
 
     <Fact>
+    Public Sub Graph_tab_shows_the_points_of_the_procedure()
+        Started()
+        Dim f As K_MAIN = Main_Form()
+        Run_Next("  250")
+        Run_Next("  500")
+        f.Show_KeyFile()
+        Raise(f.Cmd_Graph, "OnClick")
+        For Each pic As PictureBox In {f.GrField0, f.GrField1}
+            ' Coloured pixels are the points and the line through them; axes and grid are gray.
+            Dim bmp As Bitmap = CType(pic.Image, Bitmap), marks As Integer = 0
+            For x As Integer = 0 To bmp.Width - 1
+                For y As Integer = 0 To bmp.Height - 1
+                    Dim c As Color = bmp.GetPixel(x, y)
+                    If Math.Max(Math.Abs(CInt(c.R) - c.G), Math.Abs(CInt(c.G) - c.B)) > 60 Then marks += 1
+                Next
+            Next
+            Assert.True(marks > 20)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub Table_Calculation_flag_takes_a_test_out_of_the_results_and_is_saved()
         Started()
         Dim f As K_MAIN = Main_Form()

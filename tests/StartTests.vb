@@ -38,6 +38,20 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub Rights_flags_are_set_from_the_plant_in_User_dat()
+        ALL_GBL.myPath = New_Program_Folder() & "\"
+        K_USER.USER_Read()
+        For Each plant As String In {"Mellalio Lab", "Lab RAL-VERIO", "Lab"}
+            K_USER.datPlant = plant
+            K_USER.USER_Write_File()
+            K_USER.USER_Read()
+            Assert.Equal(plant.StartsWith("Mellalio"), ALL_GBL.MELLALIO_rights)
+            Assert.Equal(plant.Contains("VERIO"), ALL_GBL.RALVERIO_rights)
+            Assert.False(ALL_GBL.CAG_rights)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub Login_refuses_a_wrong_password_an_expired_user_and_the_setup_account_of_another_computer()
         ALL_GBL.allUser(3).username = "Tester"
         ALL_GBL.allUser(3).password = "secret"
