@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.IO
-
 Module K_FILE_8
     ''' <summary>
     ''' The TELTEFEN8 test file (version 8000), *.K20 for the 20-litre sphere and *.1m3 for the

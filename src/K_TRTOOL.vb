@@ -1,9 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.Globalization
-Imports System.IO
-
 Friend Class K_TRTOOL
     Inherits System.Windows.Forms.Form
 

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' The jobs of the program, each through the form or routine the menu reaches, on the simulated
 ' apparatus after the start-up sequence.
 Public Class JobsTests

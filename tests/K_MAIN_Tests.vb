@@ -1,6 +1,4 @@
 Imports System.Drawing.Printing
-Imports System.Reflection
-
 ' K_MAIN as the program starts it on the simulated apparatus: remote buttons, import, dP/dt,
 ' preparation panel and the report pages.
 Public Class K_MAIN_Tests
