@@ -4,18 +4,9 @@ Public Class JobsTests
 
     ' Start_Program on a new folder (simulated apparatus, automatic login), then a new test file.
     Private Shared Function Started() As String
-        Dim dir As String = StartTests.New_Program_Folder()
+        Dim dir As String = StartTests.Set_Up_Folder()
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SimCurve.dat"), Path.Combine(dir, "SimCurve.dat"))
-        ALL_GBL.myPath = dir & "\"
-        K_USER.USER_Read()
-        K_USER.datStatus = K_GBL.cDatRun
-        K_USER.simulated = True
-        K_USER.auto_login = True
         K_USER.Windows_Dialog = False
-        K_USER.usrLogin = 1
-        ALL_GBL.allUser(1).username = "Tester"
-        ALL_GBL.allUser(1).signature = "T"
-        ALL_GBL.allUser(1).password = "pw"
         K_USER.USER_Write_File()
         Assert.True(Global.TELTEFEN.My.MyApplication.Start_Program(dir))
         K_GBL.viewer = False

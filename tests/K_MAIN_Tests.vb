@@ -8,17 +8,7 @@ Public Class K_MAIN_Tests
     ' Started once: the main form's default instance lives for the whole test run.
     Private Shared Function Main_Form() As K_MAIN
         If Not started Then
-            Dim dir As String = StartTests.New_Program_Folder()
-            ALL_GBL.myPath = dir & "\"
-            K_USER.USER_Read()
-            K_USER.datStatus = K_GBL.cDatRun
-            K_USER.simulated = True
-            K_USER.auto_login = True
-            K_USER.usrLogin = 1
-            ALL_GBL.allUser(1).username = "Tester"
-            ALL_GBL.allUser(1).signature = "T"
-            ALL_GBL.allUser(1).password = "pw"
-            K_USER.USER_Write_File()
+            Dim dir As String = StartTests.Set_Up_Folder()
             Assert.True(Global.TELTEFEN.My.MyApplication.Start_Program(dir))
             Global.TELTEFEN.My.MyProject.Forms.K_MAIN.Show()
             started = True

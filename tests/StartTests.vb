@@ -11,6 +11,23 @@ Public Class StartTests
         Return dir
     End Function
 
+    ' A new program folder whose User.dat is as the first-run setup leaves it: an administrator
+    ' (user 1, logged in automatically), setup done, simulated apparatus.
+    Public Shared Function Set_Up_Folder() As String
+        Dim dir As String = New_Program_Folder()
+        ALL_GBL.myPath = dir & "\"
+        K_USER.USER_Read()
+        K_USER.datStatus = K_GBL.cDatRun
+        K_USER.simulated = True
+        K_USER.auto_login = True
+        K_USER.usrLogin = 1
+        ALL_GBL.allUser(1).username = "Tester"
+        ALL_GBL.allUser(1).signature = "T"
+        ALL_GBL.allUser(1).password = "pw"
+        K_USER.USER_Write_File()
+        Return dir
+    End Function
+
     <Fact>
     Public Sub Start_from_a_new_folder_writes_User_dat_logs_in_and_translates()
         Dim dir As String = New_Program_Folder()
