@@ -196,7 +196,7 @@ Partial Class K_MAIN
         'MnuSystem
         '
         Me.MnuSystem.AutoSize = False
-        Me.MnuSystem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MnuSett, Me.MnuProc, Me.MnuCAN})
+        Me.MnuSystem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MnuSett, Me.MnuProc, Me.MnuCAN, Me.MnuSetup})
         Me.MnuSystem.Enabled = False
         Me.MnuSystem.Name = "MnuSystem"
         Me.MnuSystem.Size = New System.Drawing.Size(94, 36)
@@ -222,6 +222,14 @@ Partial Class K_MAIN
         Me.MnuCAN.Name = "MnuCAN"
         Me.MnuCAN.Size = New System.Drawing.Size(250, 30)
         Me.MnuCAN.Text = "CAN-modules"
+        '
+        'MnuSetup
+        '
+        Me.MnuSetup.AutoSize = False
+        Me.MnuSetup.Name = "MnuSetup"
+        Me.MnuSetup.Size = New System.Drawing.Size(250, 30)
+        Me.MnuSetup.Text = "Settings"
+        Me.MnuSetup.Visible = False
         '
         'MnuHelp
         '

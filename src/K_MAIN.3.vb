@@ -177,6 +177,7 @@ Partial Friend Class K_MAIN
         Me.MnuSett = New System.Windows.Forms.ToolStripMenuItem
         Me.MnuProc = New System.Windows.Forms.ToolStripMenuItem
         Me.MnuCAN = New System.Windows.Forms.ToolStripMenuItem
+        Me.MnuSetup = New System.Windows.Forms.ToolStripMenuItem
         Me.MnuHelp = New System.Windows.Forms.ToolStripMenuItem
         Me.MnuHelp_Quick = New System.Windows.Forms.ToolStripMenuItem
         Me.MnuHelp_Manual = New System.Windows.Forms.ToolStripMenuItem

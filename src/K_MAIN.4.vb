@@ -64,30 +64,7 @@ Partial Friend Class K_MAIN
         'Assign all forms in the selected lingua
         Translate_Form()
 
-        If viewer Then
-            MnuCheck.Visible = False
-            MnuSystem.Visible = False
-            TORDAVEX_message = 2
-        ElseIf simulated Then
-            MnuCheck.Visible = True
-            MnuSystem.Visible = True : MnuSystem.Enabled = True
-            MnuFlow.Visible = False
-            MnuUpdate.Visible = AccessRight(5)
-            MnuCAN.Visible = False
-            TORDAVEX_message = 2
-        Else
-            MnuCheck.Visible = True
-            MnuSystem.Visible = AccessRight(4)
-            MnuFlow.Visible = AccessRight(4) And uPnType = 1
-            MnuFlash.Visible = AccessRight(5)
-            MnuUpdate.Visible = AccessRight(5)
-            MnuCAN.Visible = advSettings And AccessRight(4)
-            TORDAVEX_message = 0
-        End If
-        ' This overrides the AccessRight(5) result above. The flash menu becomes visible only from
-        ' the timer, after the one-time TORDAVEX message.
-        flash_module = 0
-        MnuFlash.Visible = False
+        Set_Menus()
 
         Chk_windialog.Checked = Windows_Dialog
 
@@ -112,6 +89,40 @@ Partial Friend Class K_MAIN
         Me.Refresh()
         layer_height = LbDate.Height
         Timer_Main.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Menus shown for viewer mode, the apparatus and the user's rights: at Load and after the
+    ''' settings (K_SETT) close.
+    ''' </summary>
+    Private Sub Set_Menus()
+        On Error Resume Next
+        If viewer Then
+            MnuCheck.Visible = False
+            MnuSystem.Visible = False
+            TORDAVEX_message = 2
+        ElseIf simulated Then
+            MnuCheck.Visible = True
+            MnuSystem.Visible = True : MnuSystem.Enabled = True
+            MnuFlow.Visible = False
+            MnuUpdate.Visible = AccessRight(5)
+            MnuCAN.Visible = False
+            MnuSetup.Visible = AccessRight(6)
+            TORDAVEX_message = 2
+        Else
+            MnuCheck.Visible = True
+            MnuSystem.Visible = AccessRight(4)
+            MnuFlow.Visible = AccessRight(4) And uPnType = 1
+            MnuFlash.Visible = AccessRight(5)
+            MnuUpdate.Visible = AccessRight(5)
+            MnuCAN.Visible = advSettings And AccessRight(4)
+            MnuSetup.Visible = AccessRight(6)
+            TORDAVEX_message = 0
+        End If
+        ' This overrides the AccessRight(5) result above. The flash menu becomes visible only from
+        ' the timer, after the one-time TORDAVEX message.
+        flash_module = 0
+        MnuFlash.Visible = False
     End Sub
 
     Private Sub MyBase_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated

@@ -27,6 +27,7 @@ Partial Class K_MAIN
     Friend WithEvents MnuInflParam As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents MnuSystem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MnuProc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSetup As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents MnuHelp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MnuHelp_Manual As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MnuHelp_Annex As System.Windows.Forms.ToolStripMenuItem

@@ -546,5 +546,18 @@ Partial Friend Class K_MAIN
 		Menu_Branch(300)
 	End Sub
 	
+	''' <summary>
+	''' The settings (users, rights, languages); then the main window takes a new language and
+	''' new rights.
+	''' </summary>
+	Private Sub MnuSetup_Click(ByVal sender As Object, _
+		ByVal e As System.EventArgs) Handles MnuSetup.Click
+		
+		If FormLoaded = False Then Exit Sub
+		Menu_Branch(psw_user)
+		Translate_Form()
+		Set_Menus()
+	End Sub
+	
 	
 End Class

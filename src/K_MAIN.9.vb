@@ -386,6 +386,7 @@ Partial Class K_MAIN
         MnuProc.Text = xInfo(413)
         MnuSett.Text = xInfo(480)
         MnuCAN.Text = xInfo(51)
+        MnuSetup.Text = xInfo(480) ' as K_SETT's caption
 
         MnuHelp.Text = xInfo(229)
         MnuHelp_Quick.Text = xInfo(431)

@@ -65,6 +65,8 @@ Module K_SUBS
                 K_NXS1m3.ShowDialog()
             Case 180
                 K_TRTOOL.ShowDialog()
+            Case 110
+                K_SETT.ShowDialog()
                 '   AP ------------------------------------------------
             Case 1050
                 ALL_COPY.ShowDialog()

@@ -255,6 +255,32 @@ Public Class JobsTests
     End Sub
 
     <Fact>
+    Public Sub Settings_from_the_System_menu_change_a_right_kept_in_User_dat()
+        Started()
+        Dim f As K_MAIN = Main_Form()
+        Dim was As Boolean = ALL_GBL.AR(2, 1), power As Short = ALL_GBL.myUser.power
+        Assert.True(f.MnuSetup.Available)
+        ' Right 1 of the authorization with power 30: row 0, column 3 of FgRights.
+        Answering(Function(d)
+                      If TypeOf d IsNot K_SETT Then Return False
+                      Dim s As K_SETT = CType(d, K_SETT)
+                      Raise(s.CmdRights, "OnClick")
+                      Raise(s.FgRights, "OnCellClick", New DataGridViewCellEventArgs(3, 0))
+                      s.BeginInvoke(Sub() Raise(s.CmdOK, "OnClick"))
+                      Return True
+                  End Function, Sub() f.MnuSetup.PerformClick())
+        Try
+            ALL_GBL.myUser.power = 30
+            Assert.Equal(Not was, ALL_GBL.AccessRight(1))
+            ALL_GBL.AR(2, 1) = was
+            K_USER.USER_Read()
+            Assert.Equal(Not was, ALL_GBL.AccessRight(1))
+        Finally
+            ALL_GBL.myUser.power = power
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Copy_puts_a_data_file_into_the_user_folder_and_Open_reads_a_listed_file()
         Dim dir As String = Started()
         Dim first As String = K_USER.DefFile
