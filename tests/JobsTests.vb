@@ -281,6 +281,29 @@ Public Class JobsTests
     End Sub
 
     <Fact>
+    Public Sub A_user_added_in_the_settings_sets_a_password_at_the_first_login()
+        Started()
+        ' As the users grid leaves a new user: no password, status new.
+        With ALL_GBL.allUser(4)
+            .username = "Bob" : .signature = "B" : .power = 20 : .activated = True
+            .password = "" : .status = ALL_GBL.cUserNew
+        End With
+        K_USER.auto_login = False
+        Dim answers As New Queue(Of String)({"bob", "", "pw4", "pw4"}), ok As Boolean
+        Answering(Function(d)
+                      Dim t As TextBox = d.Controls.OfType(Of TextBox).FirstOrDefault
+                      If t Is Nothing Then Return False
+                      t.Text = answers.Dequeue()
+                      d.BeginInvoke(Sub() CType(d.AcceptButton, Button).PerformClick())
+                      Return True
+                  End Function, Sub() ok = Global.TELTEFEN.My.MyApplication.Login())
+        Assert.True(ok)
+        Assert.Equal(4, CInt(ALL_GBL.myUser_index))
+        K_USER.USER_Read()
+        Assert.NotEqual(-1, Global.TELTEFEN.My.MyApplication.Find_User("Bob", "pw4"))
+    End Sub
+
+    <Fact>
     Public Sub Copy_puts_a_data_file_into_the_user_folder_and_Open_reads_a_listed_file()
         Dim dir As String = Started()
         Dim first As String = K_USER.DefFile

@@ -69,15 +69,14 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub Login_refuses_a_wrong_password_an_expired_user_and_the_setup_account_of_another_computer()
+    Public Sub Login_refuses_a_wrong_password_a_locked_user_and_the_setup_account_of_another_computer()
         ALL_GBL.allUser(3).username = "Tester"
         ALL_GBL.allUser(3).password = "secret"
         ALL_GBL.allUser(3).status = ALL_GBL.cUserActive
         ALL_GBL.allUser(3).activated = True
-        ALL_GBL.allUser(3).date_expired = Today.AddDays(1)
         Assert.Equal(3, Global.TELTEFEN.My.MyApplication.Find_User("tester", "secret"))
         Assert.Equal(-1, Global.TELTEFEN.My.MyApplication.Find_User("Tester", "wrong"))
-        ALL_GBL.allUser(3).date_expired = Today.AddDays(-1)
+        ALL_GBL.allUser(3).status = 50
         Assert.Equal(-1, Global.TELTEFEN.My.MyApplication.Find_User("Tester", "secret"))
         ALL_GBL.allUser(0).username = "Setup"
         ALL_GBL.allUser(0).password = "pw"

@@ -39,7 +39,8 @@ Namespace My
         End Function
 
         ' With auto_login the user usrLogin; otherwise name and password, up to three tries. A user
-        ' must be active and not expired; the built-in accounts only on the computer they were made on.
+        ' must be active (or new, without a password yet); the built-in accounts only on the computer
+        ' they were made on.
         Friend Shared Function Login() As Boolean
             Dim ii As Integer = -1
             If K_USER.auto_login Then
@@ -50,6 +51,7 @@ Namespace My
                     If name = "" Then Exit For
                     Dim pw As String = InputBox(K_TRANS.xInfo(355), K_TRANS.xInfo(294))
                     ii = Find_User(name, pw)
+                    If ii >= 0 AndAlso ALL_GBL.allUser(ii).status = ALL_GBL.cUserNew Then ii = New_Password(ii)
                     If ii >= 0 Then Exit For
                     MsgBox(K_TRANS.xInfo(592), MsgBoxStyle.Exclamation)
                 Next
@@ -65,12 +67,22 @@ Namespace My
             For i As Integer = 0 To 10
                 With ALL_GBL.allUser(i)
                     If .username IsNot Nothing AndAlso .username.Trim.ToUpper = name.ToUpper AndAlso .password = pw _
-                        AndAlso .status = ALL_GBL.cUserActive AndAlso .activated _
-                        AndAlso (.date_expired = ALL_GBL.forEver OrElse .date_expired >= Today) _
+                        AndAlso (.status = ALL_GBL.cUserActive OrElse .status = ALL_GBL.cUserNew) AndAlso .activated _
                         AndAlso ((i <> 0 And i <> 10) OrElse ALL_GBL.Decode_Computername(.coCode)) Then Return i
                 End With
             Next
             Return -1
+        End Function
+
+        ' A new user, added in the settings without a password, sets one at the first login: entered
+        ' twice, then the user is active and User.dat keeps it.
+        Friend Shared Function New_Password(ByVal ii As Integer) As Integer
+            Dim pw As String = InputBox(K_TRANS.xInfo(K_TRANS.xKey.xiEnterNewPassword), K_TRANS.xInfo(294))
+            If pw = "" OrElse InputBox(K_TRANS.xInfo(K_TRANS.xKey.xiConfirmPassword), K_TRANS.xInfo(294)) <> pw Then Return -1
+            ALL_GBL.allUser(ii).password = pw
+            ALL_GBL.allUser(ii).status = ALL_GBL.cUserActive
+            K_USER.USER_Write_File()
+            Return ii
         End Function
     End Class
 End Namespace
