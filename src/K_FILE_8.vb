@@ -449,6 +449,7 @@ Module K_FILE_8
         Kinfo(1) = DefFile
         Kglobal.saved_as = True
         Write_AuditEvent(atyUserCmd, acoFileSaved, aFilename)
+        Check_Info()
         KeyFile_Write(True)
         Return True
     End Function

@@ -115,7 +115,7 @@ Partial Class K_MAIN
                     End If
                 Next n
             End If
-            .Rows(K_GBL.fs).Cells(0).Selected = True
+            .CurrentCell = .Rows(K_GBL.fs).Cells(0)
             ' Selections in rows 0 to 3 leave the list at the top. A later row is scrolled to the
             ' top, so with fs = 6, row 6 is the first row shown.
             If K_GBL.fs <= 3 Then

@@ -193,7 +193,7 @@ Partial Friend Class K_NEXT
                     Else
                         ErrText = ErrCalc
                     End If
-                    Show_Status(iError)
+                    doOK = False : Show_Status(iError)
                 End If
                 ' Checked on every pass, error or not, so toggling automatic mode redraws the
                 ' settings at once.

@@ -99,7 +99,7 @@ Friend Class K_REPORT
     Protected Overrides Sub OnKeyDown(ByVal kea As KeyEventArgs)
         Select Case kea.KeyCode
             Case Keys.Escape
-                Me.Dispose()
+                Me.Close()
             Case Else
         End Select
 
@@ -683,7 +683,7 @@ Friend Class K_REPORT
     End Sub
 
     Private Sub CmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Show_Logo()

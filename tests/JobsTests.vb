@@ -98,6 +98,25 @@ Public Class JobsTests
     End Sub
 
     <Fact>
+    Public Sub Next_test_drops_an_OK_given_while_the_concentration_is_out_of_range()
+        Started()
+        Dim f As K_NEXT = Global.TELTEFEN.My.MyProject.Forms.K_NEXT
+        f.Show()
+        f.Cbogm3.Text = "  500"
+        Assert.True(Poll(f.Trigger, Function() CInt(Field(f, "ProcStep")) = 503 And f.Bu1.ImageIndex = 3))
+        f.Cbogm3.Text = "  12000"
+        Assert.True(Poll(f.Trigger, Function() CStr(Field(f, "ErrParam")) <> ""))
+        Raise(f.Bu1, "OnMouseClick")
+        Dim ticks As Integer = 0
+        Poll(f.Trigger, Function() ticks = 5, Sub() ticks += 1)
+        ' The first keystroke of the corrected value starts nothing.
+        f.Cbogm3.Text = "  2"
+        Poll(f.Trigger, Function() ticks = 25, Sub() ticks += 1)
+        Run_Next("  250")
+        Assert.Equal(250.0F, Ktests(1).Conc)
+    End Sub
+
+    <Fact>
     Public Sub Curve_evaluation_of_channel_A_B_or_both_gives_Pex_dPdt_and_Kmax()
         Started()
         Dim f As K_MAIN = Main_Form()
@@ -239,6 +258,19 @@ Public Class JobsTests
     End Sub
 
     <Fact>
+    Public Sub A_click_on_another_procedure_makes_it_the_active_one_of_the_file()
+        Started()
+        Dim f As K_MAIN = Main_Form()
+        Raise(f.Cmd_Info, "OnClick")
+        Dim rc As Rectangle = f.FgProc.GetCellDisplayRectangle(0, 2, False)
+        Dim m As New MouseEventArgs(MouseButtons.Left, 1, rc.X + 5, rc.Y + 5, 0)
+        Raise(f.FgProc, "OnMouseDown", m) : Raise(f.FgProc, "OnMouseUp", m)
+        Assert.Equal(2, K_GBL.fs)
+        Assert.True(K_FILE_8.K78_File_Read(K_GBL.DefPathFile))
+        Assert.Equal(2, CInt(Kglobal.Proc_act))
+    End Sub
+
+    <Fact>
     Public Sub Procedure_edit_of_the_open_file_is_saved_with_an_audit_entry()
         Started()
         Dim f As K_MAIN = Main_Form()
@@ -285,6 +317,23 @@ Public Class JobsTests
         Assert.Equal(first, K_USER.DefFile)
         Assert.Equal(K_USER.DefPath & first, K_GBL.DefPathFile)
         Assert.Equal("Corn starch", Kproduct.Trim)
+    End Sub
+
+    <Fact>
+    Public Sub Save_as_writes_the_Info_edits_typed_before_it_into_the_new_file()
+        Started()
+        Dim f As K_MAIN = Main_Form()
+        Dim first As String = K_GBL.DefPathFile
+        f.ProdText_1.Text = "Reason changed"
+        Answering(Function(d)
+                      If TypeOf d IsNot ALL_SAVE Then Return False
+                      Raise(CType(d, ALL_SAVE).CmdSave, "OnClick")
+                      Return True
+                  End Function, Sub() Raise(f.CmdSave, "OnClick"))
+        Assert.NotEqual(first, K_GBL.DefPathFile)
+        Assert.Equal("Reason changed", f.ProdText_1.Text)
+        Assert.True(K_FILE_8.K78_File_Read(K_GBL.DefPathFile))
+        Assert.Equal("Reason changed", Kinfo(5))
     End Sub
 
     <Fact>
