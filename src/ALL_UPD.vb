@@ -232,7 +232,7 @@ Friend Class ALL_UPD
             Dim f_listed As Boolean
             If use_ftp = 1 Then
                 'Create a Request to the file we want to download.
-                Dim myFTPWebRequest As FtpWebRequest = CType(WebRequest.Create(DownloadServer + sFile), FtpWebRequest)
+                Dim myFTPWebRequest As FtpWebRequest = CType(WebRequest.Create(If(System.Configuration.ConfigurationManager.AppSettings("DownloadServer"), DownloadServer) + sFile), FtpWebRequest)
                 myFTPWebRequest.Method = "RETR"
                 myFTPWebRequest.KeepAlive = False
                 myWebResponse = myFTPWebRequest.GetResponse()
@@ -395,7 +395,7 @@ Friend Class ALL_UPD
             newExt = Arr(185) + Ext
 
             If use_ftp = 1 Then
-                myFTPWebRequest = CType(WebRequest.Create(DownloadServer + sFilename), FtpWebRequest)
+                myFTPWebRequest = CType(WebRequest.Create(If(System.Configuration.ConfigurationManager.AppSettings("DownloadServer"), DownloadServer) + sFilename), FtpWebRequest)
                 myFTPWebRequest.Method = "RETR"
                 myFTPWebRequest.KeepAlive = False
                 myWebResponse = myFTPWebRequest.GetResponse

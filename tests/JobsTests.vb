@@ -290,13 +290,43 @@ Public Class JobsTests
     <Fact>
     Public Sub Update_from_an_intranet_folder_brings_the_newer_updater()
         Dim dir As String = Started()
-        Dim share As String = dir & "\share\"
+        Update_Brings_The_Newer_Updater(dir, dir & "\share\", 0)
+    End Sub
+
+    <Fact>
+    Public Sub Update_from_the_internet_brings_the_newer_updater()
+        Dim dir As String = Started()
+        ' The update server: Debian's python3-pyftpdlib serving a folder on a free port of this machine,
+        ' its address given to the program by the setting DownloadServer.
+        Dim l As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0)
+        l.Start() : Dim port As Integer = CType(l.LocalEndpoint, System.Net.IPEndPoint).Port : l.Stop()
+        Dim share As String = dir & "\ftp\"
+        Directory.CreateDirectory(share)
+        Dim server As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m pyftpdlib -i localhost -p " & port & " -d """ & Path.Combine(dir, "ftp") & """ -u downloader -P secret") With {.UseShellExecute = False, .RedirectStandardError = True})
+        ' Mono reads the config file once into its configuration system and builds AppSettings anew from it at each call.
+        Dim config As Object = GetType(Configuration.ConfigurationManager).GetField("configSystem", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim settings As Configuration.KeyValueConfigurationCollection = CType(config.GetType.GetProperty("Configuration", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(config), Configuration.Configuration).AppSettings.Settings
+        settings.Add("DownloadServer", "ftp://downloader:secret@localhost:" & port & "/")
+        Try
+            Dim s As String
+            Do : s = server.StandardError.ReadLine() : Loop Until s Is Nothing OrElse s.Contains("starting FTP server")
+            Assert.NotNull(s)
+            Update_Brings_The_Newer_Updater(dir, share, 1)
+        Finally
+            settings.Remove("DownloadServer")
+            server.Kill()
+        End Try
+    End Sub
+
+    ' Help > Update from share (use_ftp 0) or the internet server (use_ftp 1), which offers a newer
+    ' updater and a newer file of the program: Start brings the updater and asks for the restart.
+    Private Shared Sub Update_Brings_The_Newer_Updater(ByVal dir As String, ByVal share As String, ByVal use_ftp As Short)
         Directory.CreateDirectory(share)
         File.WriteAllText(share & "Update_c.txt", "Update_c.exe := 2400;" & vbCrLf & "[TELTEFEN80]" & vbCrLf & "B000_920.pdf := 2600;" & vbCrLf)
         File.WriteAllText(share & "Update_c.exe", "new updater")
         ALL_GBL.Update_Read()
         ALL_GBL.intranet = share
-        ALL_GBL.use_ftp = 0
+        ALL_GBL.use_ftp = use_ftp
         ALL_GBL.Update_Write_File()
         Dim f As ALL_UPD = Global.TELTEFEN.My.MyProject.Forms.ALL_UPD
         Try
