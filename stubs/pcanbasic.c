@@ -105,6 +105,9 @@ static cell *find_cell(cell *c, int *n, uint32_t addr, int add)
     return &c[(*n)++];
 }
 
+static void start80(module *m);                     /* the apparatus of module 80, below command() */
+static int command80(module *m, int cmd, int val);
+
 static void start(void)
 {
     const char *e = getenv("PCAN_DEVICE_NUMBER");
@@ -134,6 +137,7 @@ static void start(void)
         set_fun(&mods[0], status1[i], 1);
         set_fun(&mods[1], status1[i], 1);
     }
+    start80(&mods[0]);
 }
 
 static module *find_module(int mi)
@@ -171,6 +175,7 @@ static void command(module *m, int cmd, int val)
 {
     static const int rfun[] = { 5464, 9562, 13660, 17758 }, wfun[] = { 5465, 9563, 13661, 17759 };
     cell *c;
+    if (m == &mods[0] && command80(m, cmd, val)) cmd = 0;  /* the apparatus of module 80 answered */
     switch (cmd) {
     case 600:                                       /* setup / test: status 4126 shows test and setup bits */
         set_fun(m, 4126, get_fun(m, 4126) | 0x90);
@@ -205,6 +210,132 @@ static void command(module *m, int cmd, int val)
         break;
     }
     set_fun(m, 12303, 0);                           /* command done */
+}
+
+/* The apparatus of module 80: the 20-litre sphere and the dust storage vessel behind the
+ * controller. The outputs in FUN 9300 drive the valves (bits as C_Gen's bit_EV .. bit_PUMP):
+ * while a valve is open the pressure it feeds moves towards its source with a time constant,
+ * the sphere's Pv in FUN 17562 and the storage's Pz in FUN 17547 (mbar), and AV lets the
+ * storage discharge into the sphere. The heater (TEMP) warms the sphere, whose temperature
+ * FUN 17583 the RTD reads as a raw count in FUN_RTD_raw &H24B0. The inputs in FUN 9299 are the
+ * apparatus's side (bits as bit_SES .. bit_FBIO, low = active): the hand-operated flaps are
+ * set with the sphere line open (left closed, right open), the safety switch closed, no button
+ * pressed, igniters not fitted, supply on. A flow pulse (FUN 5494 or 5495 set to 30) opens the
+ * valve of the type in 5492/5493 for the time in 9586/9587 (10 ms units) and then reports 40.
+ * Command 849 (LV demand) starts the charge amplifiers' sample counter FUN &H2560 at 100 per
+ * second. The IO-Link master answers the device-info request (0x20) on its byte channel from
+ * each port's stored identity. apparatus80() moves everything to the present time; it runs
+ * before each answer and each round of status frames. */
+#define AMBIENT 21.45
+static const struct { int bit, storage; double source, tau; } valves80[] = {
+    { 64, 0, 0, 10 },                               /* VAC: the vacuum line */
+    { 128, 0, 1013.25, 3 },                         /* AIR: vented to the air */
+    { 256, 0, 2000, 20 },                           /* IGAS: fuel gas at 2 bar */
+    { 2, 1, 30000, 10 },                            /* EV: compressed air at 30 bar */
+    { 32, 1, 30000, 20 },                           /* MIX: the mixture bottle at 30 bar */
+};
+static const int pulse_bit[] = { 0, 64, 128, 256, 2, 32 };  /* flow pulse type 1 VAC .. 5 MIX */
+static const struct { uint16_t vendor; uint32_t device; const char *serial; uint8_t mincycle, cycle; } iol80[4] = {
+    { 0x0A51, 0x010203, "LV-B 210001", 20, 40 },    /* port 0: charge amplifier B */
+    { 0x0A51, 0x020101, "PX-A 210002", 23, 50 },    /* port 1: pressure sensor A */
+    { 0x0A51, 0x010203, "LV-A 210003", 20, 40 },    /* port 2: charge amplifier A */
+    { 0x0A51, 0x020101, "PX-B 210004", 23, 50 },    /* port 3: pressure sensor B */
+};
+static struct {
+    double t;                                       /* time the state was last moved to */
+    int in;                                         /* inputs FUN 9299 */
+    double pulse_end[2]; int pulse[2];              /* flow pulse on the sphere [0], storage [1] */
+    double lv_start; int lv_n;                      /* LV demand: start and number of samples */
+} a80;
+
+static double get_funf(module *m, int fun)
+{
+    uint32_t u = get_fun(m, fun);
+    float f;
+    memcpy(&f, &u, 4);
+    return f;
+}
+
+static void start80(module *m)
+{
+    a80.t = now_s();
+    a80.in = 0x02 | 0x04 | 0x08 | 0x20 | 0x80;
+    set_fun(m, 9299, a80.in);
+}
+
+/* moves pressures and temperature on by dt seconds with the valves as they are */
+static void flow80(module *m, double dt)
+{
+    int out = get_fun(m, 9300);
+    double p[2] = { get_funf(m, 17562), get_funf(m, 17547) }, t = get_funf(m, 17583), eq, heat;
+    for (unsigned i = 0; i < sizeof valves80 / sizeof valves80[0]; i++)
+        if (out & valves80[i].bit)
+            p[valves80[i].storage] += (valves80[i].source - p[valves80[i].storage]) * dt / (valves80[i].tau + dt);
+    if (out & 4) {                                  /* AV: 0.6 litres of storage into 20 litres */
+        eq = (p[0] * 20 + p[1] * 0.6) / 20.6;
+        p[0] += (eq - p[0]) * dt / (0.05 + dt);
+        p[1] += (eq - p[1]) * dt / (0.05 + dt);
+    }
+    heat = out & 512 ? 60 : AMBIENT;                /* TEMP: the heater brings the sphere to 60 degrees */
+    t += (heat - t) * dt / (30 + dt);
+    set_fun(m, 17562, p[0]); set_fun(m, 17547, p[1]); set_fun(m, 17583, t);
+    set_fun(m, 0x24B0, 1600 * (1 + 0.00385 * t) + 0.5);
+}
+
+static void apparatus80(double t)
+{
+    module *m = &mods[0];
+    int i, n;
+    for (;;) {                                      /* a pulse ending before t closes its valve on time */
+        i = a80.pulse_end[0] && (!a80.pulse_end[1] || a80.pulse_end[0] <= a80.pulse_end[1]) ? 0 : 1;
+        if (!a80.pulse_end[i] || a80.pulse_end[i] > t) break;
+        flow80(m, a80.pulse_end[i] - a80.t);
+        a80.t = a80.pulse_end[i];
+        a80.pulse_end[i] = 0;
+        set_fun(m, 9300, get_fun(m, 9300) & ~a80.pulse[i]);
+        set_fun(m, 5494 + i, 40);
+    }
+    if (t > a80.t) flow80(m, t - a80.t);
+    a80.t = t;
+    set_fun(m, 9299, a80.in);
+    n = (int)((t - a80.lv_start) * 100);
+    if (a80.lv_n) set_fun(m, 0x2560, n < a80.lv_n ? n : a80.lv_n);
+}
+
+/* a FUN written by the program */
+static void written80(module *m, int fun)
+{
+    int i = fun - 5494, type;
+    if ((i == 0 || i == 1) && get_fun(m, fun) == 30) {
+        type = get_fun(m, 5492 + i);
+        a80.pulse[i] = type >= 1 && type <= 5 ? pulse_bit[type] : 0;
+        a80.pulse_end[i] = a80.t + 0.01 * get_fun(m, 9586 + i);
+        set_fun(m, 9300, get_fun(m, 9300) | a80.pulse[i]);
+    }
+}
+
+/* commands of module 80 that the apparatus answers; 0 leaves the command to command() */
+static int command80(module *m, int cmd, int val)
+{
+    uint8_t *r = m->resp, bcc = 0;
+    int port = m->req[2];
+    if (cmd == 849) {                               /* LV demand: val samples */
+        a80.lv_start = a80.t; a80.lv_n = val;
+        set_fun(m, 0x2560, 0);
+        return 1;
+    }
+    if (cmd != 815 || m->nreq < 4 || m->req[0] != 0x20 || port > 3) return 0;
+    memset(r, 0, 34);                               /* device info: cmd, length, port, ok, cycle times, */
+    r[0] = 0x20; r[1] = 34; r[2] = (uint8_t)port; r[3] = 1;     /* vendor 10-11, device 12-14, serial 19-32 */
+    r[4] = iol80[port].mincycle; r[5] = iol80[port].cycle;
+    r[10] = (uint8_t)(iol80[port].vendor >> 8); r[11] = (uint8_t)iol80[port].vendor;
+    r[12] = (uint8_t)(iol80[port].device >> 16); r[13] = (uint8_t)(iol80[port].device >> 8); r[14] = (uint8_t)iol80[port].device;
+    memset(r + 19, ' ', 14);
+    memcpy(r + 19, iol80[port].serial, strlen(iol80[port].serial));
+    for (int k = 0; k < 33; k++) bcc ^= r[k];
+    r[33] = bcc;
+    m->nresp = 34; m->presp = 0; m->nreq = 0;
+    return 1;
 }
 
 static void answer(const TPCANMsg *t)
@@ -252,6 +383,7 @@ static void answer(const TPCANMsg *t)
         from_bus(p, d + 4, n);
         if (n == 1) p[1] = p[2] = p[3] = 0;
         if (n == 2) p[2] = p[3] = 0;
+        if ((sub & 0xF0) == 0x00 && m == &mods[0]) written80(m, d[2] << 8 | d[3]);
     }
     r[0] = (uint8_t)(sub | 0x80); r[1] = d[1]; r[2] = d[2]; r[3] = d[3];
     to_bus(r + 4, p, n);
@@ -291,6 +423,7 @@ uint32_t CAN_Read(uint8_t Channel, TPCANMsg *MessageBuffer, TPCANTimestamp *Time
 {
     double t = now_s();
     if (Channel != USBBUS1 || !open_) return ERR_INITIALIZE;
+    apparatus80(t);
     if (rxhead == rxtail && t - last_stat >= 0.2) {
         last_stat = t;
         queue_status();
@@ -309,6 +442,7 @@ uint32_t CAN_Read(uint8_t Channel, TPCANMsg *MessageBuffer, TPCANTimestamp *Time
 uint32_t CAN_Write(uint8_t Channel, TPCANMsg *MessageBuffer)
 {
     if (Channel != USBBUS1 || !open_) return ERR_INITIALIZE;
+    apparatus80(now_s());
     answer(MessageBuffer);
     return ERR_OK;
 }
