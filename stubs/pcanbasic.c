@@ -13,6 +13,10 @@
  * them: every write is stored and every read answered from what is stored; flash frames are
  * echoed. While the bus is idle each module sends its status frames (CAN_STAT) every 200 ms,
  * which is how the program finds it. Other module numbers never answer.
+ * Module 80 also plays the apparatus behind it (block after command()): its outputs (FUN 9300)
+ * open valves that move the sphere's and the storage's pressures in time, it runs the flow
+ * pulses, reports its inputs (FUN 9299), heats the sphere and reads its RTD, counts the charge
+ * amplifiers' samples and answers the IO-Link device-info request from each port's identity.
  */
 #include <stdint.h>
 #include <stdio.h>

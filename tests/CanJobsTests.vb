@@ -41,7 +41,7 @@ Public Class CanJobsTests
         ALL_GBL.MainRight = prevRight
     End Sub
 
-    ' Stands in for the operator: message boxes are acknowledged, the input dialog gets inputValue.
+    ' Stands in for the operator: message boxes are answered OK, the input dialog gets inputValue.
     Private Sub Answer_Tick(sender As Object, e As EventArgs) Handles answer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If TypeOf f Is ALL_INP And inputValue IsNot Nothing Then
@@ -52,7 +52,7 @@ Public Class CanJobsTests
             ElseIf f.GetType().Name.Contains("MessageBox") Then
                 Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 messages.Add(If(fi Is Nothing, f.Text, CStr(fi.GetValue(f))))
-                f.Close()
+                f.DialogResult = DialogResult.OK
             End If
         Next
     End Sub
@@ -272,28 +272,108 @@ Public Class CanJobsTests
     End Sub
 
     <Fact>
-    Public Sub Flow_run_on_the_sphere_starts_and_is_cancelled()
+    Public Sub Flow_rate_of_the_sphere_comes_from_its_pressure_fall()
         I_CAN.Clay = 0
-        ' The ball valves are open and the pump is off: the sphere may be used.
-        Assert.True(I_CAN.SendFunTask(80, 9299, CShort(32)))
         Dim f As New K_FLOW()
         f.Show()
         Try
             Assert.True(Run(f.Trigger, Function() f.CmdStartSphere.Visible))
+            ' Evacuation, the first choice, for 1000 ms.
+            f.CmdStartSphere.PerformClick()
+            Assert.True(Run(f.Trigger, Function() f.CmdCancelSphere.Visible))
+            Assert.True(Run(f.Trigger, Function() f.CmdStartSphere.Visible))
+            ' The sphere lost pressure over the pulse: a negative rate in L/min.
+            Assert.InRange(Single.Parse(f.LPv_rate.Text, K_TRANS.InfoCi), -500.0!, -10.0!)
+        Finally
+            f.CmdExit.PerformClick()
+            Run(f.Trigger, Function() f.IsDisposed Or Not f.Visible, 5)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Temperature_calibration_takes_gain_and_offset_from_two_points()
+        I_CAN.Clay = 0
+        Dim f As New C_TORDAVEX()
+        f.Show()
+        Assert.True(Run(f.Trigger, Function() f.PnlTELTEFEN.Enabled))
+        ' The module holds a calibration: a new one is asked for and confirmed.
+        f.Cali_RTD.PerformClick()
+        Assert.True(f.Txt_A.Visible)
+        ' Point A at the temperature the module reports now, point B once the heater warmed it.
+        Dim a As Single = K_GBL.Tx
+        f.Txt_A.Text = a.ToString(Globalization.CultureInfo.InvariantCulture)
+        f.Cali_RTD.PerformClick()
+        Assert.True(Run(f.Trigger, Function() f.Txt_B.Visible))
+        f.Chk_TEMP.Checked = True
+        Assert.True(Run(f.Trigger, Function() K_GBL.Tx > a + 2))
+        f.Txt_B.Text = K_GBL.Tx.ToString(Globalization.CultureInfo.InvariantCulture)
+        f.Cali_RTD.PerformClick()
+        Assert.True(Run(f.Trigger, Function() messages.Contains("Temperature calibrated !")))
+        Assert.True(I_CAN.ReadFunTask(80, C_GEN.FUN_RTD_gain))
+        Assert.True(I_CAN.comSingle > 0 And Not Single.IsInfinity(I_CAN.comSingle))
+        Assert.True(I_CAN.ReadFunTask(80, C_GEN.FUN_RTD_offset))
+        Assert.True(I_CAN.comSingle <> 0 And Not Single.IsNaN(I_CAN.comSingle))
+        f.Chk_TEMP.Checked = False
+        Close_Setup(f, f.Trigger)
+    End Sub
+
+    <Fact>
+    Public Sub Charge_amplifier_calibration_passes_the_counter_step()
+        I_CAN.Clay = 0
+        Dim f As New C_TORDAVEX()
+        f.Show()
+        Assert.True(Run(f.Trigger, Function() f.PnlTELTEFEN.Enabled))
+        f.CmdLVcali_start.PerformClick()
+        ' After the offset samples the level demand runs until the module has counted 99 samples.
+        Assert.True(Run(f.Trigger, Function() f.LbCnt.Text.EndsWith("ms"), 60))
+        Assert.InRange(CInt(Val(f.LbCnt.Text)), 900, 10000)
+        Assert.True(Run(f.Trigger, Function() f.CmdLVcali_start.Text = "start"))
+        Close_Setup(f, f.Trigger)
+    End Sub
+
+    <Fact>
+    Public Sub IO_Link_device_info_of_a_charge_amplifier_is_shown()
+        I_CAN.Clay = 0
+        Dim f As New C_IOL()
+        f.Show()
+        Try
+            ' The form reads the four devices' info first, then LV-A's parameters.
+            Dim refresh As Boolean() = CType(Member(f, "myRefresh"), Boolean())
+            Assert.True(Run(f.Trigger, Function() K_GBL.IOL_control = 1 And Not refresh(0)))
+            ' LV-A sits on port 2 of the master.
+            Assert.Equal("LV-A 210003", CStr(f.FgDevLVA.Rows(2).Cells(1).Value).Trim())
+            Assert.Equal("0x0A51", f.FgDevLVA.Rows(0).Cells(1).Value)
+            Assert.Equal("2000us", f.FgDevLVA.Rows(3).Cells(1).Value)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Flow_run_on_the_sphere_starts_and_is_cancelled()
+        I_CAN.Clay = 0
+        Dim f As New K_FLOW()
+        f.Show()
+        Try
+            ' The module reports the sphere line open: the sphere may be used.
+            Assert.True(Run(f.Trigger, Function() f.CmdStartSphere.Visible))
+            f.CboSphere.SelectedIndex = 4
             f.CmdStartSphere.PerformClick()
             Assert.True(Run(f.Trigger, Function() f.CmdCancelSphere.Visible))
             Assert.Equal(1, ModuleValue(80, 5492))
-            Assert.Equal(100, ModuleValue(80, 9586))
+            Assert.Equal(1000, ModuleValue(80, 9586))
             Assert.Equal(2, ModuleValue(80, 5453))
             Assert.Equal(30, ModuleValue(80, 5494))
+            ' The module opened the vacuum valve (bit 64) for the pulse; the pump may run beside it.
+            Assert.Equal(64, ModuleValue(80, 9300) And 64)
             f.CmdCancelSphere.PerformClick()
             Assert.True(Run(f.Trigger, Function() f.CmdStartSphere.Visible))
             Assert.Equal(0, ModuleValue(80, 5453))
             Assert.Equal(1, ModuleValue(80, 5448))
+            Assert.Equal(0, ModuleValue(80, 9300) And 64)
         Finally
             f.CmdExit.PerformClick()
             Run(f.Trigger, Function() f.IsDisposed Or Not f.Visible, 5)
-            I_CAN.SendFunTask(80, 9299, CShort(0))
         End Try
     End Sub
 End Class
