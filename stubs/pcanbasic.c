@@ -224,8 +224,9 @@ static void command(module *m, int cmd, int val)
  * FUN 17583 the RTD reads as a raw count in FUN_RTD_raw &H24B0. The inputs in FUN 9299 are the
  * apparatus's side (bits as bit_SES .. bit_FBIO, low = active): the hand-operated flaps are
  * set with the sphere line open (left closed, right open), the safety switch closed, no button
- * pressed, igniters not fitted, supply on. A flow pulse (FUN 5494 or 5495 set to 30) opens the
- * valve of the type in 5492/5493 for the time in 9586/9587 (10 ms units) and then reports 40.
+ * pressed, the igniter feedback low and the supply on. A flow pulse (FUN 5494 or 5495 set to
+ * 30) opens the valve of the type in 5492/5493 for the time in 9586/9587 (10 ms units) and then
+ * reports 40.
  * Command 849 (LV demand) starts the charge amplifiers' sample counter FUN &H2560 at 100 per
  * second. The IO-Link master answers the device-info request (0x20) on its byte channel from
  * each port's stored identity. apparatus80() moves everything to the present time; it runs
