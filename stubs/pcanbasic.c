@@ -12,7 +12,9 @@
  * starting from the identity and firmware values below. Frames are answered as I_CAN decodes
  * them: every write is stored and every read answered from what is stored; flash frames are
  * echoed. While the bus is idle each module sends its status frames (CAN_STAT) every 200 ms,
- * which is how the program finds it. Other module numbers never answer.
+ * which is how the program finds it. Other module numbers never answer. Module 88 also plays
+ * the ignition unit: its safety switch and wire inputs, a capacitor charged and fired as its
+ * outputs and remote-control state say (see the block before CAN_Initialize).
  */
 #include <stdint.h>
 #include <stdio.h>
@@ -47,7 +49,7 @@ typedef struct {
 static const int stat80[][2] = { {4131, 4192}, {8234, 5230}, {8235, 5254}, {13494, 5230},
     {13495, 5254}, {9299, 5448}, {9304, 5452}, {17547, 5269}, {17562, 5284}, {17583, 5300}, {8251, 4192}, {0, 0} };
 static const int stat88[][2] = { {4131, 4193}, {8234, 4193}, {8235, 4193}, {13734, 4193},
-    {13735, 4193}, {0, 0} };
+    {13735, 4193}, {17825, 9299}, {17829, 5536}, {0, 0} };
 
 static module mods[2];
 static int started, open_;
@@ -105,6 +107,9 @@ static cell *find_cell(cell *c, int *n, uint32_t addr, int add)
     return &c[(*n)++];
 }
 
+static void start88(module *m);
+static void run(void);
+
 static void start(void)
 {
     const char *e = getenv("PCAN_DEVICE_NUMBER");
@@ -134,6 +139,7 @@ static void start(void)
         set_fun(&mods[0], status1[i], 1);
         set_fun(&mods[1], status1[i], 1);
     }
+    start88(&mods[1]);
 }
 
 static module *find_module(int mi)
@@ -218,6 +224,7 @@ static void answer(const TPCANMsg *t)
     static uint8_t zero[4];
     cell *c;
 
+    run();
     if (kind == 0x280) {                            /* CAN_CMD */
         if (t->LEN == 8 && (m = find_module(d[1]))) command(m, d[4] << 8 | d[5], d[6] << 8 | d[7]);
         return;
@@ -258,6 +265,74 @@ static void answer(const TPCANMsg *t)
     queue(0x500 + (t->ID & 0x7F), r, 4 + n);
 }
 
+/* The ignition module 88 and the test run: module 88 charges its capacitor and fires the spark,
+ * module 80 runs a test when the program starts one. run() moves both to the present time; it
+ * runs before each answer and each round of status frames.
+ * Module 88: inputs FUN 9299 (b0 safety switch closed, b3 wire connected), reported as the status
+ * byte of its FUN 17825 frame; outputs FUN 9300 as C_KXW sets them (SNC 64, CNO 128, GATE 256,
+ * ENA 512). With ENA and CNO on, the charger raises the capacitor by HV_RATE volts a second up to
+ * HV_MAX; GATE fires the spark, which empties it; with SNC and CNO both off it is shorted. The
+ * monitor reads the voltage as a raw count FUN 9634 (HV_COUNT volts a count), and FUN 17825 is
+ * that count times the calibration gain FUN 17828. In remote control (the state FUN 5536, sent as
+ * the status byte of the FUN 17829 frame: 0 off, 1 wait, 2 charge, 3 loaded, 4 delay, 5 spark,
+ * 6 final) the module drives its relays itself: a new set point FUN 17829 turns off into wait,
+ * charge runs up to the set point and then reports loaded, and the test run below fires it. */
+#define HV_RATE 250.0
+#define HV_MAX 1100.0
+#define HV_COUNT 1.306
+static struct {
+    double t;                                       /* time the state was last moved to */
+    double u;                                       /* capacitor voltage */
+    uint32_t vctrl;                                 /* last set point seen, as stored */
+} a88;
+
+static double fun_f(module *m, int fun)
+{
+    uint32_t u = get_fun(m, fun);
+    float f;
+    memcpy(&f, &u, 4);
+    return f;
+}
+
+static void start88(module *m)
+{
+    set_fun(m, 9299, 0x09);                         /* safety switch closed, wire connected */
+    set_fun(m, 5539, 3); set_fun(m, 17828, HV_COUNT);   /* monitor calibrated */
+}
+
+static void ignition88(double t)
+{
+    module *m = &mods[1];
+    int out = get_fun(m, 9300), state = get_fun(m, 5536);
+    double dt = a88.t ? t - a88.t : 0, vctrl = fun_f(m, 17829);
+    a88.t = t;
+    if (get_fun(m, 17829) != a88.vctrl) {           /* a new set point */
+        a88.vctrl = get_fun(m, 17829);
+        if (state == 0 && vctrl > 0) set_fun(m, 5536, state = 1);
+    }
+    if (state >= 2 && state <= 6) {                 /* remote control */
+        if (state == 2) {
+            a88.u += HV_RATE * dt;
+            if (a88.u >= vctrl) { a88.u = vctrl; set_fun(m, 5536, 3); }
+        }
+    } else if (out & 0x100) {
+        a88.u = 0;                                  /* GATE: the spark */
+    } else if ((out & 0x280) == 0x280) {
+        a88.u += HV_RATE * dt;
+        if (a88.u > HV_MAX) a88.u = HV_MAX;
+    } else if (!(out & 0xC0)) {
+        a88.u = 0;
+    }
+    set_fun(m, 9634, (int)(a88.u / HV_COUNT + 0.5));
+    set_fun(m, 17825, get_fun(m, 9634) * fun_f(m, 17828));
+}
+
+static void run(void)
+{
+    double t = now_s();
+    ignition88(t);
+}
+
 uint32_t CAN_Initialize(uint8_t Channel, uint16_t Btr0Btr1, uint8_t HwType, uint32_t IOPort, uint16_t Interrupt)
 {
     (void)Btr0Btr1; (void)HwType; (void)IOPort; (void)Interrupt;
@@ -293,6 +368,7 @@ uint32_t CAN_Read(uint8_t Channel, TPCANMsg *MessageBuffer, TPCANTimestamp *Time
     if (Channel != USBBUS1 || !open_) return ERR_INITIALIZE;
     if (rxhead == rxtail && t - last_stat >= 0.2) {
         last_stat = t;
+        run();
         queue_status();
     }
     if (rxhead == rxtail) return ERR_QRCVEMPTY;

@@ -41,7 +41,7 @@ Public Class CanJobsTests
         ALL_GBL.MainRight = prevRight
     End Sub
 
-    ' Stands in for the operator: message boxes are acknowledged, the input dialog gets inputValue.
+    ' Stands in for the operator: message boxes are answered OK, the input dialog gets inputValue.
     Private Sub Answer_Tick(sender As Object, e As EventArgs) Handles answer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If TypeOf f Is ALL_INP And inputValue IsNot Nothing Then
@@ -52,7 +52,7 @@ Public Class CanJobsTests
             ElseIf f.GetType().Name.Contains("MessageBox") Then
                 Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 messages.Add(If(fi Is Nothing, f.Text, CStr(fi.GetValue(f))))
-                f.Close()
+                f.DialogResult = DialogResult.OK
             End If
         Next
     End Sub
@@ -295,5 +295,44 @@ Public Class CanJobsTests
             Run(f.Trigger, Function() f.IsDisposed Or Not f.Visible, 5)
             I_CAN.SendFunTask(80, 9299, CShort(0))
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Ignition_charge_test_calibrates_the_voltage_monitor()
+        I_CAN.Clay = 0
+        Dim f As New C_KXW()
+        f.Show()
+        Assert.True(Run(f.Trigger, Function() f.PnlK321.Enabled))
+        ' Confirmed by the operator; module 88 reports its safety switch closed.
+        f.CmdHV_start.PerformClick()
+        Assert.True(Run(f.Trigger, Function() Val(f.lb_current.Text) > 300))
+        f.CmdHV_stop.PerformClick()
+        ' The charge is held (CNO only) while the operator measures it.
+        Assert.True(Run(f.Trigger, Function() ModuleValue(88, 9300) = 128))
+        Dim raw As Integer = ModuleValue(88, 9634)
+        f.txt_new.Text = "500"
+        f.CmdHV_OK.PerformClick()
+        Assert.True(Run(f.Trigger, Function() f.CmdHV_start.Visible And Not f.CmdHV_cancel.Visible))
+        Assert.Equal(3, ModuleValue(88, 5539))
+        Assert.True(I_CAN.ReadFunTask(88, 17828))
+        Assert.Equal(500 / raw, I_CAN.comSingle, 3)
+        Close_Setup(f, f.Trigger)
+    End Sub
+
+    <Fact>
+    Public Sub Ignition_spark_test_charges_to_the_set_point_and_fires()
+        I_CAN.Clay = 0
+        Dim f As New C_KXW()
+        f.Show()
+        Assert.True(Run(f.Trigger, Function() f.PnlK321.Enabled))
+        f.Cbo_energy.SelectedIndex = 1
+        f.Cmd_Spark.PerformClick()
+        ' 345 V is reached after about 1.4 s; then the gate fires and the screen returns to idle.
+        Assert.True(Run(f.Trigger, Function() f.Lbs_percent_time1.Text = "time [s]"))
+        Assert.Equal("1", f.Lbs_percent_time.Text)
+        Assert.True(Run(f.Trigger, Function() Not f.CmdS_cancel.Visible And f.Cmd_Spark.Enabled))
+        ' Only the confirmation: the safety switch is closed and the wire connected.
+        Assert.Equal({"Check Spark?"}, messages)
+        Close_Setup(f, f.Trigger)
     End Sub
 End Class
