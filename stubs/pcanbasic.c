@@ -14,7 +14,8 @@
  * echoed. While the bus is idle each module sends its status frames (CAN_STAT) every 200 ms,
  * which is how the program finds it. Other module numbers never answer. Module 88 also plays
  * the ignition unit: its safety switch and wire inputs, a capacitor charged and fired as its
- * outputs and remote-control state say (see the block before CAN_Initialize).
+ * outputs and remote-control state say; module 80 fills sphere and storage to the set points and
+ * runs a test, its curve taken from SimCurve.dat (see the block before CAN_Initialize).
  */
 #include <stdint.h>
 #include <stdio.h>
@@ -109,8 +110,10 @@ static cell *find_cell(cell *c, int *n, uint32_t addr, int add)
 
 static void start80(module *m);                     /* the apparatus of module 80, below command() */
 static int command80(module *m, int cmd, int val);
-static void start88(module *m);                     /* the ignition module and the test run, before CAN_Initialize */
+static void start88(module *m);                     /* module 88 and the test run, before CAN_Initialize */
 static void run(void);
+static void written(module *m, int fun);
+static uint8_t *sram80(int sub, int addr, uint8_t *p);
 
 static void start(void)
 {
@@ -383,6 +386,7 @@ static void answer(const TPCANMsg *t)
         p = c ? c->v : sub < 0x70 ? NULL : zero;
         break;
     }
+    if (sub >= 0x70 && m == &mods[0]) p = sram80(sub, d[2] << 8 | d[3], p);
     if (!p) return;
     if (sub < 0x40) {
         if (t->LEN < 4 + n) return;
@@ -390,40 +394,60 @@ static void answer(const TPCANMsg *t)
         if (n == 1) p[1] = p[2] = p[3] = 0;
         if (n == 2) p[2] = p[3] = 0;
         if ((sub & 0xF0) == 0x00 && m == &mods[0]) written80(m, d[2] << 8 | d[3]);
+        if ((sub & 0xF0) == 0x00) written(m, d[2] << 8 | d[3]);
     }
     r[0] = (uint8_t)(sub | 0x80); r[1] = d[1]; r[2] = d[2]; r[3] = d[3];
     to_bus(r + 4, p, n);
     queue(0x500 + (t->ID & 0x7F), r, 4 + n);
 }
 
-/* The ignition module 88 and the test run: module 88 charges its capacitor and fires the spark,
- * module 80 runs a test when the program starts one. run() moves both to the present time; it
- * runs before each answer and each round of status frames.
- * Module 88: inputs FUN 9299 (b0 safety switch closed, b3 wire connected), reported as the status
+/* The ignition module 88 and the test run: module 88 charges its capacitor and fires the spark;
+ * module 80 fills sphere and storage to the set points and runs a test, recording the pressure
+ * curve in its data memory. run() moves both to the present time before each answer and each
+ * round of status frames; written() takes the program's writes.
+ * Module 88: inputs FUN 9299 (b0 safety switch closed, b3 wire connected), sent as the status
  * byte of its FUN 17825 frame; outputs FUN 9300 as C_KXW sets them (SNC 64, CNO 128, GATE 256,
  * ENA 512). With ENA and CNO on, the charger raises the capacitor by HV_RATE volts a second up to
  * HV_MAX; GATE fires the spark, which empties it; with SNC and CNO both off it is shorted. The
  * monitor reads the voltage as a raw count FUN 9634 (HV_COUNT volts a count), and FUN 17825 is
  * that count times the calibration gain FUN 17828. In remote control (the state FUN 5536, sent as
- * the status byte of the FUN 17829 frame: 0 off, 1 wait, 2 charge, 3 loaded, 4 delay, 5 spark,
- * 6 final) the module drives its relays itself: a new set point FUN 17829 turns off into wait,
- * charge runs up to the set point and then reports loaded, and the test run below fires it. */
+ * the status byte of the FUN 17829 frame: 0 off, 1 wait, 2 charge, 3 loaded, 4 delay, 6 final)
+ * the module drives its relays itself up to the spark: a set point FUN 17829 written when off or
+ * final makes it wait, charge (5536 = 2 from the program) runs up to the set point and then
+ * reports loaded, the start of a test run puts it into the delay, and the ignition fires it.
+ * Module 80, automatic filling: while the program holds process control (FUN 5453 = 2), a level
+ * control started with 1 in FUN 5494 (sphere, type 5492, set point 17772) or 5495 (storage, type
+ * 5493, set point 17773, mbar) opens the valve of its type (as a flow pulse does) until the
+ * pressure has passed the set point, then closes it and reports 20. The hand-operated flaps are
+ * turned as the operator does in a test run: the right one (sphere line) closed a second after
+ * both level controls are deselected, the left one (outlet) opened when the test run ends, both
+ * back when the program returns the controller to auto mode (FUN 5447 = 1).
+ * Module 80, test run (type written to FUN 8497): FUN 5447 shows 0 while it runs. The storage is
+ * dispersed into the sphere (AV) after TD ms, and the ignition follows the ignition delay FUN
+ * 17727 later (module 88 sparks if loaded). The pressure curve is the reference curve of
+ * SimCurve.dat in the program folder (1 m3 for type 843, no concentration for 844, dust
+ * otherwise), set on the sphere's pressure before the test; its samples (5 a millisecond, mbar
+ * over the air, channel A in the high half) fill the data memory from address 0 in steps of 4.
+ * A second after the start the controller has evaluated it into FUN 9538 and 17703 .. 17729
+ * (initial and ignition pressure, peak and its time, steepest rise over 1 and 2 ms and where)
+ * and reports 1 in FUN 5447. */
 #define HV_RATE 250.0
 #define HV_MAX 1100.0
 #define HV_COUNT 1.306
+#define TD 10
+#define CURVE_MAX 15001
 static struct {
     double t;                                       /* time the state was last moved to */
     double u;                                       /* capacitor voltage */
-    uint32_t vctrl;                                 /* last set point seen, as stored */
 } a88;
-
-static double fun_f(module *m, int fun)
-{
-    uint32_t u = get_fun(m, fun);
-    float f;
-    memcpy(&f, &u, 4);
-    return f;
-}
+static struct {
+    int filled;                                     /* a level control reached its set point */
+    double deselect;                                /* both level controls deselected at, or 0 */
+    double start;                                   /* test run started at, or 0 */
+    int kswi, av, fired, n;                         /* type, AV open, ignited, samples recorded */
+    double pa;                                      /* sphere over the air before the test, mbar */
+    int16_t c[2][CURVE_MAX];                        /* the curve, channel A and B */
+} run80;
 
 static void start88(module *m)
 {
@@ -435,16 +459,12 @@ static void ignition88(double t)
 {
     module *m = &mods[1];
     int out = get_fun(m, 9300), state = get_fun(m, 5536);
-    double dt = a88.t ? t - a88.t : 0, vctrl = fun_f(m, 17829);
+    double dt = a88.t ? t - a88.t : 0;
     a88.t = t;
-    if (get_fun(m, 17829) != a88.vctrl) {           /* a new set point */
-        a88.vctrl = get_fun(m, 17829);
-        if (state == 0 && vctrl > 0) set_fun(m, 5536, state = 1);
-    }
-    if (state >= 2 && state <= 6) {                 /* remote control */
+    if (state >= 2 && state <= 5) {                 /* remote control */
         if (state == 2) {
             a88.u += HV_RATE * dt;
-            if (a88.u >= vctrl) { a88.u = vctrl; set_fun(m, 5536, 3); }
+            if (a88.u >= get_funf(m, 17829)) { a88.u = get_funf(m, 17829); set_fun(m, 5536, 3); }
         }
     } else if (out & 0x100) {
         a88.u = 0;                                  /* GATE: the spark */
@@ -455,13 +475,155 @@ static void ignition88(double t)
         a88.u = 0;
     }
     set_fun(m, 9634, (int)(a88.u / HV_COUNT + 0.5));
-    set_fun(m, 17825, get_fun(m, 9634) * fun_f(m, 17828));
+    set_fun(m, 17825, get_fun(m, 9634) * get_funf(m, 17828));
+}
+
+static void level80(double t)
+{
+    module *m = &mods[0];
+    int i, type, step, bit;
+    double p, sp;
+    for (i = 0; i < 2; i++) {
+        type = get_fun(m, 5492 + i); step = get_fun(m, 5494 + i);
+        bit = type >= 1 && type <= 5 ? pulse_bit[type] : 0;
+        if (get_fun(m, 5453) != 2 || !bit || (step != 1 && step != 2)) continue;
+        p = get_funf(m, i ? 17547 : 17562); sp = get_funf(m, i ? 17773 : 17772);
+        if (step == 1) {
+            set_fun(m, 9300, get_fun(m, 9300) | bit);
+            set_fun(m, 5494 + i, 2);
+        } else if (type == 1 ? p < sp : p > sp) {
+            set_fun(m, 9300, get_fun(m, 9300) & ~bit);
+            set_fun(m, 5494 + i, 20);
+            run80.filled = 1;
+        }
+    }
+    if (run80.deselect && t - run80.deselect >= 1) {
+        a80.in &= ~0x20;
+        run80.deselect = 0;
+    }
+}
+
+/* the reference curve ix of SimCurve.dat: per curve a 2000-byte record, then A and B as counts
+ * and samples */
+static int read_curve(int ix)
+{
+    FILE *f = fopen("SimCurve.dat", "rb");
+    int32_t count = 0, n = 0;
+    int ok = f && fread(&count, 4, 1, f) == 1 && count > ix;
+    for (int k = 0; ok && k <= ix; k++)
+        for (int ch = 0; ok && ch < 2; ch++) {
+            if (ch == 0) ok = fseek(f, 2000, SEEK_CUR) == 0;
+            ok = ok && fread(&n, 4, 1, f) == 1 && n >= 0 && n <= CURVE_MAX;
+            if (ok && k == ix) ok = fread(run80.c[ch], 2, n, f) == (size_t)n;
+            else if (ok) ok = fseek(f, 2L * n, SEEK_CUR) == 0;
+        }
+    if (f) fclose(f);
+    return ok ? n : 0;
+}
+
+/* evaluation of channel ch: results in FUN base + ch, base + 2 + ch ... as the program reads them */
+static void evaluate(module *m, int ch, int tz)
+{
+    int16_t *c = run80.c[ch];
+    int i, top = 0, sa = 0, sb = 0, ia = 0, ib = 0, z = 5 * tz < run80.n ? 5 * tz : 0;
+    for (i = 1; i < run80.n; i++) if (c[i] > c[top]) top = i;
+    for (i = z; i + 10 < run80.n && i < top; i++) {
+        if (c[i + 5] - c[i] > sa) { sa = c[i + 5] - c[i]; ia = i; }
+        if (c[i + 10] - c[i] > sb) { sb = c[i + 10] - c[i]; ib = i; }
+    }
+    set_fun(m, 17703 + ch, c[0] / 1000.0);          /* Pa */
+    set_fun(m, 17705 + ch, c[z] / 1000.0);          /* Pz */
+    set_fun(m, 17709 + ch, TD);                     /* td */
+    set_fun(m, 17711 + ch, (ia + 2.5) / 5);         /* steepest rise over 1 ms: where, pressure */
+    set_fun(m, 17715 + ch, (c[ia] + c[ia + 5] - 2 * c[z]) / 2000.0);
+    set_fun(m, 17713 + ch, (ib + 5) / 5.0);         /* over 2 ms */
+    set_fun(m, 17717 + ch, (c[ib] + c[ib + 10] - 2 * c[z]) / 2000.0);
+    set_fun(m, 17719 + ch, (c[top] - c[z]) / 1000.0);   /* Pex and its time */
+    set_fun(m, 17721 + ch, top / 5.0);
+    set_fun(m, 17723 + ch, sa);                     /* bar/s: mbar a ms */
+    set_fun(m, 17725 + ch, sb / 2);
+}
+
+static void testrun80(double t)
+{
+    module *m = &mods[0], *k = &mods[1];
+    double s = t - run80.start;
+    int tv = (int)get_funf(m, 17727), ch, i;
+    if (!run80.start) return;
+    if (!run80.av && !run80.fired && s >= TD / 1000.0) {
+        set_fun(m, 9300, get_fun(m, 9300) | 4);     /* disperse */
+        run80.av = 1;
+        if (s >= (TD + tv) / 1000.0)                /* all of it since the last call */
+            for (i = 0; i < tv; i++) flow80(m, 0.001);
+    }
+    if (!run80.fired && s >= (TD + tv) / 1000.0) {
+        set_fun(m, 9300, get_fun(m, 9300) & ~4);
+        run80.av = 0; run80.fired = 1;
+        if (get_fun(k, 5536) == 4) {                /* module 88 sparks */
+            a88.u = 0;
+            set_fun(k, 5536, 6);
+        }
+    }
+    if (s < 1) return;
+    run80.n = read_curve(run80.kswi == 843 ? 4 : run80.kswi == 844 ? 1 : 2);
+    if (!run80.n) {                                 /* no reference curve: no explosion */
+        run80.n = 1001;
+        memset(run80.c, 0, sizeof run80.c);
+    }
+    for (ch = 0; ch < 2; ch++) {                    /* set on the sphere's pressure */
+        int16_t shift = (int16_t)(run80.pa - run80.c[ch][0]);
+        for (i = 0; i < run80.n; i++) run80.c[ch][i] += shift;
+        evaluate(m, ch, TD + tv);
+    }
+    set_fun(m, 9538, 200);                          /* resolution: 200 us a sample */
+    set_fun(m, 17729, TD + tv);
+    set_fun(m, 9541, tv);                           /* AV open, ms */
+    set_fun(m, 5447, 1);
+    a80.in |= 0x10;
+    run80.start = 0;
 }
 
 static void run(void)
 {
     double t = now_s();
     ignition88(t);
+    level80(t);
+    testrun80(t);
+}
+
+/* a FUN written by the program */
+static void written(module *m, int fun)
+{
+    if (m == &mods[1]) {
+        if (fun == 17829 && (get_fun(m, 5536) == 0 || get_fun(m, 5536) == 6)) set_fun(m, 5536, 1);
+        return;
+    }
+    if ((fun == 5492 || fun == 5493) && run80.filled && !get_fun(m, 5492) && !get_fun(m, 5493)) {
+        run80.deselect = now_s();
+        run80.filled = 0;
+    }
+    if (fun == 5447 && get_fun(m, 5447) == 1) {     /* auto mode: the flaps back for the next test */
+        a80.in = (a80.in & ~0x10) | 0x20;
+        run80.deselect = 0;
+    }
+    if (fun == 8497) {
+        run80.start = now_s(); run80.kswi = get_fun(m, 8497);
+        run80.av = run80.fired = run80.n = 0;
+        run80.pa = get_funf(m, 17562) - 1013.25;
+        set_fun(m, 5447, 0);
+        if (get_fun(&mods[1], 5536) == 3) set_fun(&mods[1], 5536, 4);
+    }
+}
+
+/* a read of the data memory: bank 0 holds the recorded curve */
+static uint8_t *sram80(int sub, int addr, uint8_t *p)
+{
+    static uint8_t v[4];
+    int i = addr / 4;
+    if ((sub & 0x0C) || addr % 4 || i >= run80.n) return p;
+    v[0] = (uint8_t)run80.c[1][i]; v[1] = (uint8_t)(run80.c[1][i] >> 8);
+    v[2] = (uint8_t)run80.c[0][i]; v[3] = (uint8_t)(run80.c[0][i] >> 8);
+    return v;
 }
 
 uint32_t CAN_Initialize(uint8_t Channel, uint16_t Btr0Btr1, uint8_t HwType, uint32_t IOPort, uint16_t Interrupt)

@@ -335,4 +335,38 @@ Public Class CanJobsTests
         Assert.Equal({"Check Spark?"}, messages)
         Close_Setup(f, f.Trigger)
     End Sub
+
+
+    ' A test as CmdNext runs it on the apparatus: the operator picks the wire igniter of module 88
+    ' at 1 kJ and no cleaning, and confirms every OK; the controller fills sphere and storage, the
+    ' ignition module charges, the test runs and its curve comes from the controller's memory.
+    <Fact>
+    Public Sub Next_test_on_the_apparatus_appends_a_test_with_its_curve()
+        JobsTests.Started(False)
+        Assert.Equal(I_CAN.COM_is_open, I_CAN.commState)
+        Dim f As K_NEXT = Global.TELTEFEN.My.MyProject.Forms.K_NEXT
+        f.Show()
+        f.Cbogm3.Text = "  500"
+        f.CboSource.SelectedIndex = 2
+        JobsTests.Raise(f.CboSource, "OnSelectionChangeCommitted")
+        f.CboWire.SelectedIndex = 2
+        f.ChkClean.Checked = False
+        Assert.True(Run(f.Trigger, Function()
+                                       If f.Bu1.ImageIndex >= 2 Then JobsTests.Raise(f.Bu1, "OnMouseClick")
+                                       Return f.IsDisposed OrElse Not f.Visible
+                                   End Function, 60))
+        Assert.Equal(1, Kglobal.TestCnt)
+        With Ktests(1)
+            Assert.True(.valid And .with_curve)
+            Assert.Equal(4, .IgnSource)
+            Assert.Equal(1000.0F, .IE)
+            Assert.True(.PvEffVac < 413 And .PzEffAir > 21010)
+            Assert.True(.Pm > 0 And .dPdt > 0)
+            Assert.True(.pressure_A.Max > 1000)
+        End With
+        Assert.Equal(300, Audit(Kglobal.last_audit).audit_code)
+        Dim pm As Single = Ktests(1).Pm
+        Assert.True(K_FILE_8.K78_File_Read(K_GBL.DefPathFile))
+        Assert.Equal(pm, Ktests(1).Pm)
+    End Sub
 End Class

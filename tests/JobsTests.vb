@@ -2,11 +2,14 @@
 ' apparatus after the start-up sequence.
 Public Class JobsTests
 
-    ' Start_Program on a new folder (simulated apparatus, automatic login), then a new test file.
-    Private Shared Function Started() As String
+    ' Start_Program on a new folder (simulated apparatus, or the apparatus on CAN device 1;
+    ' automatic login), then a new test file.
+    Friend Shared Function Started(Optional ByVal simulated As Boolean = True) As String
         Dim dir As String = StartTests.Set_Up_Folder()
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SimCurve.dat"), Path.Combine(dir, "SimCurve.dat"))
         K_USER.Windows_Dialog = False
+        K_USER.simulated = simulated
+        If Not simulated Then K_USER.Device_ID = 1
         K_USER.USER_Write_File()
         Assert.True(Global.TELTEFEN.My.MyApplication.Start_Program(dir))
         K_GBL.viewer = False
@@ -69,7 +72,7 @@ Public Class JobsTests
         End Try
     End Sub
 
-    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, Optional ByVal arg As EventArgs = Nothing)
+    Friend Shared Sub Raise(ByVal c As Control, ByVal name As String, Optional ByVal arg As EventArgs = Nothing)
         Dim m As MethodInfo = c.GetType.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance)
         m.Invoke(c, {If(arg, If(name = "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0), EventArgs.Empty))})
     End Sub
