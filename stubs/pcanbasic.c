@@ -420,8 +420,9 @@ static void answer(const TPCANMsg *t)
  * 5493, set point 17773, mbar) opens the valve of its type (as a flow pulse does) until the
  * pressure has passed the set point, then closes it and reports 20. The hand-operated flaps are
  * turned as the operator does in a test run: the right one (sphere line) closed a second after
- * both level controls are deselected, the left one (outlet) opened when the test run ends, both
- * back when the program returns the controller to auto mode (FUN 5447 = 1).
+ * both level controls are deselected, the left one (outlet) opened when the test run ends, the
+ * right one opened again when a rinse then opens AV, both back when the program returns the
+ * controller to auto mode (FUN 5447 = 1).
  * Module 80, test run (type written to FUN 8497): FUN 5447 shows 0 while it runs. The storage is
  * dispersed into the sphere (AV) after TD ms, and the ignition follows the ignition delay FUN
  * 17727 later (module 88 sparks if loaded). The pressure curve is the reference curve of
@@ -602,6 +603,8 @@ static void written(module *m, int fun)
         run80.deselect = now_s();
         run80.filled = 0;
     }
+    if (fun == 9300 && (get_fun(m, 9300) & 4) && (a80.in & 0x30) == 0x10)
+        a80.in |= 0x20;                             /* the rinse blows through: right flap open */
     if (fun == 5447 && get_fun(m, 5447) == 1) {     /* auto mode: the flaps back for the next test */
         a80.in = (a80.in & ~0x10) | 0x20;
         run80.deselect = 0;
