@@ -12,10 +12,15 @@
  * starting from the identity and firmware values below. Frames are answered as I_CAN decodes
  * them: every write is stored and every read answered from what is stored; flash frames are
  * echoed. While the bus is idle each module sends its status frames (CAN_STAT) every 200 ms,
- * which is how the program finds it. Other module numbers never answer. Module 88 also plays
- * the ignition unit: its safety switch and wire inputs, a capacitor charged and fired as its
- * outputs and remote-control state say; module 80 fills sphere and storage to the set points and
- * runs a test, its curve taken from SimCurve.dat (see the block before CAN_Initialize).
+ * which is how the program finds it. Other module numbers never answer.
+ * Module 80 also plays the apparatus behind it (block after command()): its outputs (FUN 9300)
+ * open valves that move the sphere's and the storage's pressures in time, it runs the flow
+ * pulses, reports its inputs (FUN 9299), heats the sphere and reads its RTD, counts the charge
+ * amplifiers' samples and answers the IO-Link device-info request from each port's identity.
+ * Module 88 also plays the ignition unit: its safety switch and wire inputs, a capacitor charged
+ * and fired as its outputs and remote-control state say; module 80 also fills sphere and storage
+ * to the set points and runs a test, its curve taken from SimCurve.dat (block before
+ * CAN_Initialize).
  */
 #include <stdint.h>
 #include <stdio.h>
@@ -228,8 +233,9 @@ static void command(module *m, int cmd, int val)
  * FUN 17583 the RTD reads as a raw count in FUN_RTD_raw &H24B0. The inputs in FUN 9299 are the
  * apparatus's side (bits as bit_SES .. bit_FBIO, low = active): the hand-operated flaps are
  * set with the sphere line open (left closed, right open), the safety switch closed, no button
- * pressed, igniters not fitted, supply on. A flow pulse (FUN 5494 or 5495 set to 30) opens the
- * valve of the type in 5492/5493 for the time in 9586/9587 (10 ms units) and then reports 40.
+ * pressed, the igniter feedback low and the supply on. A flow pulse (FUN 5494 or 5495 set to
+ * 30) opens the valve of the type in 5492/5493 for the time in 9586/9587 (10 ms units) and then
+ * reports 40.
  * Command 849 (LV demand) starts the charge amplifiers' sample counter FUN &H2560 at 100 per
  * second. The IO-Link master answers the device-info request (0x20) on its byte channel from
  * each port's stored identity. apparatus80() moves everything to the present time; it runs
