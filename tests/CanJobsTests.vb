@@ -376,4 +376,77 @@ Public Class CanJobsTests
             Run(f.Trigger, Function() f.IsDisposed Or Not f.Visible, 5)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Ignition_charge_test_calibrates_the_voltage_monitor()
+        I_CAN.Clay = 0
+        Dim f As New C_KXW()
+        f.Show()
+        Assert.True(Run(f.Trigger, Function() f.PnlK321.Enabled))
+        ' Confirmed by the operator; module 88 reports its safety switch closed.
+        f.CmdHV_start.PerformClick()
+        Assert.True(Run(f.Trigger, Function() Val(f.lb_current.Text) > 300))
+        f.CmdHV_stop.PerformClick()
+        ' The charge is held (CNO only) while the operator measures it.
+        Assert.True(Run(f.Trigger, Function() ModuleValue(88, 9300) = 128))
+        Dim raw As Integer = ModuleValue(88, 9634)
+        f.txt_new.Text = "500"
+        f.CmdHV_OK.PerformClick()
+        Assert.True(Run(f.Trigger, Function() f.CmdHV_start.Visible And Not f.CmdHV_cancel.Visible))
+        Assert.Equal(3, ModuleValue(88, 5539))
+        Assert.True(I_CAN.ReadFunTask(88, 17828))
+        Assert.Equal(500 / raw, I_CAN.comSingle, 3)
+        Close_Setup(f, f.Trigger)
+    End Sub
+
+    <Fact>
+    Public Sub Ignition_spark_test_charges_to_the_set_point_and_fires()
+        I_CAN.Clay = 0
+        Dim f As New C_KXW()
+        f.Show()
+        Assert.True(Run(f.Trigger, Function() f.PnlK321.Enabled))
+        f.Cbo_energy.SelectedIndex = 1
+        f.Cmd_Spark.PerformClick()
+        ' 345 V is reached after about 1.4 s; then the gate fires and the screen returns to idle.
+        Assert.True(Run(f.Trigger, Function() f.Lbs_percent_time1.Text = "time [s]"))
+        Assert.Equal("1", f.Lbs_percent_time.Text)
+        Assert.True(Run(f.Trigger, Function() Not f.CmdS_cancel.Visible And f.Cmd_Spark.Enabled))
+        ' Only the confirmation: the safety switch is closed and the wire connected.
+        Assert.Equal({"Check Spark?"}, messages)
+        Close_Setup(f, f.Trigger)
+    End Sub
+
+
+    ' A test as CmdNext runs it on the apparatus: the operator picks the wire igniter of module 88
+    ' at 1 kJ and no cleaning, and confirms every OK; the controller fills sphere and storage, the
+    ' ignition module charges, the test runs and its curve comes from the controller's memory.
+    <Fact>
+    Public Sub Next_test_on_the_apparatus_appends_a_test_with_its_curve()
+        JobsTests.Started(False)
+        Assert.Equal(I_CAN.COM_is_open, I_CAN.commState)
+        Dim f As K_NEXT = Global.TELTEFEN.My.MyProject.Forms.K_NEXT
+        f.Show()
+        f.Cbogm3.Text = "  500"
+        f.CboSource.SelectedIndex = 2
+        JobsTests.Raise(f.CboSource, "OnSelectionChangeCommitted")
+        f.CboWire.SelectedIndex = 2
+        f.ChkClean.Checked = False
+        Assert.True(Run(f.Trigger, Function()
+                                       If f.Bu1.ImageIndex >= 2 Then JobsTests.Raise(f.Bu1, "OnMouseClick")
+                                       Return f.IsDisposed OrElse Not f.Visible
+                                   End Function, 60))
+        Assert.Equal(1, Kglobal.TestCnt)
+        With Ktests(1)
+            Assert.True(.valid And .with_curve)
+            Assert.Equal(4, .IgnSource)
+            Assert.Equal(1000.0F, .IE)
+            Assert.True(.PvEffVac < 413 And .PzEffAir > 21010)
+            Assert.True(.Pm > 0 And .dPdt > 0)
+            Assert.True(.pressure_A.Max > 1000)
+        End With
+        Assert.Equal(300, Audit(Kglobal.last_audit).audit_code)
+        Dim pm As Single = Ktests(1).Pm
+        Assert.True(K_FILE_8.K78_File_Read(K_GBL.DefPathFile))
+        Assert.Equal(pm, Ktests(1).Pm)
+    End Sub
 End Class
