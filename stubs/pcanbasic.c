@@ -238,8 +238,8 @@ static void command(module *m, int cmd, int val)
  * reports 40.
  * Command 849 (LV demand) starts the charge amplifiers' sample counter FUN &H2560 at 100 per
  * second. The IO-Link master answers the device-info request (0x20) on its byte channel from
- * each port's stored identity. apparatus80() moves everything to the present time; it runs
- * before each answer and each round of status frames. */
+ * each port's stored identity. apparatus80() moves everything to the present time; run() calls
+ * it before each answer and each read. */
 #define AMBIENT 21.45
 static const struct { int bit, storage; double source, tau; } valves80[] = {
     { 64, 0, 0, 10 },                               /* VAC: the vacuum line */
@@ -399,7 +399,6 @@ static void answer(const TPCANMsg *t)
         from_bus(p, d + 4, n);
         if (n == 1) p[1] = p[2] = p[3] = 0;
         if (n == 2) p[2] = p[3] = 0;
-        if ((sub & 0xF0) == 0x00 && m == &mods[0]) written80(m, d[2] << 8 | d[3]);
         if ((sub & 0xF0) == 0x00) written(m, d[2] << 8 | d[3]);
     }
     r[0] = (uint8_t)(sub | 0x80); r[1] = d[1]; r[2] = d[2]; r[3] = d[3];
@@ -409,8 +408,8 @@ static void answer(const TPCANMsg *t)
 
 /* The ignition module 88 and the test run: module 88 charges its capacitor and fires the spark;
  * module 80 fills sphere and storage to the set points and runs a test, recording the pressure
- * curve in its data memory. run() moves both to the present time before each answer and each
- * round of status frames; written() takes the program's writes.
+ * curve in its data memory. run() moves both, with module 80's apparatus, to the present time
+ * before each answer and each read; written() takes the program's writes.
  * Module 88: inputs FUN 9299 (b0 safety switch closed, b3 wire connected), sent as the status
  * byte of its FUN 17825 frame; outputs FUN 9300 as C_KXW sets them (SNC 64, CNO 128, GATE 256,
  * ENA 512). With ENA and CNO on, the charger raises the capacitor by HV_RATE volts a second up to
@@ -593,6 +592,7 @@ static void testrun80(double t)
 static void run(void)
 {
     double t = now_s();
+    apparatus80(t);
     ignition88(t);
     level80(t);
     testrun80(t);
@@ -601,6 +601,7 @@ static void run(void)
 /* a FUN written by the program */
 static void written(module *m, int fun)
 {
+    if (m == &mods[0]) written80(m, fun);
     if (m == &mods[1]) {
         if (fun == 17829 && (get_fun(m, 5536) == 0 || get_fun(m, 5536) == 6)) set_fun(m, 5536, 1);
         return;
@@ -668,10 +669,9 @@ uint32_t CAN_Read(uint8_t Channel, TPCANMsg *MessageBuffer, TPCANTimestamp *Time
 {
     double t = now_s();
     if (Channel != USBBUS1 || !open_) return ERR_INITIALIZE;
-    apparatus80(t);
+    run();
     if (rxhead == rxtail && t - last_stat >= 0.2) {
         last_stat = t;
-        run();
         queue_status();
     }
     if (rxhead == rxtail) return ERR_QRCVEMPTY;
@@ -688,7 +688,6 @@ uint32_t CAN_Read(uint8_t Channel, TPCANMsg *MessageBuffer, TPCANTimestamp *Time
 uint32_t CAN_Write(uint8_t Channel, TPCANMsg *MessageBuffer)
 {
     if (Channel != USBBUS1 || !open_) return ERR_INITIALIZE;
-    apparatus80(now_s());
     answer(MessageBuffer);
     return ERR_OK;
 }
