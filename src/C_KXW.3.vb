@@ -284,6 +284,7 @@ Partial Friend Class C_KXW
         '
         If (Sstep > -1) Then Exit Sub
         Reset_caliState()
+        caliState = cIdle
         '
     End Sub
 

@@ -425,15 +425,17 @@ static void answer(const TPCANMsg *t)
  * 5493, set point 17773, mbar) opens the valve of its type (as a flow pulse does) until the
  * pressure has passed the set point, then closes it and reports 20. The hand-operated flaps are
  * turned as the operator does in a test run: the right one (sphere line) closed a second after
- * both level controls are deselected, the left one (outlet) opened when the test run ends, the
- * right one opened again when a rinse then opens AV, both back when the program returns the
- * controller to auto mode (FUN 5447 = 1).
- * Module 80, test run (type written to FUN 8497): FUN 5447 shows 0 while it runs. The storage is
- * dispersed into the sphere (AV) after TD ms, and the ignition follows the ignition delay FUN
- * 17727 later (module 88 sparks if loaded). The pressure curve is the reference curve of
- * SimCurve.dat in the program folder (1 m3 for type 843, no concentration for 844, dust
- * otherwise), set on the sphere's pressure before the test; its samples (5 a millisecond, mbar
- * over the air, channel A in the high half) fill the data memory from address 0 in steps of 4.
+ * both level controls are deselected, or, in a preparation by hand (green light on, FUN 5448 = 0),
+ * a second after the program clears the outputs (FUN 9300 = 0); the left one (outlet) opened when
+ * the test run ends, the right one opened again when a rinse then opens AV, both back when the
+ * program returns the controller to auto mode (FUN 5447 = 1).
+ * Module 80, test run (type written to FUN 8497): FUN 5447 shows 0 while it runs, and the green
+ * light is off (FUN 5448 = 1). The storage is dispersed into the sphere (AV) after TD ms, and the
+ * ignition follows the ignition delay FUN 17727 later (module 88 sparks if loaded). The pressure
+ * curve is the reference curve of SimCurve.dat in the program folder (1 m3 for type 843, no
+ * concentration for 844, dust otherwise), set on the sphere's pressure before the test; its
+ * samples (5 a millisecond, mbar over the air, channel A in the high half) fill the data memory
+ * from address 0 in steps of 4.
  * A second after the start the controller has evaluated it into FUN 9538 and 17703 .. 17729
  * (initial and ignition pressure, peak and its time, steepest rise over 1 and 2 ms and where)
  * and reports 1 in FUN 5447. */
@@ -448,6 +450,7 @@ static struct {
 } a88;
 static struct {
     int filled;                                     /* a level control reached its set point */
+    int manual;                                     /* green light on: preparation by hand */
     double deselect;                                /* both level controls deselected at, or 0 */
     double start;                                   /* test run started at, or 0 */
     int kswi, av, fired, n;                         /* type, AV open, ignited, samples recorded */
@@ -612,15 +615,18 @@ static void written(module *m, int fun)
     }
     if (fun == 9300 && (get_fun(m, 9300) & 4) && (a80.in & 0x30) == 0x10)
         a80.in |= 0x20;                             /* the rinse blows through: right flap open */
+    if (fun == 5448) run80.manual = get_fun(m, 5448) == 0;
+    if (fun == 9300 && run80.manual && !get_fun(m, 9300))   /* filled by hand: sphere line closed */
+        run80.deselect = now_s();
     if (fun == 5447 && get_fun(m, 5447) == 1) {     /* auto mode: the flaps back for the next test */
         a80.in = (a80.in & ~0x10) | 0x20;
-        run80.deselect = 0;
+        run80.deselect = run80.manual = 0;
     }
     if (fun == 8497) {
         run80.start = now_s(); run80.kswi = get_fun(m, 8497);
-        run80.av = run80.fired = run80.n = 0;
+        run80.av = run80.fired = run80.n = run80.manual = 0;
         run80.pa = get_funf(m, 17562) - 1013.25;
-        set_fun(m, 5447, 0);
+        set_fun(m, 5447, 0); set_fun(m, 5448, 1);
         if (get_fun(&mods[1], 5536) == 3) set_fun(&mods[1], 5536, 4);
     }
 }

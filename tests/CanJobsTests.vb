@@ -399,6 +399,23 @@ Public Class CanJobsTests
         Close_Setup(f, f.Trigger)
     End Sub
 
+    ' A charge cancelled by the operator leaves the screen idle: the charge test starts again.
+    <Fact>
+    Public Sub Ignition_charge_test_cancelled_can_be_started_again()
+        I_CAN.Clay = 0
+        Dim f As New C_KXW()
+        f.Show()
+        Assert.True(Run(f.Trigger, Function() f.PnlK321.Enabled))
+        f.CmdHV_start.PerformClick()
+        Assert.True(Run(f.Trigger, Function() Val(f.lb_current.Text) > 300))
+        f.CmdHV_cancel.PerformClick()
+        Assert.True(Run(f.Trigger, Function() Val(f.lb_current.Text) < 10))
+        f.CmdHV_start.PerformClick()
+        Assert.True(f.CmdHV_stop.Visible)
+        Assert.Equal(2, messages.Count)
+        Close_Setup(f, f.Trigger)
+    End Sub
+
     <Fact>
     Public Sub Ignition_spark_test_charges_to_the_set_point_and_fires()
         I_CAN.Clay = 0
@@ -448,5 +465,24 @@ Public Class CanJobsTests
         Dim pm As Single = Ktests(1).Pm
         Assert.True(K_FILE_8.K78_File_Read(K_GBL.DefPathFile))
         Assert.Equal(pm, Ktests(1).Pm)
+    End Sub
+
+    ' The same test prepared by hand ("automatic preparation" unticked): the operator confirms
+    ' each step, and closes the sphere line when the program clears the outputs.
+    <Fact>
+    Public Sub Next_test_prepared_by_hand_appends_a_test_with_its_curve()
+        JobsTests.Started(False)
+        Dim f As K_NEXT = Global.TELTEFEN.My.MyProject.Forms.K_NEXT
+        f.Show()
+        f.Cbogm3.Text = "  750"
+        f.ChkAuto.Checked = False
+        f.ChkClean.Checked = False
+        Assert.True(Run(f.Trigger, Function()
+                                       If f.Bu1.ImageIndex >= 2 Then JobsTests.Raise(f.Bu1, "OnMouseClick")
+                                       Return f.IsDisposed OrElse Not f.Visible
+                                   End Function, 60))
+        Assert.Equal(1, Kglobal.TestCnt)
+        Assert.True(Ktests(1).valid And Ktests(1).with_curve)
+        Assert.True(Ktests(1).pressure_A.Max > 1000)
     End Sub
 End Class
