@@ -84,6 +84,14 @@ Public Class CanJobsTests
         o.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, {o, e})
     End Sub
 
+    ' The operator confirms every OK of K_NEXT until it closes.
+    Private Shared Function Confirm_Until_Closed(ByVal f As K_NEXT) As Boolean
+        Return Run(f.Trigger, Function()
+                                  If f.Bu1.ImageIndex >= 2 Then JobsTests.Raise(f.Bu1, "OnMouseClick")
+                                  Return f.IsDisposed OrElse Not f.Visible
+                              End Function, 60)
+    End Function
+
     ' Setup screens leave setup mode on close: the module is reset, then the form closes.
     Private Shared Sub Close_Setup(ByVal f As Form, ByVal trigger As Label)
         f.Close()
@@ -448,10 +456,7 @@ Public Class CanJobsTests
         JobsTests.Raise(f.CboSource, "OnSelectionChangeCommitted")
         f.CboWire.SelectedIndex = 2
         f.ChkClean.Checked = False
-        Assert.True(Run(f.Trigger, Function()
-                                       If f.Bu1.ImageIndex >= 2 Then JobsTests.Raise(f.Bu1, "OnMouseClick")
-                                       Return f.IsDisposed OrElse Not f.Visible
-                                   End Function, 60))
+        Assert.True(Confirm_Until_Closed(f))
         Assert.Equal(1, Kglobal.TestCnt)
         With Ktests(1)
             Assert.True(.valid And .with_curve)
@@ -477,10 +482,7 @@ Public Class CanJobsTests
         f.Cbogm3.Text = "  750"
         f.ChkAuto.Checked = False
         f.ChkClean.Checked = False
-        Assert.True(Run(f.Trigger, Function()
-                                       If f.Bu1.ImageIndex >= 2 Then JobsTests.Raise(f.Bu1, "OnMouseClick")
-                                       Return f.IsDisposed OrElse Not f.Visible
-                                   End Function, 60))
+        Assert.True(Confirm_Until_Closed(f))
         Assert.Equal(1, Kglobal.TestCnt)
         Assert.True(Ktests(1).valid And Ktests(1).with_curve)
         Assert.True(Ktests(1).pressure_A.Max > 1000)
