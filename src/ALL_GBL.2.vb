@@ -36,6 +36,8 @@ Partial Module ALL_GBL
         End Select
         lgBrush = New LinearGradientBrush(rect, colorA, colorB, mode)
         gr.FillRectangle(lgBrush, rect)
+        lgBrush.Dispose()
+        gr.Dispose()
         myPanel.BackgroundImage = bmp
     End Sub
 
@@ -66,6 +68,8 @@ Partial Module ALL_GBL
         End Select
         lgBrush = New LinearGradientBrush(myRect, colorA, colorB, mode)
         gr.FillRectangle(lgBrush, myRect)
+        lgBrush.Dispose()
+        gr.Dispose()
         myPanel.BackgroundImage = bmp
     End Sub
 
@@ -97,6 +101,8 @@ Partial Module ALL_GBL
         End Select
         lgBrush = New LinearGradientBrush(rect, colorA, colorB, mode)
         gr.FillRectangle(lgBrush, rect)
+        lgBrush.Dispose()
+        gr.Dispose()
         myForm.BackgroundImage = bmp
     End Sub
 
@@ -267,7 +273,7 @@ Partial Module ALL_GBL
     ''' </summary>
     Public Function Round_2(ByVal Mv As Double) As Double
         Try
-            Round_2 = CSng(Int(0.5 + Mv * 100)) / 100
+            Round_2 = Int(0.5 + Mv * 100) / 100
         Catch
             Round_2 = 0
         End Try
@@ -329,7 +335,7 @@ Partial Module ALL_GBL
         '
         If tmp <> "" Then
             Get_Path = System.IO.Path.GetDirectoryName(tmp)
-            If Not Get_Path.EndsWith("\") Then Get_Path &= "\"
+            If Get_Path <> "" AndAlso Not Get_Path.EndsWith("\") Then Get_Path &= "\"
         Else
             Get_Path = ""
         End If
