@@ -21,7 +21,8 @@ Partial Module ALL_GBL
     End Sub
 
     ''' <summary>
-    ''' Reads Update.dat into ldFile, copies the first last_read entries into myFile and returns
+    ''' Reads Update.dat into ldFile, copies the first entries (header count, at most the records
+    ''' found) into myFile and returns
     ''' True only when the record loop reached the end of the file. Layout: Int16 count at 0, OA
     ''' date Double at 2, Int16 at 10, string at 12, string at 64, then one 64-byte record per entry
     ''' starting at (ii + 4) * 64, so entry 1 starts at 320.
@@ -38,8 +39,8 @@ Partial Module ALL_GBL
             fs = New IO.FileStream(myPath_file, IO.FileMode.Open, IO.FileAccess.Read)
             reader = New IO.BinaryReader(fs)
             Update_Read_File = False
-            ' last_read is the entry count from the header. It decides how many entries are copied
-            ' into myFile below, whatever number of records the loop finds.
+            ' last_read is the entry count from the header. At most that many entries are copied
+            ' into myFile below, and never more than the number of records the loop finds.
             last_read = reader.ReadInt16
             last_update = Date.FromOADate(reader.ReadDouble)
             use_ftp = reader.ReadInt16
@@ -111,14 +112,14 @@ Partial Module ALL_GBL
             If fs IsNot Nothing Then fs.Close()
         End Try
         ' This runs after the Try, also after a failed read. myFile and ldFile have indices 0 to
-        ' 100, so a last_read above 100 throws here, outside the Try.
+        ' 100, so the copy is limited to the records found by the loop.
         newFile = 1
-        For ii = 1 To last_read
+        For ii = 1 To Math.Min(last_read, last_myFile)
             myFile(newFile) = ldFile(ii)
             newFile += 1
         Next
-        ' last_myFile ends equal to last_read when last_read is 0 or more, which replaces the
-        ' count found by the loop.
+        ' last_myFile ends as the smaller of last_read and the count found by the loop, so a
+        ' header count above the records present makes the file be rewritten.
         last_myFile = newFile - 1
         ' 
         If changed Or last_myFile < last_read Then Call Update_Write_File()
