@@ -88,7 +88,7 @@ Public Class ALL_INFO
         Style_all_gray_left.SelectionBackColor = cSettTitel
         Style_all_gray_left.SelectionForeColor = Color.Black
         '
-        ClipText = lbMe.Text & ":" & vbCrLf
+        ClipText = xInfo(254) & ":" & vbCrLf
 
         With fgInfo
             Setup_data(xInfo(534), "TELTEFEN 8.0")
