@@ -152,6 +152,8 @@ Public Class ALL_OPEN
             End With
 
         Catch ex As Exception
+            FgFiles.ResumeLayout()
+            All_MsgBox(ex.Message, MsgBoxStyle.Exclamation, "")
         End Try
     End Sub
 
