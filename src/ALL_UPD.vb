@@ -78,6 +78,7 @@ Friend Class ALL_UPD
         Update_modified = False
         Update_step = 0
         update_busy = False
+        prev_psw = K_GBL.psw
         LbMe.Text = xInfo(568) 'Software-Update
         Opt_Internet.Text = xInfo(262)
         Opt_Drive.Text = xInfo(131)
@@ -449,7 +450,8 @@ Friend Class ALL_UPD
             'liberation du WebStream
             If f_write_stream IsNot Nothing Then f_write_stream.Close()
             If f_read_stream IsNot Nothing Then f_read_stream.Close()
-            If use_ftp <> 1 And get_stream IsNot Nothing Then get_stream.Close()
+            If get_stream IsNot Nothing Then get_stream.Close()
+            If myWebResponse IsNot Nothing Then myWebResponse.Close()
         End Try
 
         update_busy = False
