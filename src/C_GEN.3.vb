@@ -629,7 +629,7 @@ Partial Module C_GEN
                 VxPx(141).descr = "request [45]"
                 VxPx(142).mnemo = "request_46(46)"
                 VxPx(142).descr = "request [46]"
-                VxPx(143).mnemo = "request_47(46)"
+                VxPx(143).mnemo = "request_47(47)"
                 VxPx(143).descr = "request [47]"
                 ' Response [n] takes slot 144 + n for all 48 entries, e.g. response [5] at 149 and
                 ' response [47] at 191. Every index is a literal, so moving either block means
