@@ -495,7 +495,7 @@ Partial Public Class C_IOL
             myCol = (.Width) / 66
             .SuspendLayout()
             .Rows.Clear()
-            .Rows.Add(9)
+            .Rows.Add(8)
             .Columns(0).Width = CInt(42 * myCol)
             .Columns(1).Width = CInt(24 * myCol)
             For y = 0 To 7
