@@ -54,12 +54,13 @@ Partial Public Class C_IOL
         End If
 
         ' Command 11 or 12 depending on ChkResetLV. The status reads below start only after 5454
-        ' polls back to 0, checked every 50 ms on the UI thread.
+        ' polls back to 0 or after 2 s, checked every 50 ms on the UI thread.
         If I_CAN.SendCommand(mi, 3, 900, IOL_command) Then
+            Dim Tcontrol As Long = RealTime(2)
             Do
                 Wait_ms(50)
                 I_CAN.ReadFunTask(mi, 5454)
-            Loop While I_CAN.comByte <> 0
+            Loop While I_CAN.comByte <> 0 And Now.Ticks < Tcontrol
 
             If I_CAN.ReadFunTask(mi, 5232) Then
                 LVA_status_1 = I_CAN.comByte
@@ -236,11 +237,12 @@ Partial Public Class C_IOL
                 If ISDU_Rindex(IsduNo) = 0 Then
 
                     ' A zero index ends this device's whole scan, not just the row, so later
-                    ' IOL_index entries are not read in this scan. ISDU_default is not cleared on
-                    ' this path.
+                    ' IOL_index entries are not read in this scan. ISDU_default is cleared on
+                    ' this path too.
                     myRefresh(IsduNo) = False
                     If myRefresh(0) = False And myRefresh(1) = False And
                    myRefresh(2) = False And myRefresh(3) = False Then Show_buttons(True)
+                    ISDU_default = False
                     IsduStep = 0
                     IsduPtr = 0
                     Exit Sub
@@ -380,6 +382,7 @@ Partial Public Class C_IOL
                             NeedSign = True
                         End If
                 End Select
+                If Not NeedSign Then repetitions = repetitions + 1
                 If NeedSign Or repetitions > 3 Then
                     'realign color
                     If myRow(IsduNo) <= myMaxVar(IsduNo) Then ' no more than a number of common lines
@@ -391,7 +394,7 @@ Partial Public Class C_IOL
                             ' Hands off to IOLstep 3 to write the default. Exit Sub leaves
                             ' IsduStep at 20 and IsduPtr unchanged, so this row is handled again
                             ' from case 20 once IOLstep is back at 0.
-                            If ISDU_default Then
+                            If ISDU_default And NeedSign Then
 
                                 Select Case ISDU_type
                                     Case 4 ' byte
@@ -422,7 +425,7 @@ Partial Public Class C_IOL
                         myRefresh(IsduNo) = False
                         If myRefresh(0) = False And myRefresh(1) = False And
                            myRefresh(2) = False And myRefresh(3) = False Then Show_buttons(True)
-                        ' ISDU_default is cleared only here, when a scan reaches its last row.
+                        ' ISDU_default is also cleared here, when a scan reaches its last row.
                         ISDU_default = False
                         IsduStep = 0
                         IsduPtr = 0
@@ -577,6 +580,9 @@ Partial Public Class C_IOL
                 myRefresh(1) = True
                 myRefresh(2) = True
                 myRefresh(3) = True
+            ElseIf myRefresh(0) = False And myRefresh(1) = False And
+                   myRefresh(2) = False And myRefresh(3) = False Then
+                Show_buttons(True)
             End If
             TriggerEnabled = True
         End If
