@@ -131,7 +131,8 @@ Module C_IOLAPI
                         Do
                             Wait_ms(50)
                             ReadFunTask(mi, 5454)
-                        Loop Until comByte = 0
+                        Loop Until comByte = 0 Or Now.Ticks > Tcontrol
+                        If comByte <> 0 Then Exit Do
                         ' ok is True only when register 5455 reads 0.
                         If ReadFunTask(mi, 5455) Then ok = (comByte = 0) : JJ = JJ + 1
                     End If
@@ -205,8 +206,8 @@ Module C_IOLAPI
                         If J > 1 And J < lenResp - 1 Then Resp(J) = comByte
                         J = J + 1
                     End If
-                    i = i + 1
                 End If
+                i = i + 1
             Loop Until i >= 47 Or J >= lenResp
             SendCommand(API_mi, tIsdu, 815, &H444)
             SendCommand(API_mi, tIsdu, 816, &H43B)
