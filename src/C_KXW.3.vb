@@ -376,6 +376,8 @@ Partial Friend Class C_KXW
             PnlIO.Enabled = True
             caliState = cIdle
             Tstep = 1
+        Else
+            CmdS_cancel.Visible = True
         End If
         '
     End Sub
