@@ -264,7 +264,7 @@ Partial Public Class C_TEC
         ' Byte 1 holds the packet length, checksum byte included. Below 3 nothing is sent and the
         ' function returns False.
         lenresp = sent_bytes(1)  '<- protocol: packet length
-        If lenresp >= 3 Then
+        If (lenresp >= 3) And (lenresp <= 48) Then
             '
             ' write data into memory
             Dim crc As Byte = 0
@@ -329,10 +329,9 @@ Partial Public Class C_TEC
                         End If
                         k = k + 1
                     End If
-                    ' i counts successful reads only, including skipped 85s. A failed read does
-                    ' not advance it.
-                    i = i + 1
                 End If
+                ' i counts every read attempt, including skipped 85s and failed reads.
+                i = i + 1
             Loop Until ((i >= 47) Or (k >= fcnt))
             SendCommand(mi, 3, 815, 1092)
             TEC_send_request_get_response = bOK
