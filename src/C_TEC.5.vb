@@ -180,7 +180,7 @@ Partial Public Class C_TEC
 
                         ' The length byte is 8 plus the number of data bytes: 4 bytes give 12, 2
                         ' give 10, and any other size falls back to a single byte and 9.
-                        Select Case GetInteger(CboBytes.SelectedText)
+                        Select Case GetInteger(CboBytes.Text)
                             Case 4
                                 i = GetInteger(TxtData.Text)
                                 ' Data also goes out high byte first: &H12345678 gives &H12, &H34,
