@@ -523,12 +523,13 @@ Partial Friend Class C_TORDAVEX
                                             RTD_raw_B += I_CAN.comShort
                                             tmp_RTD_cali += 1
                                         Case 19
-                                            RTD_raw_B += I_CAN.comShort
+                                            Dim raw_B As Long = RTD_raw_B + I_CAN.comShort
                                             ' When commState is 0, fixed raw sums are used instead
                                             ' of the readings.
                                             If I_CAN.commState = 0 Then
                                                 RTD_raw_A = 4660
                                                 RTD_raw_B = 30210
+                                                raw_B = RTD_raw_B
                                             End If
 
                                             Dim ptr_A, ptr_B As Integer
@@ -542,7 +543,7 @@ Partial Friend Class C_TORDAVEX
                                             ' and 6000, gain = 100 / 2000 = 0.05 and offset = 0.05
                                             ' * 4000 - 100 = 100. So gain * raw - offset gives 100
                                             ' at point A and 200 at point B.
-                                            new_gain = (ptr_B - ptr_A) / ((RTD_raw_B - RTD_raw_A) / 10)
+                                            new_gain = (ptr_B - ptr_A) / ((raw_B - RTD_raw_A) / 10)
                                             new_offset = new_gain * RTD_raw_A / 10 - ptr_A
                                             ' Offset and gain are sent first and cRTD_cali_access
                                             ' last, so the unit is marked calibrated only after
