@@ -87,9 +87,9 @@ Friend Class E_ESTIM
 		If IEL > 10000 Then message = xInfo(238) & "  /  " & LbIE.Text & "  > 10000 J"
 		If IEH > 10000 Then message = xInfo(237) & "  /  " & LbIE.Text & "  > 10000 J"
 		If IEE > 10000 Then message = xInfo(239) & "  /  " & LbIE.Text & "  > 10000 J"
-		' Together these require IEL <= IEH <= IEE, so the estimate always lies at or beyond the
+		' Together these require IEL < IEH <= IEE, so the estimate always lies at or beyond the
 		' higher measured energy.
-		If IEL > IEH Then message = xInfo(238) & "  >  " & xInfo(237)
+		If IEL >= IEH Then message = xInfo(238) & "  >=  " & xInfo(237)
 		If IEH > IEE Then message = xInfo(237) & "  >  " & xInfo(239)
 
 		If PL < 1 Then message = xInfo(238) & "  /  " & LbPmax.Text & "  < 1 bar"
