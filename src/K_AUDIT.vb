@@ -680,6 +680,7 @@ Module K_AUDIT
                 .Visible = True
             Else
                 ' With no user to show, the grid is left empty and hidden.
+                .ResumeLayout()
                 .Visible = False
             End If
         End With
