@@ -187,7 +187,7 @@ Friend Class K_CCTR
                 Unit_3.Visible = True
                 Pnl_Inp_3.Visible = True
 
-                Des_4.Text = xInfo(377)
+                Des_4.Text = xInfo(518)
                 Des_4.Visible = True
                 Txt_4.Text = ""
                 Txt_4.Visible = True
