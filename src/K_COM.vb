@@ -186,7 +186,7 @@ Friend Class K_COM
                         Rfail = Rfail + 1
                         Lb_is.Text = Stuff(comHx, 8)
                         Lb_is.Visible = True
-                        Lb_should.Text = Stuff(Hex(prevRndNum), 8)
+                        Lb_should.Text = Stuff(Hex(RndNum), 8)
                         Lb_should.Visible = True
 
                     End If
