@@ -145,6 +145,12 @@ Module K_CURVE
 		mi = 0 'screen
 		
 		mrec = K_MAIN.CuField.ClientRectangle
+		If Curve_Grf IsNot Nothing Then Curve_Grf.Dispose()
+		If Curve_Obj IsNot Nothing Then Curve_Obj.Dispose()
+		If Curve_Bmp IsNot Nothing Then
+			If K_MAIN.CuField.Image Is Curve_Bmp Then K_MAIN.CuField.Image = Nothing
+			Curve_Bmp.Dispose()
+		End If
 		' Bitmap throws ArgumentException if CuField has zero width or height.
 		Curve_Bmp = New Bitmap(mrec.Width, K_MAIN.CuField.ClientRectangle.Height)
 		Curve_Obj = K_MAIN.CuField.CreateGraphics
@@ -187,6 +193,7 @@ Module K_CURVE
 		K_GBL.scrSpaceSmall = K_GBL.scrSizeSmall.Width
 		
 		'Drawing pen
+		If rect_pen IsNot Nothing Then rect_pen.Dispose()
 		rect_pen = New Pen(Color.Black)
 	End Sub
 	
@@ -551,6 +558,7 @@ Module K_CURVE
 			'Limiting Curve Rectangle
 			p = New Pen(Color.Black, K_GRAPH.gridWidth(n))
 			obj.DrawRectangle(p, K_GRAPH.ggl(n), K_GRAPH.ggt(n), K_GRAPH.ggw(n), K_GRAPH.ggh(n))
+			p.Dispose()
 			
 		End If
 		

@@ -90,6 +90,15 @@ Module K_GRAPH
         'Panel width
         K_MAIN.PnlSG1.Width = CInt((K_MAIN.PnlTabGraph.Width - K_MAIN.PnlSG0.Width) / 2)
 
+        ' The bitmaps and graphics of an earlier call are released first.
+        K_MAIN.GrField0.Image = Nothing
+        K_MAIN.GrField1.Image = Nothing
+        For dest As Integer = 0 To 1
+            If Graph_Grf(cd, dest) IsNot Nothing Then Graph_Grf(cd, dest).Dispose()
+            If Graph_Obj(cd, dest) IsNot Nothing Then Graph_Obj(cd, dest).Dispose()
+            If Graph_Bmp(cd, dest) IsNot Nothing Then Graph_Bmp(cd, dest).Dispose()
+        Next
+
         ' Graphic: Dimensions
         Graph_Bmp(cd, 0) = New Bitmap(K_MAIN.GrField0.ClientRectangle.Width, K_MAIN.GrField0.ClientRectangle.Height)
         Graph_Bmp(cd, 1) = New Bitmap(K_MAIN.GrField1.ClientRectangle.Width, K_MAIN.GrField1.ClientRectangle.Height)
