@@ -21,7 +21,7 @@ Friend Class K_EXPORT
     Dim FormLoaded As Boolean = False
     Dim visi_results, visi_curves As Boolean
     ''' <summary>
-    ''' Only Load and Get_DataCode assign it; the curve buttons use whatever it last held.
+    ''' Only Load and Get_DataCode assign it; the curve buttons call Get_DataCode before use.
     ''' </summary>
     Dim DataSep As String
     Dim oImage As Image
@@ -234,6 +234,7 @@ Friend Class K_EXPORT
         Dim ctmp As String
         On Error Resume Next
         Me.Enabled = False
+        Get_DataCode()
         ctmp = Export_Excel_CurveResults(ti)
         ctmp &= vbNewLine & Export_Excel_CurveData(ti)
         If ctmp.Length > 0 Then
@@ -252,6 +253,7 @@ Friend Class K_EXPORT
         Dim ctmp As String = ""
 
         Me.Enabled = False
+        Get_DataCode()
         For uu = 0 To Kglobal.TestCnt
             ' VB And evaluates both operands, so Ktests(0).Proc_No is read even though index 0 is
             ' skipped.
@@ -334,6 +336,7 @@ Friend Class K_EXPORT
                 End If
 
             Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
 
         End If
@@ -839,7 +842,7 @@ Friend Class K_EXPORT
         w_width = PicGr.Width
         w_height = PicGr.Height
         n_bmp = New Bitmap(w_width, w_height)
-        White_background = Image.FromHbitmap(n_bmp.GetHbitmap())
+        White_background = n_bmp
 
         gr = Graphics.FromImage(White_background)
 
@@ -847,6 +850,7 @@ Friend Class K_EXPORT
             ' draw the original image on it using the mapping
             gr.DrawImage(o_bmp, New Rectangle(0, 0, w_width, w_height), 0, 0, w_width, w_height, GraphicsUnit.Pixel, white_attrib)
         End Using
+        o_bmp.Dispose()
     End Function
 
     ''' <summary>
@@ -1069,7 +1073,7 @@ Friend Class K_EXPORT
                         ctmp = ctmp & Get_IE_string(.IE) & DataSep
 
                         If K_TABLE.Show_XPar Then
-                            If (.XParMax > 0) Then ctmp = ctmp & .XPar.ToString("###0.0", InfoCi) & DataSep
+                            If (.XParMax > 0) Then ctmp = ctmp & .XPar.ToString("###0.0", InfoCi) & DataSep Else ctmp = ctmp & DataSep
                         End If
                         If K_TABLE.Show_Tu Then
                             If .Tu > 0 Then
