@@ -412,9 +412,10 @@ Module K_FILE_6
 
             ' K6_Upgrade runs whenever the main file opened, even when the curve file could not be
             ' read.
+            Err.Clear()
             K6_Upgrade(myPathFile)
 
-            K6_File_Read = True
+            K6_File_Read = (Err.Number = 0)
         Else
             MsgBox(xInfo(561) & vbCrLf & vbCrLf & FailText, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "K6_File_Read")
         End If
@@ -729,13 +730,13 @@ Module K_FILE_6
             Next
 
             ' --------------------------------------
-            If ResI_K6(1).Revision <> 1 Then
-                ResB_K6(1).TestNo = 0
+            If ResI_K6(tno).Revision <> 1 Then
+                ResB_K6(tno).TestNo = 0
             End If
-            If K_file Then c_proc_nr = ResB_K6(1).TestNo
-            If ResB_K6(1).XParType < 2 Then
-                ResB_K6(1).XParType = 2
-                ResB_K6(1).XParMax = 21
+            If K_file Then c_proc_nr = ResB_K6(tno).TestNo
+            If ResB_K6(tno).XParType < 2 Then
+                ResB_K6(tno).XParType = 2
+                ResB_K6(tno).XParMax = 21
                 test_part_2 = "  O2    %    "
             End If
             If c_test_nr > 0 Then
@@ -1051,7 +1052,7 @@ Module K_FILE_6
             '------------------------
             If Kequipm.Vessel_type = VesselType.Standard_1l Then
                 'not supported in K6 anyway, so initialisation to 2000 should not be necessary
-                Select Case Kproc(kl).IE
+                Select Case Get_IE_old(Fshort_K6(kl).IEmantissa, Fshort_K6(kl).IEexponent)
                     ' Noise limits step by ignition energy: below 100 gives 0.1/0.1, up to 2000
                     ' gives 0.5/0.2, and above that 2.0/0.4 (Pex_NI/Pm_NI). Other vessel types get
                     ' 0.3 for both.
