@@ -190,7 +190,7 @@ Partial Friend Class K_FLOW
         ' UTF-16. Under On Error Resume Next a write error silently stops the output.
         If ChkFile.Checked Then
             RecFilename = Create_flow_filename()
-            Using fileWriter As StreamWriter = New StreamWriter(RecFilename, False, System.Text.Encoding.Unicode)
+            Using fileWriter As StreamWriter = New StreamWriter(myPath & RecFilename, False, System.Text.Encoding.Unicode)
                 fileWriter.WriteLine("TELTEFEN8.0(" & Hex(CUShort(9746)) & ")  " & GetModuleName(mi) & "(" & GetModuleRev(mi) & ") " & RecFilename & vbTab & Now.ToString("d", K_TRANS.InfoCi))
                 fileWriter.WriteLine("")
                 fileWriter.WriteLine("PvTime" & vbTab & "VACon" & vbTab & "VACrate" & vbTab & "GASon" & vbTab & "GASrate" & vbTab & "PzTime" & vbTab & "EVon" & vbTab & "EVrate" & vbTab & "MIXon" & vbTab & "MIXrate")
