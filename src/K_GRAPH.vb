@@ -451,6 +451,7 @@ Module K_GRAPH
                     End If
                 Next pntr
             End If
+            myBrush.Dispose()
         End If
         ' calculate mean values
         If XCnt > 1 Then
@@ -497,6 +498,7 @@ Module K_GRAPH
                     End If
                 Next pntr
             End If
+            myPen.Dispose()
         End If
         ' interpolation
         If K_FILE_8.Kproc(K_GBL.fs).Interpolation < 2 Then 'Linear
@@ -516,6 +518,7 @@ Module K_GRAPH
                         End If
                     Next
                 End If
+                myPen.Dispose()
             End If
         End If
         ' calculated values
@@ -554,6 +557,7 @@ Module K_GRAPH
                             obj.DrawLine(myXPen, pixel + xoffset, ypixel - yoffset, pixel - xoffset, ypixel + yoffset)
                         End If
                     End If
+                    myXPen.Dispose()
                 End If
             End If
         End If
@@ -657,14 +661,14 @@ Module K_GRAPH
         yunit = K_GRAPH.Get_XY_Unit(yatype_Renamed)
         ' Measured Values and Format
         format = K_GRAPH.Get_XY_Format(yatype_Renamed, K_FILE_8.Kproc(K_GBL.fs).XParMax, K_FILE_8.Kproc(K_GBL.fs).ConcType) ' 12.03.12
-        If format = 0 Then Exit Sub
+        If format = 0 Then myGrayPen.Dispose() : myGridPen.Dispose() : Exit Sub
         YCnt = K_GRAPH.Get_Values(yatype_Renamed, False)
 
         ' X-Axis
         xlbl = K_GRAPH.Get_XY_Label(xatype, K_FILE_8.Kproc(K_GBL.fs).XParName, K_FILE_8.Kproc(K_GBL.fs).ConcType) ' 12.03.12
         xunit = K_GRAPH.Get_XY_Unit(xatype)
         format = K_GRAPH.Get_XY_Format(xatype, K_FILE_8.Kproc(K_GBL.fs).XParMax, K_FILE_8.Kproc(K_GBL.fs).ConcType) ' 12.03.12
-        If format = 0 Then Exit Sub
+        If format = 0 Then myGrayPen.Dispose() : myGridPen.Dispose() : Exit Sub
         XCnt = K_GRAPH.Get_Values(xatype, True)
         K_GRAPH.Sort_Values(XCnt)
         ' scaling
@@ -887,6 +891,7 @@ Module K_GRAPH
                     End If
                 Next pntr
             End If
+            myBrush.Dispose()
         End If
         ' calculate mean values
         If XCnt > 1 Then
@@ -930,6 +935,7 @@ Module K_GRAPH
                     End If
                 Next pntr
             End If
+            myPen.Dispose()
         End If
         ' interpolation
         If K_FILE_8.Kproc(K_GBL.fs).Interpolation < 2 Then 'Linear
@@ -947,6 +953,7 @@ Module K_GRAPH
                         End If
                     Next
                 End If
+                myPen.Dispose()
             End If
         End If
         ' calculated values
@@ -981,12 +988,16 @@ Module K_GRAPH
                             obj.DrawLine(myXPen, xarr + xoffset, ypixel - yoffset, xarr - xoffset, ypixel + yoffset)
                         End If
                     End If
+                    myXPen.Dispose()
                 End If
             End If
         End If
         ' Drawn last so the frame lies over grid lines and markers at the edges.
         myPen = New Pen(System.Drawing.Color.Black, gridWidth(cd))
         obj.DrawRectangle(myPen, ggl(cd), ggt(cd), ggw(cd), ggh(cd))
+        myPen.Dispose()
+        myGrayPen.Dispose()
+        myGridPen.Dispose()
     End Sub
 
     ''' <summary>
