@@ -383,6 +383,7 @@ Partial Friend Class K_MAIN
                 End If
             End If
         Catch ex As Exception
+            FormLoaded = True
         End Try
     End Sub
 
@@ -502,6 +503,7 @@ Partial Friend Class K_MAIN
             End If
 
         Catch ex As Exception
+            FormLoaded = True
         End Try
     End Sub
     '^**********************************************************************************************************
