@@ -162,15 +162,15 @@ Partial Friend Class K_MAIN
 								End If
 								Select Case sn
 									Case 1
-										.Rows(0).Cells(4).Value = xInfo(474) & "  " & CStr(sn_P(sn)) & ":"
+										.Rows(0).Cells(4).Value = xInfo(474) & "  " & CStr(sn_dP(sn)) & ":"
 										.Rows(0).Cells(5).Value = Format_deviation(rvalue)
 										.Rows(0).Cells(5).Style = rstyle
 									Case 2
-										.Rows(0).Cells(6).Value = CStr(sn_P(sn)) & ":"
+										.Rows(0).Cells(6).Value = CStr(sn_dP(sn)) & ":"
 										.Rows(0).Cells(7).Value = Format_deviation(rvalue)
 										.Rows(0).Cells(7).Style = rstyle
 									Case 3
-										.Rows(0).Cells(8).Value = CStr(sn_P(sn)) & ":"
+										.Rows(0).Cells(8).Value = CStr(sn_dP(sn)) & ":"
 										.Rows(0).Cells(9).Value = Format_deviation(rvalue)
 										.Rows(0).Cells(9).Style = rstyle
 								End Select
