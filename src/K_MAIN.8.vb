@@ -112,7 +112,7 @@ Partial Friend Class K_MAIN
 					Refresh_Screen_Curve()
 					KeyFile_Update(False, False, False, False, _
 						False, False, 0, ti, True)
-				ElseIf view = 1 And Ktests(ti).Evaluation = 3 Then 
+				ElseIf view = 1 And Ktests(ti).Evaluation = 3 And RectX2 > RectX1 Then 
 					
 					' Slope of the fitted line, scaled by 1000 and capped at 30000. Example: a box
 					' 0.5 high and 10 wide gives 1000 * 0.5 / 10 = 50.
@@ -159,6 +159,7 @@ Partial Friend Class K_MAIN
 			End If
 			'End drawing.
 		Catch eError As Exception
+			FormLoaded = True
 		End Try
 		
 	End Sub
