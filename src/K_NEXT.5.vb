@@ -592,7 +592,7 @@ Partial Friend Class K_NEXT
 
 					Ktests(ni).comment = ""
 					' Without a controller connection, resolution is forced to 200.
-					If I_CAN.commState <> 0 Then Ktests(ni).Resolution = PS_V1m3
+					If I_CAN.commState = 0 Then Ktests(ni).Resolution = PS_V1m3
 					SyncStat = 1
 					Show_Status(0)
 					If Ktests(ni).FsType = 2 Then
