@@ -71,6 +71,7 @@ Friend Class K_NXS1m3
 		If CheckSettings() Then
 			If MsgBox(xInfo(481), MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then
 				e.Cancel = True
+				Exit Sub
 			End If
 		End If
 		FormLoaded = False
