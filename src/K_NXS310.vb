@@ -99,6 +99,7 @@ Partial Friend Class K_NXS310
             If MsgBox(K_TRANS.xInfo(481), MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.No Then
                 ' No, cancel
                 e.Cancel = True
+                Exit Sub
             End If
         End If
 
