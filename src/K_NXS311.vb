@@ -113,8 +113,10 @@ Friend Class K_NXS311
 
         End If
 
-        FormLoaded = False
-        psw = prev_psw
+        If Not e.Cancel Then
+            FormLoaded = False
+            psw = prev_psw
+        End If
     End Sub
 
     Private Sub Trigger_BackColorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Trigger.BackColorChanged
