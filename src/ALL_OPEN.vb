@@ -136,7 +136,7 @@ Public Class ALL_OPEN
                 .Sort(.Columns(1), System.ComponentModel.ListSortDirection.Descending)
                 If .Rows.Count > 0 Then
                     For slash = 0 To .Rows.Count - 1
-                        If .Rows(slash).Cells(0).Value.ToString.Contains(tmpFile) Then
+                        If tmpFile = "" OrElse .Rows(slash).Cells(0).Value.ToString = "  " & tmpFile Then
                             r_file = slash
                             .Rows(r_file).Cells(0).Selected = True
                             If r_file <= (.Height \ row_height) Then Exit For

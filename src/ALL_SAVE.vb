@@ -120,8 +120,6 @@ Public Class ALL_SAVE
     End Sub
     Private Sub Refresh_fgFiles()
 
-        ' Errors from reading the folder are not caught here; both callers run under On Error
-        ' Resume Next.
         Dim di As IO.DirectoryInfo = New IO.DirectoryInfo(tmpPath)
 
         Dim rowIdx As Integer, idx_selected As Integer
@@ -131,7 +129,12 @@ Public Class ALL_SAVE
             .SuspendLayout()
             .Rows.Clear()
 
-            Dim aryFi As IO.FileInfo() = di.GetFiles(sSave.Filter)
+            Dim aryFi As IO.FileInfo() = {}
+            Try
+                aryFi = di.GetFiles(sSave.Filter)
+            Catch ex As Exception
+                All_MsgBox(ex.Message, MsgBoxStyle.Exclamation, "")
+            End Try
 
             For Each fi In aryFi
                 Try
@@ -159,9 +162,8 @@ Public Class ALL_SAVE
 
             If .Rows.Count > 0 Then
                 For idx_selected = 0 To .Rows.Count - 1
-                    ' Cells hold the name with two leading spaces, so an equality test would never
-                    ' match; the first row containing the initial file name is selected.
-                    If .Rows(idx_selected).Cells(0).Value.ToString.Contains(tmpFile) Then
+                    ' Cells hold the name with two leading spaces, so the match adds them to tmpFile.
+                    If tmpFile = "" OrElse .Rows(idx_selected).Cells(0).Value.ToString = "  " & tmpFile Then
                         rowIdx = idx_selected
                         .Rows(rowIdx).Cells(0).Selected = True
                         ' Scrolls only when the row lies below the number of rows that fit in the

@@ -46,7 +46,7 @@ Public Class K_OPEN
         If tmpPath = "" Then tmpPath = ALL_GBL.myPath
         ' The path and file name are joined with no separator, so tmpPath must end with one.
         tmpPathFile = tmpPath & tmpFile
-        ' If tmpFile is empty, Contains in Refresh_fgFiles matches every row, so the newest file
+        ' If tmpFile is empty, Refresh_fgFiles matches every row, so the newest file
         ' is preselected.
         If Not File.Exists(tmpPathFile) Then tmpFile = ""
         If Not Directory.Exists(tmpPath) Then
@@ -182,6 +182,7 @@ Public Class K_OPEN
                 For Each fi In di.GetFiles(ss)
 
                     TELTEFEN_NAME = ""
+                    Try
 
                     ' Files under 64000 bytes take the product name from their first 40 raw bytes.
                     ' Larger K20 or 1m3 files hold a length-prefixed string that is read with
@@ -245,6 +246,14 @@ Public Class K_OPEN
 
                     End If
 
+                    Catch exFile As Exception
+                    Finally
+                        If Not br Is Nothing Then br.Close()
+                        If Not fsi Is Nothing Then fsi.Close()
+                        br = Nothing
+                        fsi = Nothing
+                    End Try
+
                 Next
                 ' Newest comes first through FgFiles_SortCompare. Files from the same day compare
                 ' as equal.
@@ -252,9 +261,9 @@ Public Class K_OPEN
 
                 If .Rows.Count > 0 Then
                     For r = 0 To .Rows.Count - 1
-                        ' Cell text starts with two spaces, so the match uses Contains. The first
-                        ' row that contains tmpFile wins.
-                        If .Rows(r).Cells(0).Value.ToString().Contains(tmpFile) Then
+                        ' Cell text starts with two spaces, so the match adds them to tmpFile. The
+                        ' first row that matches wins.
+                        If tmpFile = "" OrElse .Rows(r).Cells(0).Value.ToString() = "  " & tmpFile Then
                             n = r
                             .Rows(n).Cells(0).Selected = True
                             ' The grid only scrolls when the row would be below the visible rows.
@@ -273,7 +282,9 @@ Public Class K_OPEN
             End With
 
         Catch ex As Exception
-
+            FgFiles.ResumeLayout()
+            Call ALL_GBL.All_MsgBox(ex.Message & vbCrLf & tmpPath,
+                     vbInformation + vbOKOnly, ALL_GBL.sOpen.Title)
         End Try
 
     End Sub
