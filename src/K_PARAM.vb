@@ -118,7 +118,7 @@ Module K_PARAM
                     End With
                     '
                     position = position + 128 : 'position at the next 128Byte record
-                    If Ifs.Length < (position + 128 + 1) Then Exit For
+                    If Ifs.Length < (position + 128) Then Exit For
                 Next k
             Else
                 MsgBox("Parameter-File is " & data, MsgBoxStyle.Exclamation)
@@ -324,7 +324,7 @@ Module K_PARAM
             If myString Is Nothing Then myString = ""
             Ifs.Position = position
             If myString.Length > maxlen Then
-                Iw.Write(myString.Substring(0, maxlen - 1))
+                Iw.Write(myString.Substring(0, maxlen))
             Else
                 Iw.Write(myString)
             End If
