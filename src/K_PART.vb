@@ -215,6 +215,7 @@ Friend Class K_PART
                     ' the O2 content that can be reached and written back to the input.
                     If Pn < -1 Then 'quiescent on Gas  / Air / inert gas
                         Pn = 0
+                        Pe = Pi - Pn - Pg
                         Lo = Lair * (1 - Pg / Pi)
                         TxtO2.Text = K_SUBS.NumInfo2(Lo)
                         Call ErrorMessage(7)
@@ -257,6 +258,7 @@ Friend Class K_PART
                     ' Lo is recomputed by solving the two Pn lines above for Pn = 0.
                     If Pn < -1 Then 'turbulent on Dust  / Gas / Air / inert gas
                         Pn = 0
+                        Pe = Pk - Pg - Pn
                         Lo = Pk
                         Lo = Lo + Lst / Lair * (Pz - Pi) * (Vst / Vk) - Pg
                         Lo = Lo * Lair / Pi
@@ -283,6 +285,7 @@ Friend Class K_PART
                     Pe = Pk - Pn
                     If Pn < -1 Then 'turbulent on Dust  / air / inert gas
                         Pn = 0
+                        Pe = Pk - Pn
                         Lo = Pk
                         ' Pg is still 0 from the reset above, so this term has no effect in this
                         ' case.
