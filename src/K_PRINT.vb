@@ -355,7 +355,10 @@ Module K_PRINT
             For i = 1 To max_len
                 xstr = Mid(txt, 1, i)
                 strSize = obj.MeasureString(xstr, txtFont)
-                If strSize.Width > xAvail Then Exit For
+                If strSize.Width > xAvail Then
+                    xstr = Mid(txt, 1, i - 1)
+                    Exit For
+                End If
             Next
 
             ' Centred on the height of the measured prefix, not on "X" as in Print_Text.
@@ -411,8 +414,15 @@ Module K_PRINT
             topage = 1
         End If
         ' On the first call myPrintPage is 1; when a later start page was chosen, this moves it to
-        ' that page.
-        If myPrintPage < frompage Then myPrintPage = frompage
+        ' that page and moves last_param past the defined entries of the pages before it.
+        If myPrintPage < frompage Then
+            myPrintPage = frompage
+            Dim skip_rows As Integer = Kx_rows_per_page * (frompage - 1)
+            Do While skip_rows > 0 And last_param <= 1999
+                If TORDAVEX_Param(last_param).defined Then skip_rows -= 1
+                last_param = last_param + 1
+            Loop
+        End If
 
         'print page header
         xStr = GetPcbName(11) & " - Parameters"
@@ -670,6 +680,7 @@ next_param:
 
         'Draw it
         obj.FillRectangle(fillBrush, Rec)
+        fillBrush.Dispose()
     End Sub
     ''' <summary>
     ''' Draws the logo at the top right, scaled to LogoWidth * prDx wide with its aspect ratio kept.
@@ -684,7 +695,11 @@ next_param:
             ' AutoSize makes the picture box take the size of the image, so Width and Height below
             ' are the image's own size.
             .SizeMode = PictureBoxSizeMode.AutoSize
-            .Image = Image.FromFile(LogoFile)
+            Dim oldLogo As Image = .Image
+            Using logoImg As Image = Image.FromFile(LogoFile)
+                .Image = New Bitmap(logoImg)
+            End Using
+            If oldLogo IsNot Nothing AndAlso oldLogo IsNot K_REPORT.PicLogoSmall.Image Then oldLogo.Dispose()
             'draw
             Dim Wwidth, Hheight, Rwidth, Rheight, Rev_Ratio As Single
             Wwidth = .Width
@@ -1126,8 +1141,8 @@ next_param:
                 ' Only tests of procedure set fs are printed. Index 0 is never printed.
                 If (TestCounter > 0 And (Ktests(TestCounter).Proc_No = fs)) Then
 
-                    ' Counts each printed test, so the next page continues from here.
-                    TestIndex += 1
+                    ' Points past the test just printed, so the next page continues from here.
+                    TestIndex = TestCounter + 1
                     rowC = rowC + 1
                     Idx = Not (Idx)
                     'background color if required
@@ -1249,6 +1264,7 @@ next_param:
 
         End If
 
+        NoBrush.Dispose()
     End Function
     ''' <summary>
     ''' Prints one page of the audit history. It starts at AuditIndex and stops after PageRows(ptx)
@@ -1366,6 +1382,7 @@ next_param:
 
         End If
 
+        NoBrush.Dispose()
     End Function
     ''' <summary>
     ''' Single test page for test K_GBL.ti: the table row, the pressure curve, and, when the test
