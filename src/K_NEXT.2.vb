@@ -128,7 +128,7 @@ Partial Class K_NEXT
     ElseIf igniters.Trim = "" Then
       CboSource.Items.Add("  " & xInfo(63))
     Else
-      CboSource.Items.Add("  " & Kequipm.igniters)
+      CboSource.Items.Add("  " & igniters)
     End If
     CboSource.Items.Add("  EXIS  " & xInfo(593))
     CboSource.Items.Add("  " & xInfo(359))

@@ -803,7 +803,7 @@ Friend Class K_PROC
             If K_USER.igniters.Trim = "" Then
                 CboSource.Items.Add("  " + K_TRANS.xInfo(63))
             Else
-                CboSource.Items.Add("  " + K_FILE_8.Kequipm.igniters)
+                CboSource.Items.Add("  " + K_USER.igniters)
             End If
         End If
 
