@@ -375,6 +375,7 @@ Partial Friend Class K_SETT
                 ' Waits at most 60000 ms, one minute. WaitForExit does not end the installer on
                 ' timeout, so it may still be running when the message shows.
                 pOK = PeakProcess.WaitForExit(60000) '   1-minute runtime
+                PeakProcess.Dispose()
 
                 If pOK = False Then
 
