@@ -363,8 +363,8 @@ Partial Friend Class K_SETT
 		If K_USER.Vessel_type <> tmpVessel_type Then
 			K_USER.Vessel_type = tmpVessel_type
 			
-			If K_USER.Vessel_type = 1 And (K_USER.uPnType <> 2) Then K_USER.uPnType = 2
-			If K_USER.Vessel_type = 0 And K_USER.uPnType = 2 Then K_USER.uPnType = 1
+			If K_USER.Vessel_type = 1 And (tmpPnType <> 2) Then tmpPnType = 2
+			If K_USER.Vessel_type = 0 And tmpPnType = 2 Then tmpPnType = 1
 		End If
 		
 		K_USER.uPnType = tmpPnType
