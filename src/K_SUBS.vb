@@ -892,10 +892,13 @@ Fehler:
         If leftside_dark Then
             Dim lgBrush As New Drawing2D.LinearGradientBrush(rect, gradientEnd, gradientBegin, Drawing2D.LinearGradientMode.Horizontal)
             gr.FillRectangle(lgBrush, rect)
+            lgBrush.Dispose()
         Else
             Dim lgBrush As New Drawing2D.LinearGradientBrush(rect, gradientBegin, gradientEnd, Drawing2D.LinearGradientMode.Horizontal)
             gr.FillRectangle(lgBrush, rect)
+            lgBrush.Dispose()
         End If
+        gr.Dispose()
         'Set the Bitmap as the BackgroundImage.
         myPanel.BackgroundImage = bm
     End Sub
