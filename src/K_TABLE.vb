@@ -229,9 +229,10 @@ Module K_TABLE
 			.FgTable.Columns(cPu).Width = w12
 			' The comment column takes whatever is left of tw after the columns before it, so
 			' hidden columns of width 0 widen it.
-			.FgTable.Columns(cComnt).Width = tw - (column_conc_left + w4 + w5 + w6 + w7 + w8 + w9 + w10 + w11)
+			.FgTable.Columns(cComnt).Width = tw - (column_conc_left + w4 + w5 + w6 + w7 + w8 + w9 + w10 + w11 + w12)
 
 			' Position und Breite der Spaltenüberschriften rechtsbündig anpassen
+			.LbF9.Left = column_conc_left + w4 + w5 + w6 + w7 + w8
 			.LbF10.Left = column_conc_left + w4 + w5 + w6 + w7 + w8 + w9
 			.LbF11.Left = column_conc_left + w4 + w5 + w6 + w7 + w8 + w9 + w10
 			.lbF12.Left = column_conc_left + w4 + w5 + w6 + w7 + w8 + w9 + w10 + w11
