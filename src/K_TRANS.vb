@@ -1575,10 +1575,9 @@ Module K_TRANS
                     InfoPath = InfoPath + myTrans(i).English + "_" + myTrans(i).FileWIN3 + ".txt"
 
                     Try
-                        ' The reader opens the bare file name, which resolves against the current
-                        ' directory rather than myPath. The file is found only while that
-                        ' directory is the one scanned above.
-                        Using myInfoFile As New StreamReader(InfoPath, System.Text.Encoding.Unicode)
+                        ' The reader opens the file under myPath, the directory scanned above, so
+                        ' the current directory does not matter.
+                        Using myInfoFile As New StreamReader(myPath & InfoPath, System.Text.Encoding.Unicode)
                             Do ' Loop until nothing left to read
                                 s = myInfoFile.ReadLine()
                                 ' Lines of three characters or fewer are skipped. On an empty file
@@ -1609,10 +1608,10 @@ Module K_TRANS
                 User_modified = True
             End If
         End If
-        ' This check uses the stored count, not the count just scanned. A folder that is empty now
-        ' still passes if an earlier run stored a non-zero count. End stops the program at once,
+        ' This check uses the count just scanned, so a folder that is empty now stops the program
+        ' even if an earlier run stored a non-zero count. End stops the program at once,
         ' without closing forms.
-        If K_USER.TransFiles = 0 Then
+        If InfoFiles = 0 Then
             MsgBox("No translation files found!" & vbCr & vbLf &
                    "Check installation.",
                    MsgBoxStyle.Exclamation)
@@ -1870,10 +1869,10 @@ Module K_TRANS
                 InfoPath = "TELTEFEN8_" & myTrans(id).English & "_" & myTrans(id).FileWIN3
             End If
             InfoPath = InfoPath & ".txt"
-            ' Existence is tested under myPath, but the reader opens the name without it. Both
-            ' refer to the same file only while the current directory is myPath. The encoding is
+            ' Existence is tested and the file is read under myPath, so the current directory
+            ' does not matter. The encoding is
             ' UTF-16 little-endian, although a byte-order mark in the file overrides it.
-            Using myInfoFile As New StreamReader(InfoPath, System.Text.Encoding.Unicode)
+            Using myInfoFile As New StreamReader(myPath & InfoPath, System.Text.Encoding.Unicode)
                 Do ' Loop until nothing left to read
                     StringIn = myInfoFile.ReadLine
                     If StringIn IsNot Nothing Then
@@ -1974,7 +1973,7 @@ Module K_TRANS
                 StringPath = "TELTEFEN8_" & myTrans(id).English & "_" & myTrans(id).FileWIN3
             End If
             StringPath = StringPath & ".txt"
-            Using myInfoFile As New StreamReader(StringPath, System.Text.Encoding.Unicode)
+            Using myInfoFile As New StreamReader(myPath & StringPath, System.Text.Encoding.Unicode)
                 Do ' Loop until nothing left to read
                     StringIn = myInfoFile.ReadLine()
                     If StringIn IsNot Nothing Then
@@ -2048,7 +2047,7 @@ Module K_TRANS
                 StringPath = "TELTEFEN8_" & myTrans(id).English & "_" & myTrans(id).FileWIN3
             End If
             StringPath = StringPath & ".txt"
-            Using myInfoFile As New StreamReader(StringPath, System.Text.Encoding.Unicode)
+            Using myInfoFile As New StreamReader(myPath & StringPath, System.Text.Encoding.Unicode)
                 Do ' Loop until nothing left to read
                     StringIn = myInfoFile.ReadLine()
                     If StringIn IsNot Nothing Then
@@ -2127,7 +2126,7 @@ Module K_TRANS
                 StringPath = "TELTEFEN8_" & myTrans(id).English & "_" & myTrans(id).FileWIN3
             End If
             StringPath = StringPath & ".txt"
-            Using myInfoFile As New StreamReader(StringPath, System.Text.Encoding.Unicode)
+            Using myInfoFile As New StreamReader(myPath & StringPath, System.Text.Encoding.Unicode)
                 Do ' Loop until nothing left to read
                     StringIn = myInfoFile.ReadLine()
                     If StringIn IsNot Nothing Then

@@ -10,7 +10,7 @@ Namespace My
 
         Friend Shared Function Start_Program(ByVal folder As String) As Boolean
             ALL_GBL.myPath = folder & "\"
-            ' The translation readers open their files without myPath.
+            ' The current directory is the program folder.
             System.IO.Directory.SetCurrentDirectory(folder)
             ALL_GBL.Init_Cell_Styles()
             K_USER.USER_Read()
