@@ -183,6 +183,9 @@ Module K_USER
         w = Nothing
 
         Try
+            If File.Exists(myfile) AndAlso (File.GetAttributes(myfile) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then    'change attribute
+                File.SetAttributes(myfile, File.GetAttributes(myfile) And Not FileAttributes.ReadOnly)
+            End If
             fms = New IO.FileStream(myfile, IO.FileMode.OpenOrCreate)
             ms = New IO.MemoryStream(User_length_80int)
             w = New IO.BinaryWriter(ms)
@@ -369,10 +372,6 @@ Module K_USER
             ms.Position = 24999
             w.Write(True)
 
-            If File.GetAttributes(myfile) = FileAttributes.ReadOnly Then    'change attribute
-                File.SetAttributes(myfile, FileAttributes.Normal)
-            End If
-
             ms.WriteTo(fms)
 
             User_modified = False
@@ -422,6 +421,7 @@ Module K_USER
 
         Dim fname As String
         Dim i, j As Int32
+        Dim newLogin As Int32
         Dim userUI As String = ""
         Dim UserOK As Boolean
         Dim MsgAns As MsgBoxResult
@@ -458,10 +458,12 @@ Module K_USER
 
                 If (0 <= usrLogin And usrLogin <= 9) Then
                     j = 0                                               'index new user array
+                    newLogin = usrLogin
                     For i = 0 To 9
                         If allUser(i).status < 10 Then                 'not a valid User
-                            If usrLogin = i Then usrLogin = 1
+                            If usrLogin = i Then newLogin = 1
                         Else
+                            If usrLogin = i Then newLogin = j
                             allUser(j).audit = allUser(i).audit        'save status in new user array
                             allUser(j).activated = allUser(i).activated
                             allUser(j).automatic = allUser(i).automatic
@@ -476,6 +478,7 @@ Module K_USER
                             j += 1
                         End If
                     Next
+                    usrLogin = newLogin
                     For i = j To 9
                         allUser(i).audit = False                         '  clear rest of users
                         allUser(i).activated = False
@@ -860,6 +863,7 @@ Module K_USER
 
         Dim transf As Int32
 
+        Default_Settings()
         datPlant = ""
         datSite = ""
         datEmail = "" '2. 180131
@@ -901,7 +905,6 @@ Module K_USER
         K333_serial = 100300
         K333_unit = 0
 
-        Default_Settings()
         Default_Printer()
         Default_AccessRights()
         ALL_GBL.Clear_all_users("TELTEFEN")
