@@ -43,6 +43,18 @@ Public Class CAN_Tests
     End Sub
 
     <Fact>
+    Public Sub Parameter_file_read_back_keeps_the_last_record()
+        Dim f As String = Path.Combine(Path.GetTempPath(), "teltefen_" & Guid.NewGuid.ToString("N") & ".par")
+        C_GEN.TORDAVEX_Param_Clear()
+        C_GEN.TORDAVEX_Param(1999).defined = True
+        C_GEN.TORDAVEX_Param(1999).FUN = 1234
+        Assert.True(K_PARAM.Param_File_Write(f, 10, C_GEN.TORDAVEX_Header, C_GEN.TORDAVEX_Param))
+        C_GEN.TORDAVEX_Param_Clear()
+        Assert.True(K_PARAM.Param_File_Read(f, 10, C_GEN.TORDAVEX_Header, C_GEN.TORDAVEX_Param))
+        Assert.Equal(1234, CInt(C_GEN.TORDAVEX_Param(1999).FUN))
+    End Sub
+
+    <Fact>
     Public Sub Pf_Assignments_labels_the_float_parameters_of_a_module()
         Dim tables()() As C_GEN.Param_Record = {C_GEN.SIP_Param, C_GEN.MMC_Param, C_GEN.MTC_Param, C_GEN.TORDAVEX_Param, C_GEN.KXW_Param}
         Dim types() As Integer = {C_GEN.Modultyp.CPU80, C_GEN.Modultyp.MIKE_CPU, C_GEN.Modultyp.K334, C_GEN.Modultyp.K333, C_GEN.Modultyp.K321}

@@ -55,6 +55,24 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub Automatic_login_finds_its_user_behind_an_invalid_one()
+        Dim dir As String = Set_Up_Folder()
+        ALL_GBL.allUser(2).username = "Old"
+        ALL_GBL.allUser(2).status = 0
+        ALL_GBL.allUser(2).activated = False
+        ALL_GBL.allUser(3).username = "Operator"
+        ALL_GBL.allUser(3).signature = "O"
+        ALL_GBL.allUser(3).password = "pw"
+        ALL_GBL.allUser(3).status = ALL_GBL.cUserActive
+        ALL_GBL.allUser(3).activated = True
+        K_USER.usrLogin = 3
+        K_USER.USER_Write_File()
+
+        Assert.True(Global.TELTEFEN.My.MyApplication.Start_Program(dir))
+        Assert.Equal("Operator", ALL_GBL.myUser.username)
+    End Sub
+
+    <Fact>
     Public Sub Rights_flags_are_set_from_the_plant_in_User_dat()
         ALL_GBL.myPath = New_Program_Folder() & "\"
         K_USER.USER_Read()
