@@ -149,6 +149,13 @@ Public Class JobsTests
         Assert.True(K_FILE_8.K78_File_Read(K_GBL.DefPathFile))
         Assert.Equal(2, CInt(Ktests(1).Evaluation))
         Assert.Equal(t.cB_Pex, Ktests(1).Pex)
+        ' Manual evaluation in the part view: a click without a drag leaves the slope.
+        Raise(f.CmdPart, "OnClick") : Raise(f.CmdEval_M, "OnClick")
+        Dim d As Single = Ktests(1).dPdt
+        Dim m As New MouseEventArgs(MouseButtons.Left, 1, 300, 200, 0)
+        Raise(f.CuField, "OnMouseDown", m) : Raise(f.CuField, "OnMouseUp", m)
+        Assert.Equal(d, Ktests(1).dPdt)
+        Assert.True(CBool(Field(f, "FormLoaded")))
     End Sub
 
     <Fact>
@@ -200,6 +207,7 @@ Public Class JobsTests
         K_USER.ExpPath = dir & "\"
         Dim f As K_EXPORT = Global.TELTEFEN.My.MyProject.Forms.K_EXPORT
         f.Show()
+        f.Opt_Semicolon.Checked = True
         Answering(Function(d)
                       If TypeOf d IsNot ALL_SAVE Then Return False
                       Raise(CType(d, ALL_SAVE).CmdSave, "OnClick")
@@ -207,6 +215,7 @@ Public Class JobsTests
                   End Function, Sub() Raise(f.CmdCurveSave, "OnClick"))
         Dim txt As String = File.ReadAllText(Path.Combine(dir, "Export_" & xRepo(645) & xRepo(619) & ".txt"))
         Assert.Contains("[ms]", txt)
+        Assert.Contains("[ms];A [bar]", txt)
         Assert.True(txt.Split(ControlChars.Lf).Length > 100)
         f.Opt_Tests.Checked = True
         Raise(f.CmdTablesExcel, "OnClick")
@@ -242,6 +251,16 @@ Public Class JobsTests
         Assert.Equal(K_SUBS.NumInfo(725.64), f.Px_0.Text)
         Assert.Equal(K_SUBS.NumInfo(776.29), f.Px_1.Text)
         Assert.Equal(K_SUBS.NumInfo(1013), f.Px_2.Text)
+        ' More oxygen than the mix can reach: no inert gas, the vessel filled with air.
+        f.TxtO2.Text = "25"
+        Raise(f.CmdCalculate, "OnClick")
+        Assert.Equal(K_SUBS.NumInfo(962.35), f.Px_0.Text)
+        Assert.Equal(xInfo(391), f.LbNote.Text)
+        f.Opt5.Checked = True
+        f.TxtO2.Text = "25"
+        Raise(f.CmdCalculate, "OnClick")
+        Assert.Equal(K_SUBS.NumInfo(413), f.Px_0.Text)
+        Assert.Equal(xInfo(391), f.LbNote.Text)
         f.Close()
     End Sub
 
@@ -430,6 +449,7 @@ Public Class JobsTests
         ALL_GBL.use_ftp = use_ftp
         ALL_GBL.Update_Write_File()
         Dim f As ALL_UPD = Global.TELTEFEN.My.MyProject.Forms.ALL_UPD
+        K_GBL.psw = 10
         Try
             Answering(Function(d) False,
                       Sub()
@@ -441,6 +461,7 @@ Public Class JobsTests
             Assert.Equal("new updater", File.ReadAllText(dir & "\Update_c.exe"))
             Assert.Equal(&H2400S, ALL_GBL.myFile(1).ActVer)
             Assert.True(ALL_GBL.do_update)
+            Assert.Equal(10, K_GBL.psw)
         Finally
             ALL_GBL.do_update = False
         End Try
