@@ -212,6 +212,9 @@ Public Class CanJobsTests
         Try
             Dim refresh As Boolean() = CType(Member(f, "myRefresh"), Boolean())
             Assert.True(Run(f.Trigger, Function() K_GBL.IOL_control = 1 And Not refresh(0)))
+            ' The default settings are scanned first; a later write is still read back.
+            Handler(f, "CmdDefault_LVA_Click", EventArgs.Empty)
+            Assert.True(Run(f.Trigger, Function() Not refresh(0)))
             ' Row 2 of LV-A is its range in bar.
             Dim cell As DataGridViewCell = f.FgVarLVA.Rows(2).Cells(1)
             inputValue = "2500"
@@ -242,6 +245,19 @@ Public Class CanJobsTests
             Dim len As Integer = CInt(f.FgReq.Rows(0).Cells(2).Value)
             Assert.True(len >= 3)
             Assert.Equal("OK", CStr(f.FgResp.Rows(0).Cells(len).Value))
+            ' An ISDU write to LV-A: the operator picks 4 bytes, then types the data. Length 12,
+            ' the data high byte first.
+            Handler(f, "TabLVA_Click", EventArgs.Empty)
+            f.CboPort.SelectedIndex = 2
+            f.ChkWrite.Checked = True
+            f.CboBytes.Focus()
+            f.CboBytes.SelectedIndex = 2
+            f.TxtData.Focus()
+            f.TxtData.Text = "305419896"
+            f.CmdOK.PerformClick()
+            Assert.Equal(12, CInt(f.FgReq.Rows(0).Cells(2).Value))
+            Assert.Equal("18", f.FgReq.Rows(0).Cells(8).Value)
+            Assert.Equal("120", f.FgReq.Rows(0).Cells(11).Value)
         Finally
             f.Close()
         End Try
