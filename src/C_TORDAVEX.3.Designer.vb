@@ -564,7 +564,7 @@ Partial Class C_TORDAVEX
         Me.TxtDAC.MaxLength = 0
         Me.TxtDAC.Name = "TxtDAC"
         Me.TxtDAC.Size = New System.Drawing.Size(87, 23)
-        Me.TxtDAC.TabIndex = cCali_temp
+        Me.TxtDAC.TabIndex = 200
         Me.TxtDAC.Text = "?"
         Me.TxtDAC.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
@@ -787,7 +787,7 @@ Partial Class C_TORDAVEX
         Me.Pnl_VAC.BackColor = System.Drawing.Color.FromArgb(CType(CType(214, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(220, Byte), Integer))
         Me.Pnl_VAC.Controls.Add(Me.Chk_VAC)
         Me.Pnl_VAC.Controls.Add(Me.Lb16)
-        Me.Pnl_VAC.Location = New System.Drawing.Point(96, cCali_LV_Save)
+        Me.Pnl_VAC.Location = New System.Drawing.Point(96, 500)
         Me.Pnl_VAC.Name = "Pnl_VAC"
         Me.Pnl_VAC.Size = New System.Drawing.Size(240, 23)
         Me.Pnl_VAC.TabIndex = 253
@@ -1060,7 +1060,7 @@ Partial Class C_TORDAVEX
         Me.LbI_8.Name = "LbI_8"
         Me.LbI_8.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.LbI_8.Size = New System.Drawing.Size(66, 21)
-        Me.LbI_8.TabIndex = cCali_temp
+        Me.LbI_8.TabIndex = 200
         Me.LbI_8.Text = "I_SES"
         Me.LbI_8.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -1155,7 +1155,7 @@ Partial Class C_TORDAVEX
         Me.Pnl_RELAY.BackColor = System.Drawing.Color.FromArgb(CType(CType(214, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(220, Byte), Integer))
         Me.Pnl_RELAY.Controls.Add(Me.Chk_Relay)
         Me.Pnl_RELAY.Controls.Add(Me.Lb2)
-        Me.Pnl_RELAY.Location = New System.Drawing.Point(96, cReset)
+        Me.Pnl_RELAY.Location = New System.Drawing.Point(96, 50)
         Me.Pnl_RELAY.Name = "Pnl_RELAY"
         Me.Pnl_RELAY.Size = New System.Drawing.Size(240, 23)
         Me.Pnl_RELAY.TabIndex = 244
@@ -1315,7 +1315,7 @@ Partial Class C_TORDAVEX
         Me.Pnl_FB_LEFT.Controls.Add(Me.LbI_4)
         Me.Pnl_FB_LEFT.Controls.Add(Me.LedOff_FB_LEFT)
         Me.Pnl_FB_LEFT.Controls.Add(Me.LedOn_FB_LEFT)
-        Me.Pnl_FB_LEFT.Location = New System.Drawing.Point(96, cCali_temp)
+        Me.Pnl_FB_LEFT.Location = New System.Drawing.Point(96, 200)
         Me.Pnl_FB_LEFT.Name = "Pnl_FB_LEFT"
         Me.Pnl_FB_LEFT.Size = New System.Drawing.Size(240, 23)
         Me.Pnl_FB_LEFT.TabIndex = 241
