@@ -299,7 +299,7 @@ Partial Friend Class C_KXW
         Me.CmdWriteK321.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CmdWriteK321.ForeColor = System.Drawing.Color.Black
         Me.CmdWriteK321.Image = CType(resources.GetObject("CmdWriteK321.Image"), System.Drawing.Image)
-        Me.CmdWriteK321.Location = New System.Drawing.Point(345, cValue)
+        Me.CmdWriteK321.Location = New System.Drawing.Point(345, 30)
         Me.CmdWriteK321.Name = "CmdWriteK321"
         Me.CmdWriteK321.Size = New System.Drawing.Size(62, 42)
         Me.CmdWriteK321.TabIndex = 250
@@ -523,7 +523,7 @@ Partial Friend Class C_KXW
         Me.PnlMe.Dock = System.Windows.Forms.DockStyle.Top
         Me.PnlMe.Location = New System.Drawing.Point(0, 0)
         Me.PnlMe.Name = "PnlMe"
-        Me.PnlMe.Size = New System.Drawing.Size(1162, cCalibrate)
+        Me.PnlMe.Size = New System.Drawing.Size(1162, 40)
         Me.PnlMe.TabIndex = 167
         '
         'LbMe
@@ -577,7 +577,7 @@ Partial Friend Class C_KXW
         Me.I_ZG.Location = New System.Drawing.Point(440, 496)
         Me.I_ZG.Name = "I_ZG"
         Me.I_ZG.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.I_ZG.Size = New System.Drawing.Size(90, cCharge)
+        Me.I_ZG.Size = New System.Drawing.Size(90, 20)
         Me.I_ZG.TabIndex = 255
         Me.I_ZG.Text = "K33x - ZG"
         Me.I_ZG.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -592,7 +592,7 @@ Partial Friend Class C_KXW
         Me.I_MZ.Location = New System.Drawing.Point(440, 526)
         Me.I_MZ.Name = "I_MZ"
         Me.I_MZ.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.I_MZ.Size = New System.Drawing.Size(90, cCharge)
+        Me.I_MZ.Size = New System.Drawing.Size(90, 20)
         Me.I_MZ.TabIndex = 256
         Me.I_MZ.Text = "K33x - MZ"
         Me.I_MZ.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -604,7 +604,7 @@ Partial Friend Class C_KXW
         Me.Chk_simulated.Location = New System.Drawing.Point(43, 549)
         Me.Chk_simulated.Name = "Chk_simulated"
         Me.Chk_simulated.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
-        Me.Chk_simulated.Size = New System.Drawing.Size(90, cCharge)
+        Me.Chk_simulated.Size = New System.Drawing.Size(90, 20)
         Me.Chk_simulated.TabIndex = 257
         Me.Chk_simulated.Text = " simulated"
         Me.Chk_simulated.UseVisualStyleBackColor = False
@@ -620,7 +620,7 @@ Partial Friend Class C_KXW
         Me.I_WIRE.Location = New System.Drawing.Point(335, 361)
         Me.I_WIRE.Name = "I_WIRE"
         Me.I_WIRE.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.I_WIRE.Size = New System.Drawing.Size(110, cCharge)
+        Me.I_WIRE.Size = New System.Drawing.Size(110, 20)
         Me.I_WIRE.TabIndex = 253
         Me.I_WIRE.Text = "wire connected"
         Me.I_WIRE.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -635,7 +635,7 @@ Partial Friend Class C_KXW
         Me.I_SES3.Location = New System.Drawing.Point(335, 308)
         Me.I_SES3.Name = "I_SES3"
         Me.I_SES3.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.I_SES3.Size = New System.Drawing.Size(110, cCharge)
+        Me.I_SES3.Size = New System.Drawing.Size(110, 20)
         Me.I_SES3.TabIndex = 252
         Me.I_SES3.Text = "safety switch"
         Me.I_SES3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -647,7 +647,7 @@ Partial Friend Class C_KXW
         Me.Chk_LED_HVGN.Location = New System.Drawing.Point(171, 470)
         Me.Chk_LED_HVGN.Name = "Chk_LED_HVGN"
         Me.Chk_LED_HVGN.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
-        Me.Chk_LED_HVGN.Size = New System.Drawing.Size(90, cCharge)
+        Me.Chk_LED_HVGN.Size = New System.Drawing.Size(90, 20)
         Me.Chk_LED_HVGN.TabIndex = 250
         Me.Chk_LED_HVGN.Text = " led  HVGN"
         Me.Chk_LED_HVGN.UseVisualStyleBackColor = False
@@ -659,7 +659,7 @@ Partial Friend Class C_KXW
         Me.Chk_LED_HVYE.Location = New System.Drawing.Point(171, 415)
         Me.Chk_LED_HVYE.Name = "Chk_LED_HVYE"
         Me.Chk_LED_HVYE.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
-        Me.Chk_LED_HVYE.Size = New System.Drawing.Size(90, cCharge)
+        Me.Chk_LED_HVYE.Size = New System.Drawing.Size(90, 20)
         Me.Chk_LED_HVYE.TabIndex = 249
         Me.Chk_LED_HVYE.Text = " led  HVYE"
         Me.Chk_LED_HVYE.UseVisualStyleBackColor = False
@@ -671,7 +671,7 @@ Partial Friend Class C_KXW
         Me.Chk_LED_WIRE.Location = New System.Drawing.Point(171, 361)
         Me.Chk_LED_WIRE.Name = "Chk_LED_WIRE"
         Me.Chk_LED_WIRE.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
-        Me.Chk_LED_WIRE.Size = New System.Drawing.Size(90, cCharge)
+        Me.Chk_LED_WIRE.Size = New System.Drawing.Size(90, 20)
         Me.Chk_LED_WIRE.TabIndex = 248
         Me.Chk_LED_WIRE.Text = " led  WIRE"
         Me.Chk_LED_WIRE.UseVisualStyleBackColor = False
@@ -683,7 +683,7 @@ Partial Friend Class C_KXW
         Me.Chk_LED_SES.Location = New System.Drawing.Point(171, 308)
         Me.Chk_LED_SES.Name = "Chk_LED_SES"
         Me.Chk_LED_SES.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
-        Me.Chk_LED_SES.Size = New System.Drawing.Size(90, cCharge)
+        Me.Chk_LED_SES.Size = New System.Drawing.Size(90, 20)
         Me.Chk_LED_SES.TabIndex = 247
         Me.Chk_LED_SES.Text = " led  SES"
         Me.Chk_LED_SES.UseVisualStyleBackColor = False
@@ -695,7 +695,7 @@ Partial Friend Class C_KXW
         Me.Chk_ENA.Location = New System.Drawing.Point(43, 465)
         Me.Chk_ENA.Name = "Chk_ENA"
         Me.Chk_ENA.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
-        Me.Chk_ENA.Size = New System.Drawing.Size(90, cCharge)
+        Me.Chk_ENA.Size = New System.Drawing.Size(90, 20)
         Me.Chk_ENA.TabIndex = 246
         Me.Chk_ENA.Text = "  enable"
         Me.Chk_ENA.UseVisualStyleBackColor = False
@@ -707,7 +707,7 @@ Partial Friend Class C_KXW
         Me.Chk_REL_CNO.Location = New System.Drawing.Point(138, 166)
         Me.Chk_REL_CNO.Name = "Chk_REL_CNO"
         Me.Chk_REL_CNO.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
-        Me.Chk_REL_CNO.Size = New System.Drawing.Size(90, cCharge)
+        Me.Chk_REL_CNO.Size = New System.Drawing.Size(90, 20)
         Me.Chk_REL_CNO.TabIndex = 245
         Me.Chk_REL_CNO.Text = "relay  CNO"
         Me.Chk_REL_CNO.UseVisualStyleBackColor = False
@@ -719,7 +719,7 @@ Partial Friend Class C_KXW
         Me.Chk_GATE.Location = New System.Drawing.Point(466, 194)
         Me.Chk_GATE.Name = "Chk_GATE"
         Me.Chk_GATE.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
-        Me.Chk_GATE.Size = New System.Drawing.Size(90, cCharge)
+        Me.Chk_GATE.Size = New System.Drawing.Size(90, 20)
         Me.Chk_GATE.TabIndex = 244
         Me.Chk_GATE.Text = "  gate"
         Me.Chk_GATE.UseVisualStyleBackColor = False
@@ -731,7 +731,7 @@ Partial Friend Class C_KXW
         Me.Chk_REL_SNC.Location = New System.Drawing.Point(268, 166)
         Me.Chk_REL_SNC.Name = "Chk_REL_SNC"
         Me.Chk_REL_SNC.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
-        Me.Chk_REL_SNC.Size = New System.Drawing.Size(90, cCharge)
+        Me.Chk_REL_SNC.Size = New System.Drawing.Size(90, 20)
         Me.Chk_REL_SNC.TabIndex = 242
         Me.Chk_REL_SNC.Text = "relay  SNC"
         Me.Chk_REL_SNC.UseVisualStyleBackColor = False
@@ -746,7 +746,7 @@ Partial Friend Class C_KXW
         Me.I_SES2.Location = New System.Drawing.Point(440, 466)
         Me.I_SES2.Name = "I_SES2"
         Me.I_SES2.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.I_SES2.Size = New System.Drawing.Size(90, cCharge)
+        Me.I_SES2.Size = New System.Drawing.Size(90, 20)
         Me.I_SES2.TabIndex = 239
         Me.I_SES2.Text = "safety switch"
         Me.I_SES2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -822,7 +822,7 @@ Partial Friend Class C_KXW
         Me.Lbnr.Location = New System.Drawing.Point(186, 18)
         Me.Lbnr.Margin = New System.Windows.Forms.Padding(3)
         Me.Lbnr.Name = "Lbnr"
-        Me.Lbnr.Size = New System.Drawing.Size(cReset, 23)
+        Me.Lbnr.Size = New System.Drawing.Size(60, 23)
         Me.Lbnr.TabIndex = 248
         Me.Lbnr.Text = "number"
         Me.Lbnr.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -875,7 +875,7 @@ Partial Friend Class C_KXW
         Me.Lb_serial.Name = "Lb_serial"
         Me.Lb_serial.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Lb_serial.Size = New System.Drawing.Size(80, 23)
-        Me.Lb_serial.TabIndex = cCharge
+        Me.Lb_serial.TabIndex = 20
         Me.Lb_serial.Text = "Serial no"
         Me.Lb_serial.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
@@ -932,7 +932,7 @@ Partial Friend Class C_KXW
         Me.Lb_cali_by.Location = New System.Drawing.Point(186, 99)
         Me.Lb_cali_by.Name = "Lb_cali_by"
         Me.Lb_cali_by.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Lb_cali_by.Size = New System.Drawing.Size(cReset, 23)
+        Me.Lb_cali_by.Size = New System.Drawing.Size(60, 23)
         Me.Lb_cali_by.TabIndex = 15
         Me.Lb_cali_by.Text = "by"
         Me.Lb_cali_by.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1005,7 +1005,7 @@ Partial Friend Class C_KXW
         Me.Lb_setup_by.Location = New System.Drawing.Point(186, 69)
         Me.Lb_setup_by.Name = "Lb_setup_by"
         Me.Lb_setup_by.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Lb_setup_by.Size = New System.Drawing.Size(cReset, 23)
+        Me.Lb_setup_by.Size = New System.Drawing.Size(60, 23)
         Me.Lb_setup_by.TabIndex = 16
         Me.Lb_setup_by.Text = "by"
         Me.Lb_setup_by.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1019,7 +1019,7 @@ Partial Friend Class C_KXW
         Me.Lb_unit.Location = New System.Drawing.Point(186, 39)
         Me.Lb_unit.Name = "Lb_unit"
         Me.Lb_unit.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Lb_unit.Size = New System.Drawing.Size(cReset, 23)
+        Me.Lb_unit.Size = New System.Drawing.Size(60, 23)
         Me.Lb_unit.TabIndex = 17
         Me.Lb_unit.Text = "unit"
         Me.Lb_unit.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1050,7 +1050,7 @@ Partial Friend Class C_KXW
         Me.PnlParamCmds.Controls.Add(Me.CmdLoadParam)
         Me.PnlParamCmds.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.PnlParamCmds.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.PnlParamCmds.Location = New System.Drawing.Point(0, cReset)
+        Me.PnlParamCmds.Location = New System.Drawing.Point(0, 60)
         Me.PnlParamCmds.Name = "PnlParamCmds"
         Me.PnlParamCmds.Size = New System.Drawing.Size(418, 58)
         Me.PnlParamCmds.TabIndex = 162
@@ -1083,7 +1083,7 @@ Partial Friend Class C_KXW
         '
         Me.LbKXW.BackColor = System.Drawing.Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(239, Byte), Integer))
         Me.LbKXW.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LbKXW.Location = New System.Drawing.Point(12, cValue)
+        Me.LbKXW.Location = New System.Drawing.Point(12, 30)
         Me.LbKXW.Name = "LbKXW"
         Me.LbKXW.Size = New System.Drawing.Size(395, 22)
         Me.LbKXW.TabIndex = 163
@@ -1139,7 +1139,7 @@ Partial Friend Class C_KXW
         Me.lbC_2.Cursor = System.Windows.Forms.Cursors.Default
         Me.lbC_2.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbC_2.ForeColor = System.Drawing.Color.Black
-        Me.lbC_2.Location = New System.Drawing.Point(143, cValue)
+        Me.lbC_2.Location = New System.Drawing.Point(143, 30)
         Me.lbC_2.Name = "lbC_2"
         Me.lbC_2.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lbC_2.Size = New System.Drawing.Size(87, 23)
@@ -1154,7 +1154,7 @@ Partial Friend Class C_KXW
         Me.lbC_1.Cursor = System.Windows.Forms.Cursors.Default
         Me.lbC_1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbC_1.ForeColor = System.Drawing.Color.Black
-        Me.lbC_1.Location = New System.Drawing.Point(33, cValue)
+        Me.lbC_1.Location = New System.Drawing.Point(33, 30)
         Me.lbC_1.Name = "lbC_1"
         Me.lbC_1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lbC_1.Size = New System.Drawing.Size(87, 23)
@@ -1239,7 +1239,7 @@ Partial Friend Class C_KXW
         Me.Lbs_energy1.Cursor = System.Windows.Forms.Cursors.Default
         Me.Lbs_energy1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Lbs_energy1.ForeColor = System.Drawing.Color.Black
-        Me.Lbs_energy1.Location = New System.Drawing.Point(253, cValue)
+        Me.Lbs_energy1.Location = New System.Drawing.Point(253, 30)
         Me.Lbs_energy1.Name = "Lbs_energy1"
         Me.Lbs_energy1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Lbs_energy1.Size = New System.Drawing.Size(87, 23)
@@ -1253,7 +1253,7 @@ Partial Friend Class C_KXW
         Me.Lbs_setpoint1.Cursor = System.Windows.Forms.Cursors.Default
         Me.Lbs_setpoint1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Lbs_setpoint1.ForeColor = System.Drawing.Color.Black
-        Me.Lbs_setpoint1.Location = New System.Drawing.Point(143, cValue)
+        Me.Lbs_setpoint1.Location = New System.Drawing.Point(143, 30)
         Me.Lbs_setpoint1.Name = "Lbs_setpoint1"
         Me.Lbs_setpoint1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Lbs_setpoint1.Size = New System.Drawing.Size(87, 23)
@@ -1267,7 +1267,7 @@ Partial Friend Class C_KXW
         Me.Lbs_percent_time1.Cursor = System.Windows.Forms.Cursors.Default
         Me.Lbs_percent_time1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Lbs_percent_time1.ForeColor = System.Drawing.Color.Black
-        Me.Lbs_percent_time1.Location = New System.Drawing.Point(33, cValue)
+        Me.Lbs_percent_time1.Location = New System.Drawing.Point(33, 30)
         Me.Lbs_percent_time1.Name = "Lbs_percent_time1"
         Me.Lbs_percent_time1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Lbs_percent_time1.Size = New System.Drawing.Size(87, 23)
@@ -1310,7 +1310,7 @@ Partial Friend Class C_KXW
         Me.Chk_LED_FAIL.Location = New System.Drawing.Point(171, 523)
         Me.Chk_LED_FAIL.Name = "Chk_LED_FAIL"
         Me.Chk_LED_FAIL.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
-        Me.Chk_LED_FAIL.Size = New System.Drawing.Size(90, cCharge)
+        Me.Chk_LED_FAIL.Size = New System.Drawing.Size(90, 20)
         Me.Chk_LED_FAIL.TabIndex = 258
         Me.Chk_LED_FAIL.Text = " led  FAIL"
         Me.Chk_LED_FAIL.UseVisualStyleBackColor = False
