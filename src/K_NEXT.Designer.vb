@@ -232,7 +232,7 @@ Partial Class K_NEXT
         Me.PnlPssValue.Dock = System.Windows.Forms.DockStyle.Left
         Me.PnlPssValue.Location = New System.Drawing.Point(0, 0)
         Me.PnlPssValue.Name = "PnlPssValue"
-        Me.PnlPssValue.Size = New System.Drawing.Size(iReady, 18)
+        Me.PnlPssValue.Size = New System.Drawing.Size(10, 18)
         Me.PnlPssValue.TabIndex = 26
         '
         'ChkClean
@@ -256,7 +256,7 @@ Partial Class K_NEXT
         Me.Lb_Msg.Cursor = System.Windows.Forms.Cursors.Default
         Me.Lb_Msg.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Lb_Msg.ForeColor = System.Drawing.Color.Black
-        Me.Lb_Msg.Location = New System.Drawing.Point(21, iDisp310)
+        Me.Lb_Msg.Location = New System.Drawing.Point(21, 15)
         Me.Lb_Msg.Name = "Lb_Msg"
         Me.Lb_Msg.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Lb_Msg.Size = New System.Drawing.Size(652, 23)
@@ -276,10 +276,10 @@ Partial Class K_NEXT
         Me.Trigger.BackColor = System.Drawing.Color.Yellow
         Me.Trigger.Cursor = System.Windows.Forms.Cursors.Default
         Me.Trigger.ForeColor = System.Drawing.Color.Black
-        Me.Trigger.Location = New System.Drawing.Point(579, iPrep310)
+        Me.Trigger.Location = New System.Drawing.Point(579, 13)
         Me.Trigger.Name = "Trigger"
         Me.Trigger.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Trigger.Size = New System.Drawing.Size(iDisp310, iDisp310)
+        Me.Trigger.Size = New System.Drawing.Size(15, 15)
         Me.Trigger.TabIndex = 1
         Me.Trigger.Visible = False
         '
@@ -294,7 +294,7 @@ Partial Class K_NEXT
         Me.Lbn_Xpar.Name = "Lbn_Xpar"
         Me.Lbn_Xpar.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Lbn_Xpar.Size = New System.Drawing.Size(93, 20)
-        Me.Lbn_Xpar.TabIndex = iReady
+        Me.Lbn_Xpar.TabIndex = 10
         Me.Lbn_Xpar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'CboSeries
@@ -379,7 +379,7 @@ Partial Class K_NEXT
         Me.Lbn_Tv.Name = "Lbn_Tv"
         Me.Lbn_Tv.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Lbn_Tv.Size = New System.Drawing.Size(93, 20)
-        Me.Lbn_Tv.TabIndex = iImpuls
+        Me.Lbn_Tv.TabIndex = 11
         Me.Lbn_Tv.Text = "tv [ms]"
         Me.Lbn_Tv.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -408,7 +408,7 @@ Partial Class K_NEXT
         Me.Lbn_IE.Name = "Lbn_IE"
         Me.Lbn_IE.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Lbn_IE.Size = New System.Drawing.Size(93, 20)
-        Me.Lbn_IE.TabIndex = iPrepMix
+        Me.Lbn_IE.TabIndex = 12
         Me.Lbn_IE.Text = "IE [J]"
         Me.Lbn_IE.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -426,7 +426,7 @@ Partial Class K_NEXT
         Me.CmdExit.ImageList = Me.ImageList_Exit
         Me.CmdExit.Location = New System.Drawing.Point(644, 4)
         Me.CmdExit.Name = "CmdExit"
-        Me.CmdExit.Size = New System.Drawing.Size(48, iUser)
+        Me.CmdExit.Size = New System.Drawing.Size(48, 32)
         Me.CmdExit.TabIndex = 0
         Me.CmdExit.TabStop = False
         Me.CmdExit.TextAlign = System.Drawing.ContentAlignment.BottomCenter
@@ -584,7 +584,7 @@ Partial Class K_NEXT
         Me.Txt_Vol.Location = New System.Drawing.Point(122, 46)
         Me.Txt_Vol.Name = "Txt_Vol"
         Me.Txt_Vol.Size = New System.Drawing.Size(93, 29)
-        Me.Txt_Vol.TabIndex = iDisp310
+        Me.Txt_Vol.TabIndex = 15
         Me.Txt_Vol.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.Txt_Vol.Visible = False
         '
@@ -597,7 +597,7 @@ Partial Class K_NEXT
         Me.Txt_XPar.Location = New System.Drawing.Point(352, 46)
         Me.Txt_XPar.Name = "Txt_XPar"
         Me.Txt_XPar.Size = New System.Drawing.Size(93, 29)
-        Me.Txt_XPar.TabIndex = iEvac310
+        Me.Txt_XPar.TabIndex = 14
         Me.Txt_XPar.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.Txt_XPar.Visible = False
         '
@@ -610,7 +610,7 @@ Partial Class K_NEXT
         Me.Lb_g20.Location = New System.Drawing.Point(237, 46)
         Me.Lb_g20.Name = "Lb_g20"
         Me.Lb_g20.Size = New System.Drawing.Size(93, 29)
-        Me.Lb_g20.TabIndex = iPrep310
+        Me.Lb_g20.TabIndex = 13
         Me.Lb_g20.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Txt_tv
@@ -669,7 +669,7 @@ Partial Class K_NEXT
         Me.PnlFlow311.Controls.Add(Me.LPV_setpoint)
         Me.PnlFlow311.Location = New System.Drawing.Point(0, 0)
         Me.PnlFlow311.Name = "PnlFlow311"
-        Me.PnlFlow311.Size = New System.Drawing.Size(595, PS_K311)
+        Me.PnlFlow311.Size = New System.Drawing.Size(595, 400)
         Me.PnlFlow311.TabIndex = 5
         Me.PnlFlow311.Visible = False
         '
@@ -703,7 +703,7 @@ Partial Class K_NEXT
         Me.CmdStart.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.CmdStart.ForeColor = System.Drawing.SystemColors.ControlText
         Me.CmdStart.Image = CType(resources.GetObject("CmdStart.Image"), System.Drawing.Image)
-        Me.CmdStart.Location = New System.Drawing.Point(186, iReady)
+        Me.CmdStart.Location = New System.Drawing.Point(186, 10)
         Me.CmdStart.Name = "CmdStart"
         Me.CmdStart.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.CmdStart.Size = New System.Drawing.Size(40, 40)
@@ -735,7 +735,7 @@ Partial Class K_NEXT
         '
         Me.LbVmon.BackColor = System.Drawing.Color.Gainsboro
         Me.LbVmon.ImageAlign = System.Drawing.ContentAlignment.BottomLeft
-        Me.LbVmon.Location = New System.Drawing.Point(91, iPiFail)
+        Me.LbVmon.Location = New System.Drawing.Point(91, 35)
         Me.LbVmon.Name = "LbVmon"
         Me.LbVmon.Size = New System.Drawing.Size(69, 20)
         Me.LbVmon.TabIndex = 4
@@ -745,7 +745,7 @@ Partial Class K_NEXT
         '
         Me.LbVctrl.BackColor = System.Drawing.Color.Gainsboro
         Me.LbVctrl.ImageAlign = System.Drawing.ContentAlignment.BottomLeft
-        Me.LbVctrl.Location = New System.Drawing.Point(91, iReady)
+        Me.LbVctrl.Location = New System.Drawing.Point(91, 10)
         Me.LbVctrl.Name = "LbVctrl"
         Me.LbVctrl.Size = New System.Drawing.Size(69, 20)
         Me.LbVctrl.TabIndex = 3
@@ -762,7 +762,7 @@ Partial Class K_NEXT
         '
         'LbVmon1
         '
-        Me.LbVmon1.Location = New System.Drawing.Point(3, iPiFail)
+        Me.LbVmon1.Location = New System.Drawing.Point(3, 35)
         Me.LbVmon1.Name = "LbVmon1"
         Me.LbVmon1.Size = New System.Drawing.Size(82, 20)
         Me.LbVmon1.TabIndex = 1
@@ -771,7 +771,7 @@ Partial Class K_NEXT
         '
         'LbVctrl1
         '
-        Me.LbVctrl1.Location = New System.Drawing.Point(3, iReady)
+        Me.LbVctrl1.Location = New System.Drawing.Point(3, 10)
         Me.LbVctrl1.Name = "LbVctrl1"
         Me.LbVctrl1.Size = New System.Drawing.Size(82, 20)
         Me.LbVctrl1.TabIndex = 0
@@ -812,7 +812,7 @@ Partial Class K_NEXT
         Me.LPZ_setpoint.Location = New System.Drawing.Point(85, 8)
         Me.LPZ_setpoint.Name = "LPZ_setpoint"
         Me.LPZ_setpoint.Size = New System.Drawing.Size(95, 44)
-        Me.LPZ_setpoint.TabIndex = iReady
+        Me.LPZ_setpoint.TabIndex = 10
         Me.LPZ_setpoint.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'LPZ_actual
@@ -824,7 +824,7 @@ Partial Class K_NEXT
         Me.LPZ_actual.Location = New System.Drawing.Point(85, 58)
         Me.LPZ_actual.Name = "LPZ_actual"
         Me.LPZ_actual.Size = New System.Drawing.Size(95, 44)
-        Me.LPZ_actual.TabIndex = iImpuls
+        Me.LPZ_actual.TabIndex = 11
         Me.LPZ_actual.Text = "20.01"
         Me.LPZ_actual.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -832,7 +832,7 @@ Partial Class K_NEXT
         '
         Me.Pic_PZ.Location = New System.Drawing.Point(203, 38)
         Me.Pic_PZ.Name = "Pic_PZ"
-        Me.Pic_PZ.Size = New System.Drawing.Size(iLimitPv, iLimitPv)
+        Me.Pic_PZ.Size = New System.Drawing.Size(33, 33)
         Me.Pic_PZ.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.Pic_PZ.TabIndex = 72
         Me.Pic_PZ.TabStop = False
@@ -870,7 +870,7 @@ Partial Class K_NEXT
         '
         Me.Pic_PV.Location = New System.Drawing.Point(480, 160)
         Me.Pic_PV.Name = "Pic_PV"
-        Me.Pic_PV.Size = New System.Drawing.Size(iLimitPv, iLimitPv)
+        Me.Pic_PV.Size = New System.Drawing.Size(33, 33)
         Me.Pic_PV.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.Pic_PV.TabIndex = 71
         Me.Pic_PV.TabStop = False
@@ -990,7 +990,7 @@ Partial Class K_NEXT
         Me.Pic_igniters_OK.Image = CType(resources.GetObject("Pic_igniters_OK.Image"), System.Drawing.Image)
         Me.Pic_igniters_OK.Location = New System.Drawing.Point(163, 186)
         Me.Pic_igniters_OK.Name = "Pic_igniters_OK"
-        Me.Pic_igniters_OK.Size = New System.Drawing.Size(iUser, iUser)
+        Me.Pic_igniters_OK.Size = New System.Drawing.Size(32, 32)
         Me.Pic_igniters_OK.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.Pic_igniters_OK.TabIndex = 47
         Me.Pic_igniters_OK.TabStop = False
@@ -1012,9 +1012,9 @@ Partial Class K_NEXT
         Me.Pic_igniters_fail.Image = CType(resources.GetObject("Pic_igniters_fail.Image"), System.Drawing.Image)
         Me.Pic_igniters_fail.Location = New System.Drawing.Point(163, 186)
         Me.Pic_igniters_fail.Name = "Pic_igniters_fail"
-        Me.Pic_igniters_fail.Size = New System.Drawing.Size(iUser, iUser)
+        Me.Pic_igniters_fail.Size = New System.Drawing.Size(32, 32)
         Me.Pic_igniters_fail.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
-        Me.Pic_igniters_fail.TabIndex = iLimitPv
+        Me.Pic_igniters_fail.TabIndex = 33
         Me.Pic_igniters_fail.TabStop = False
         Me.Pic_igniters_fail.Visible = False
         '
@@ -1085,7 +1085,7 @@ Partial Class K_NEXT
         Me.Pnl1m3.Controls.Add(Me.Pic1m3_SES_fail)
         Me.Pnl1m3.Location = New System.Drawing.Point(0, 0)
         Me.Pnl1m3.Name = "Pnl1m3"
-        Me.Pnl1m3.Size = New System.Drawing.Size(595, PS_K311)
+        Me.Pnl1m3.Size = New System.Drawing.Size(595, 400)
         Me.Pnl1m3.TabIndex = 8
         Me.Pnl1m3.Visible = False
         '
@@ -1133,7 +1133,7 @@ Partial Class K_NEXT
         Me.Pic1m3_igniters_OK.Image = CType(resources.GetObject("Pic1m3_igniters_OK.Image"), System.Drawing.Image)
         Me.Pic1m3_igniters_OK.Location = New System.Drawing.Point(282, 161)
         Me.Pic1m3_igniters_OK.Name = "Pic1m3_igniters_OK"
-        Me.Pic1m3_igniters_OK.Size = New System.Drawing.Size(iUser, iUser)
+        Me.Pic1m3_igniters_OK.Size = New System.Drawing.Size(32, 32)
         Me.Pic1m3_igniters_OK.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.Pic1m3_igniters_OK.TabIndex = 74
         Me.Pic1m3_igniters_OK.TabStop = False
@@ -1144,7 +1144,7 @@ Partial Class K_NEXT
         Me.Pic1m3_igniters_fail.Image = CType(resources.GetObject("Pic1m3_igniters_fail.Image"), System.Drawing.Image)
         Me.Pic1m3_igniters_fail.Location = New System.Drawing.Point(282, 161)
         Me.Pic1m3_igniters_fail.Name = "Pic1m3_igniters_fail"
-        Me.Pic1m3_igniters_fail.Size = New System.Drawing.Size(iUser, iUser)
+        Me.Pic1m3_igniters_fail.Size = New System.Drawing.Size(32, 32)
         Me.Pic1m3_igniters_fail.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.Pic1m3_igniters_fail.TabIndex = 73
         Me.Pic1m3_igniters_fail.TabStop = False
@@ -1155,7 +1155,7 @@ Partial Class K_NEXT
         Me.Pic1m3_SES_OK.Image = CType(resources.GetObject("Pic1m3_SES_OK.Image"), System.Drawing.Image)
         Me.Pic1m3_SES_OK.Location = New System.Drawing.Point(117, 161)
         Me.Pic1m3_SES_OK.Name = "Pic1m3_SES_OK"
-        Me.Pic1m3_SES_OK.Size = New System.Drawing.Size(iUser, iUser)
+        Me.Pic1m3_SES_OK.Size = New System.Drawing.Size(32, 32)
         Me.Pic1m3_SES_OK.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.Pic1m3_SES_OK.TabIndex = 72
         Me.Pic1m3_SES_OK.TabStop = False
@@ -1166,7 +1166,7 @@ Partial Class K_NEXT
         Me.Pic1m3_SES_fail.Image = CType(resources.GetObject("Pic1m3_SES_fail.Image"), System.Drawing.Image)
         Me.Pic1m3_SES_fail.Location = New System.Drawing.Point(117, 161)
         Me.Pic1m3_SES_fail.Name = "Pic1m3_SES_fail"
-        Me.Pic1m3_SES_fail.Size = New System.Drawing.Size(iUser, iUser)
+        Me.Pic1m3_SES_fail.Size = New System.Drawing.Size(32, 32)
         Me.Pic1m3_SES_fail.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.Pic1m3_SES_fail.TabIndex = 71
         Me.Pic1m3_SES_fail.TabStop = False
@@ -1193,7 +1193,7 @@ Partial Class K_NEXT
         Me.PnlFlow310.Controls.Add(Me.Pic310_igniters_fail)
         Me.PnlFlow310.Location = New System.Drawing.Point(0, 0)
         Me.PnlFlow310.Name = "PnlFlow310"
-        Me.PnlFlow310.Size = New System.Drawing.Size(595, PS_K311)
+        Me.PnlFlow310.Size = New System.Drawing.Size(595, 400)
         Me.PnlFlow310.TabIndex = 6
         Me.PnlFlow310.Visible = False
         '
@@ -1241,7 +1241,7 @@ Partial Class K_NEXT
         'Pic310_left_open_close
         '
         Me.Pic310_left_open_close.Image = CType(resources.GetObject("Pic310_left_open_close.Image"), System.Drawing.Image)
-        Me.Pic310_left_open_close.Location = New System.Drawing.Point(iImpuls, 122)
+        Me.Pic310_left_open_close.Location = New System.Drawing.Point(11, 122)
         Me.Pic310_left_open_close.Name = "Pic310_left_open_close"
         Me.Pic310_left_open_close.Size = New System.Drawing.Size(72, 72)
         Me.Pic310_left_open_close.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
@@ -1252,7 +1252,7 @@ Partial Class K_NEXT
         'Pic310_left_closed_open
         '
         Me.Pic310_left_closed_open.Image = CType(resources.GetObject("Pic310_left_closed_open.Image"), System.Drawing.Image)
-        Me.Pic310_left_closed_open.Location = New System.Drawing.Point(iImpuls, 122)
+        Me.Pic310_left_closed_open.Location = New System.Drawing.Point(11, 122)
         Me.Pic310_left_closed_open.Name = "Pic310_left_closed_open"
         Me.Pic310_left_closed_open.Size = New System.Drawing.Size(72, 72)
         Me.Pic310_left_closed_open.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
@@ -1263,7 +1263,7 @@ Partial Class K_NEXT
         'Pic310_left_closed_OK
         '
         Me.Pic310_left_closed_OK.Image = CType(resources.GetObject("Pic310_left_closed_OK.Image"), System.Drawing.Image)
-        Me.Pic310_left_closed_OK.Location = New System.Drawing.Point(iImpuls, 122)
+        Me.Pic310_left_closed_OK.Location = New System.Drawing.Point(11, 122)
         Me.Pic310_left_closed_OK.Name = "Pic310_left_closed_OK"
         Me.Pic310_left_closed_OK.Size = New System.Drawing.Size(72, 72)
         Me.Pic310_left_closed_OK.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
@@ -1278,7 +1278,7 @@ Partial Class K_NEXT
         Me.LbDis1.ForeColor = System.Drawing.Color.Black
         Me.LbDis1.Location = New System.Drawing.Point(490, 286)
         Me.LbDis1.Name = "LbDis1"
-        Me.LbDis1.Size = New System.Drawing.Size(PS_setup, iNA)
+        Me.LbDis1.Size = New System.Drawing.Size(100, 30)
         Me.LbDis1.TabIndex = 78
         Me.LbDis1.Text = "air (dispersion)"
         Me.LbDis1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1290,7 +1290,7 @@ Partial Class K_NEXT
         Me.LbVac1.ForeColor = System.Drawing.Color.Black
         Me.LbVac1.Location = New System.Drawing.Point(490, 188)
         Me.LbVac1.Name = "LbVac1"
-        Me.LbVac1.Size = New System.Drawing.Size(PS_setup, iNA)
+        Me.LbVac1.Size = New System.Drawing.Size(100, 30)
         Me.LbVac1.TabIndex = 77
         Me.LbVac1.Text = "vacuum"
         Me.LbVac1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1320,7 +1320,7 @@ Partial Class K_NEXT
         'Pic310_left_open_OK
         '
         Me.Pic310_left_open_OK.Image = CType(resources.GetObject("Pic310_left_open_OK.Image"), System.Drawing.Image)
-        Me.Pic310_left_open_OK.Location = New System.Drawing.Point(iImpuls, 122)
+        Me.Pic310_left_open_OK.Location = New System.Drawing.Point(11, 122)
         Me.Pic310_left_open_OK.Name = "Pic310_left_open_OK"
         Me.Pic310_left_open_OK.Size = New System.Drawing.Size(72, 72)
         Me.Pic310_left_open_OK.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
@@ -1333,7 +1333,7 @@ Partial Class K_NEXT
         Me.Pic310_igniters_OK.Image = CType(resources.GetObject("Pic310_igniters_OK.Image"), System.Drawing.Image)
         Me.Pic310_igniters_OK.Location = New System.Drawing.Point(169, 191)
         Me.Pic310_igniters_OK.Name = "Pic310_igniters_OK"
-        Me.Pic310_igniters_OK.Size = New System.Drawing.Size(iUser, iUser)
+        Me.Pic310_igniters_OK.Size = New System.Drawing.Size(32, 32)
         Me.Pic310_igniters_OK.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.Pic310_igniters_OK.TabIndex = 69
         Me.Pic310_igniters_OK.TabStop = False
@@ -1344,7 +1344,7 @@ Partial Class K_NEXT
         Me.Pic310_igniters_fail.Image = CType(resources.GetObject("Pic310_igniters_fail.Image"), System.Drawing.Image)
         Me.Pic310_igniters_fail.Location = New System.Drawing.Point(169, 191)
         Me.Pic310_igniters_fail.Name = "Pic310_igniters_fail"
-        Me.Pic310_igniters_fail.Size = New System.Drawing.Size(iUser, iUser)
+        Me.Pic310_igniters_fail.Size = New System.Drawing.Size(32, 32)
         Me.Pic310_igniters_fail.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.Pic310_igniters_fail.TabIndex = 59
         Me.Pic310_igniters_fail.TabStop = False
@@ -1374,10 +1374,10 @@ Partial Class K_NEXT
         Me.BuSES.ForeColor = System.Drawing.Color.White
         Me.BuSES.ImageIndex = 4
         Me.BuSES.ImageList = Me.ImageList_Buttons
-        Me.BuSES.Location = New System.Drawing.Point(iDisp310, 73)
+        Me.BuSES.Location = New System.Drawing.Point(15, 73)
         Me.BuSES.Name = "BuSES"
         Me.BuSES.Size = New System.Drawing.Size(59, 59)
-        Me.BuSES.TabIndex = iReady
+        Me.BuSES.TabIndex = 10
         Me.BuSES.TabStop = False
         Me.BuSES.Text = " Stop"
         Me.BuSES.UseVisualStyleBackColor = False
@@ -1401,10 +1401,10 @@ Partial Class K_NEXT
         Me.Bu3.ForeColor = System.Drawing.Color.Black
         Me.Bu3.ImageIndex = 0
         Me.Bu3.ImageList = Me.ImageList_Buttons
-        Me.Bu3.Location = New System.Drawing.Point(iDisp310, 148)
+        Me.Bu3.Location = New System.Drawing.Point(15, 148)
         Me.Bu3.Name = "Bu3"
         Me.Bu3.Size = New System.Drawing.Size(59, 59)
-        Me.Bu3.TabIndex = iImpuls
+        Me.Bu3.TabIndex = 11
         Me.Bu3.TabStop = False
         Me.Bu3.UseVisualStyleBackColor = False
         '
@@ -1417,10 +1417,10 @@ Partial Class K_NEXT
         Me.Bu2.ForeColor = System.Drawing.Color.Black
         Me.Bu2.ImageIndex = 0
         Me.Bu2.ImageList = Me.ImageList_Buttons
-        Me.Bu2.Location = New System.Drawing.Point(iDisp310, 223)
+        Me.Bu2.Location = New System.Drawing.Point(15, 223)
         Me.Bu2.Name = "Bu2"
         Me.Bu2.Size = New System.Drawing.Size(59, 59)
-        Me.Bu2.TabIndex = iPrepMix
+        Me.Bu2.TabIndex = 12
         Me.Bu2.TabStop = False
         Me.Bu2.UseVisualStyleBackColor = False
         '
@@ -1433,10 +1433,10 @@ Partial Class K_NEXT
         Me.Bu1.ForeColor = System.Drawing.Color.Black
         Me.Bu1.ImageIndex = 0
         Me.Bu1.ImageList = Me.ImageList_Buttons
-        Me.Bu1.Location = New System.Drawing.Point(iDisp310, 298)
+        Me.Bu1.Location = New System.Drawing.Point(15, 298)
         Me.Bu1.Name = "Bu1"
         Me.Bu1.Size = New System.Drawing.Size(59, 59)
-        Me.Bu1.TabIndex = iPrep310
+        Me.Bu1.TabIndex = 13
         Me.Bu1.TabStop = False
         Me.Bu1.UseVisualStyleBackColor = False
         '
@@ -1447,7 +1447,7 @@ Partial Class K_NEXT
         Me.PnlAmplifier.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.PnlAmplifier.Location = New System.Drawing.Point(0, 0)
         Me.PnlAmplifier.Name = "PnlAmplifier"
-        Me.PnlAmplifier.Size = New System.Drawing.Size(595, PS_K311)
+        Me.PnlAmplifier.Size = New System.Drawing.Size(595, 400)
         Me.PnlAmplifier.TabIndex = 7
         Me.PnlAmplifier.Visible = False
         '
@@ -1463,7 +1463,7 @@ Partial Class K_NEXT
         '
         'K_NEXT
         '
-        Me.AutoScaleBaseSize = New System.Drawing.Size(5, iDisp310)
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 15)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(194, Byte), Integer), CType(CType(211, Byte), Integer), CType(CType(237, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(698, 728)
         Me.ControlBox = False
