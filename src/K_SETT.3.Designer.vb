@@ -1437,7 +1437,7 @@ Partial Class K_SETT
         Me.LbInfo.ForeColor = System.Drawing.Color.Black
         Me.LbInfo.Location = New System.Drawing.Point(20, 32)
         Me.LbInfo.Name = "LbInfo"
-        Me.LbInfo.Padding = New System.Windows.Forms.Padding(cRights, 0, 0, 0)
+        Me.LbInfo.Padding = New System.Windows.Forms.Padding(10, 0, 0, 0)
         Me.LbInfo.Size = New System.Drawing.Size(210, 23)
         Me.LbInfo.TabIndex = 260
         Me.LbInfo.Text = "language"
@@ -1473,7 +1473,7 @@ Partial Class K_SETT
         Me.LbFormat.ForeColor = System.Drawing.Color.Black
         Me.LbFormat.Location = New System.Drawing.Point(311, 32)
         Me.LbFormat.Name = "LbFormat"
-        Me.LbFormat.Padding = New System.Windows.Forms.Padding(cRights, 0, 0, 0)
+        Me.LbFormat.Padding = New System.Windows.Forms.Padding(10, 0, 0, 0)
         Me.LbFormat.Size = New System.Drawing.Size(260, 23)
         Me.LbFormat.TabIndex = 258
         Me.LbFormat.Text = "format"
@@ -1621,7 +1621,7 @@ Partial Class K_SETT
         Me.PnlSetup3.Location = New System.Drawing.Point(0, 132)
         Me.PnlSetup3.Name = "PnlSetup3"
         Me.PnlSetup3.Size = New System.Drawing.Size(756, 367)
-        Me.PnlSetup3.TabIndex = cRights
+        Me.PnlSetup3.TabIndex = 10
         Me.PnlSetup3.Visible = False
         '
         'Info3_3
@@ -2268,7 +2268,7 @@ Partial Class K_SETT
         Me.CmdSetup1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CmdSetup1.ForeColor = System.Drawing.Color.Black
         Me.CmdSetup1.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.CmdSetup1.Location = New System.Drawing.Point(cRights, 57)
+        Me.CmdSetup1.Location = New System.Drawing.Point(10, 57)
         Me.CmdSetup1.Margin = New System.Windows.Forms.Padding(2)
         Me.CmdSetup1.Name = "CmdSetup1"
         Me.CmdSetup1.Size = New System.Drawing.Size(120, 34)
@@ -2659,7 +2659,7 @@ Partial Class K_SETT
         Me.LbPneum.BackColor = System.Drawing.Color.Transparent
         Me.LbPneum.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LbPneum.ForeColor = System.Drawing.Color.Navy
-        Me.LbPneum.Location = New System.Drawing.Point(cRights, 4)
+        Me.LbPneum.Location = New System.Drawing.Point(10, 4)
         Me.LbPneum.Name = "LbPneum"
         Me.LbPneum.Size = New System.Drawing.Size(287, 38)
         Me.LbPneum.TabIndex = 242
