@@ -57,11 +57,9 @@ Partial Friend Class K_NEXT
             Scaling(ti)
             Check_Info()
             If commState = 0 Then
-                Write_AuditEvent(130, 301, 57, ti, fs, False)
+                Write_AuditEvent(atyUserCmd, acoTestSim, aTest, ti, fs, False)
             Else
-                ' PS_K310 is used here as the literal audit value 300, next to 301 for simulation.
-                ' Changing the constant changes what is written to the audit.
-                Write_AuditEvent(130, PS_K310, 57, ti, fs, False)
+                Write_AuditEvent(atyUserCmd, acoTest, aTest, ti, fs, False)
             End If
             KeyFile_Update(True, True, True, True, False, False, Kglobal.last_audit, ti, True)
             Refresh_Audit(False, xInfo, InfoCi)
