@@ -485,29 +485,29 @@ Partial Class K_NEXT
     Else
       NextFunction = 0
       Select Case Kproc(fs).Ptype
-        Case 0 ' custom test procedure
-          LbMe.Text = xInfo(523) ' custom procedure
-        Case PS_setup ' K1 m3 vacuum pressure
+        Case Proc_Check
+          LbMe.Text = xInfo(523)
+        Case Proc_Dust_PmaxKmax
           LbMe.Text = xInfo(139)
-        Case 120 ' K1 m3 inert gas pressure
+        Case Proc_Dust_LEL
           LbMe.Text = xInfo(137)
-        Case 130 ' K1 m3 fuel gas pressure
+        Case Proc_Dust_LOC
           LbMe.Text = xInfo(138)
-        Case 140 ' K1 m3 air feeding
+        Case Proc_Dust_Explosibility
           LbMe.Text = xInfo(136)
-        Case PS_K310
-          LbMe.Text = xInfo(231) ' K310
-        Case PS_V1m3 ' 1m3 automatic
+        Case Proc_Hybrid_PmaxKmax
+          LbMe.Text = xInfo(231)
+        Case Proc_Gas_PmaxKmax
           LbMe.Text = xInfo(221)
-        Case PS_automatic
+        Case Proc_Amplifier
           LbMe.Text = xInfo(525)
-        Case 510 ' K2 sphere vacuum pressure
+        Case Proc_User_1 ' user procedures show their own name
           LbMe.Text = Kproc(fs).Name.Trim
-        Case 520 ' K2 sphere fuel pressure
+        Case Proc_User_2
           LbMe.Text = Kproc(fs).Name.Trim
-        Case 530 ' K2 sphere inert gas pressure
+        Case Proc_User_3
           LbMe.Text = Kproc(fs).Name.Trim
-        Case 540 ' K2 sphere dust pressure
+        Case Proc_User_4
           LbMe.Text = Kproc(fs).Name.Trim
         Case Else
           LbMe.Text = xInfo(315) ' procedure

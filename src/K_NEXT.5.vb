@@ -283,13 +283,13 @@ Partial Friend Class K_NEXT
 				If I_CAN.commState = 0 Then
 					If Vessel_type = 1 Then
 						Adapt_simulated_curve(4)
-					ElseIf Kproc(fs).Ptype = PS_setup Or Kproc(fs).Ptype = PS_K310 Or Kproc(fs).Ptype = 120 Or Kproc(fs).Ptype = 130 Then
+					ElseIf Kproc(fs).Ptype = Proc_Dust_PmaxKmax Or Kproc(fs).Ptype = Proc_Hybrid_PmaxKmax Or Kproc(fs).Ptype = Proc_Dust_LEL Or Kproc(fs).Ptype = Proc_Dust_LOC Then
 						If Ktests(ni).Conc = 0 Then
 							Adapt_simulated_curve(1)
 						Else
 							Adapt_simulated_curve(2)
 						End If
-					ElseIf Kproc(fs).Ptype = PS_V1m3 Then
+					ElseIf Kproc(fs).Ptype = Proc_Gas_PmaxKmax Then
 						Adapt_simulated_curve(3)
 					Else
 						Adapt_simulated_curve(0)
