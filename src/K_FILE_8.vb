@@ -978,7 +978,7 @@ Module K_FILE_8
     ''' user types 1 and 2 (named by the user), test check and the charge amplifier test.
     ''' </summary>
     Sub Procedures_Default()
-        Dim types() As Short = {100, 120, 130, 140, 200, 300, 510, 520, 0, 600}
+        Dim types() As Short = {Proc_Dust_PmaxKmax, Proc_Dust_LEL, Proc_Dust_LOC, Proc_Dust_Explosibility, Proc_Gas_PmaxKmax, Proc_Hybrid_PmaxKmax, Proc_User_1, Proc_User_2, Proc_Check, Proc_Amplifier}
         Dim names() As Integer = {139, 137, 138, 136, 221, 231, 0, 0, 523, 525}
 
         For v As Integer = 0 To 1
@@ -1022,7 +1022,7 @@ Module K_FILE_8
                         d.ConcType = FUEL_GAS
                         d.Conc = 60
                         d.show_Pmax = True : d.show_dPdt = True : d.show_Kmax = True
-                    Case ProcType.Unknown, 600
+                    Case ProcType.Unknown, Proc_Amplifier
                         d.IgnSource = 0
                         d.IE = 0
                         d.Conc = 0

@@ -523,9 +523,9 @@ Module K_GRAPH
         End If
         ' calculated values
         If K_FILE_8.Kproc(K_GBL.fs).XCol <> 0 Then
-            ' Key values are marked only for Ptype 100, 200 or 300 with concentration on the x
-            ' axis.
-            If (K_FILE_8.Kproc(K_GBL.fs).Ptype = 100 Or K_FILE_8.Kproc(K_GBL.fs).Ptype = 200 Or K_FILE_8.Kproc(K_GBL.fs).Ptype = 300) And XCnt > 0 Then
+            ' Key values are marked only for the dust, gas and hybrid Pmax/Kmax procedures with
+            ' concentration on the x axis.
+            If (K_FILE_8.Kproc(K_GBL.fs).Ptype = K_GBL.Proc_Dust_PmaxKmax Or K_FILE_8.Kproc(K_GBL.fs).Ptype = K_GBL.Proc_Gas_PmaxKmax Or K_FILE_8.Kproc(K_GBL.fs).Ptype = K_GBL.Proc_Hybrid_PmaxKmax) And XCnt > 0 Then
                 If xatype = 12 Then
                     myXPen = New Pen(System.Drawing.Color.FromArgb(K_FILE_8.Kproc(K_GBL.fs).XCol))
                     myXPen.Width = 2
@@ -958,7 +958,7 @@ Module K_GRAPH
         End If
         ' calculated values
         If K_FILE_8.Kproc(K_GBL.fs).XCol <> 0 Then
-            If (K_FILE_8.Kproc(K_GBL.fs).Ptype = 100 Or K_FILE_8.Kproc(K_GBL.fs).Ptype = 200 Or K_FILE_8.Kproc(K_GBL.fs).Ptype = 300) And XCnt > 0 Then
+            If (K_FILE_8.Kproc(K_GBL.fs).Ptype = K_GBL.Proc_Dust_PmaxKmax Or K_FILE_8.Kproc(K_GBL.fs).Ptype = K_GBL.Proc_Gas_PmaxKmax Or K_FILE_8.Kproc(K_GBL.fs).Ptype = K_GBL.Proc_Hybrid_PmaxKmax) And XCnt > 0 Then
                 If xatype = 12 Then
                     myXPen = New Pen(System.Drawing.Color.FromArgb(K_FILE_8.Kproc(K_GBL.fs).XCol))
                     myXPen.Width = 2
