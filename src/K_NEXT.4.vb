@@ -290,9 +290,8 @@ Partial Friend Class K_NEXT
                 ' Repeats until the controller accepts the command.
                 If I_CAN.SendFunTask(80, 5448, 0US) Then ProcStep += 1
             Case 1 'check for cleared cond for TORDAVEX=80
-                ' Advances by iReady rather than by one. The next case defined in this Select is
-                ' 11.
-                Check_Cond(2, 3, 2, 1, 0, ProcStep + iReady)
+                ' Advances by 10 rather than by one. The next case defined in this Select is 11.
+                Check_Cond(2, 3, 2, 1, 0, ProcStep + 10)
 
             Case 11 'check for EXIS control
                 If useEXIS AndAlso kxw_control = 1 Then 'set remote control override to OFF

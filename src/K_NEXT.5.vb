@@ -337,9 +337,8 @@ Partial Friend Class K_NEXT
 			Case 22
 				If I_CAN.ReadFunTask(80, 9538) Then
 					Ktests(ni).Resolution = I_CAN.comShort
-					' PS_V1m3 is used only for its value 200, so a resolution below 200 is raised
-					' to 200.
-					If Ktests(ni).Resolution < PS_V1m3 Then Ktests(ni).Resolution = PS_V1m3
+					' A resolution below 200 is raised to 200.
+					If Ktests(ni).Resolution < 200 Then Ktests(ni).Resolution = 200
 					ProcStep += 1
 				End If
 
@@ -514,10 +513,9 @@ Partial Friend Class K_NEXT
 				If PacketNo < PacketMax Then
 					Transmission_of_curves(PacketNo)
 					If I_CAN.comm = 1 Then
-						' PS_setup counts here only as 100, so progress runs 0..100; packet 5 of
-						' 20 shows 25. PacketNo advances only when comm = 1, so a failed packet is
-						' sent again.
-						PssValue(CDbl(PS_setup * PacketNo) / CDbl(PacketMax))
+						' Progress runs 0..100; packet 5 of 20 shows 25. PacketNo advances only
+						' when comm = 1, so a failed packet is sent again.
+						PssValue(CDbl(100 * PacketNo) / CDbl(PacketMax))
 						PacketNo += 1
 					End If
 				Else
@@ -592,7 +590,7 @@ Partial Friend Class K_NEXT
 
 					Ktests(ni).comment = ""
 					' Without a controller connection, resolution is forced to 200.
-					If I_CAN.commState = 0 Then Ktests(ni).Resolution = PS_V1m3
+					If I_CAN.commState = 0 Then Ktests(ni).Resolution = 200
 					SyncStat = 1
 					Show_Status(0)
 					If Ktests(ni).FsType = 2 Then

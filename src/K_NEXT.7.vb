@@ -595,22 +595,21 @@ Partial Class K_NEXT
             K_FILE_8.Ktests(idx).cB_t1 = K_FILE_8.Ktests(idx).cB_tp - K_FILE_8.Ktests(idx).tz
         End If
         ' Both channels must be below a limit, so the later peak decides the range. For example,
-        ' cA_tp 300 and cB_tp 120 give 500. The PS_ constants supply the values 200, 500 and 1000
-        ' here.
+        ' cA_tp 300 and cB_tp 120 give 500.
         If K_FILE_8.Ktests(idx).cA_tp < 175 And K_FILE_8.Ktests(idx).cB_tp < 175 Then
-            K_FILE_8.Ktests(idx).Xmax_ms = PS_V1m3
+            K_FILE_8.Ktests(idx).Xmax_ms = 200
         ElseIf K_FILE_8.Ktests(idx).cA_tp < 450 And K_FILE_8.Ktests(idx).cB_tp < 450 Then
-            K_FILE_8.Ktests(idx).Xmax_ms = PS_values
+            K_FILE_8.Ktests(idx).Xmax_ms = 500
         ElseIf K_FILE_8.Ktests(idx).cA_tp < 800 And K_FILE_8.Ktests(idx).cB_tp < 800 Then
-            K_FILE_8.Ktests(idx).Xmax_ms = PS_clean310
+            K_FILE_8.Ktests(idx).Xmax_ms = 1000
         ElseIf K_FILE_8.Ktests(idx).cA_tp < 1600 And K_FILE_8.Ktests(idx).cB_tp < 1600 Then
             K_FILE_8.Ktests(idx).Xmax_ms = 2000
         Else
             K_FILE_8.Ktests(idx).Xmax_ms = 3000
         End If
-        ' Integer division by iReady (10). Xmax_ms 500 gives 50 packets, which is 2500 samples or
+        ' Integer division by 10. Xmax_ms 500 gives 50 packets, which is 2500 samples or
         ' 500 ms at 5 samples per index unit.
-        PacketMax = K_FILE_8.Ktests(idx).Xmax_ms \ iReady
+        PacketMax = K_FILE_8.Ktests(idx).Xmax_ms \ 10
     End Sub
 
     Private Sub Transmission_of_curves(ByVal packetNo As Integer)
@@ -637,16 +636,16 @@ Partial Class K_NEXT
                 K_FILE_8.Ktests(ni).pressure_B(I_CAN.curve_ptr) = CShort(rawB - Pd2)
                 K_FILE_8.Ktests(ni).pressure_A(I_CAN.curve_ptr) = CShort(rawA - Pd1)
                 ' Only samples after the ignition pointer count. A tvIgn value of 0 means no
-                ' crossing has been found yet, so only the first sample above PS_setup (100) is
+                ' crossing has been found yet, so only the first sample above 100 is
                 ' recorded per channel.
                 If I_CAN.curve_ptr > tz_ptr Then
-                    If CShort(rawA - Pd1) > PS_setup And tvIgn1 = 0 Then
+                    If CShort(rawA - Pd1) > 100 And tvIgn1 = 0 Then
                         tvIgn1 = I_CAN.curve_ptr
                         ' Dividing the sample index by 5 puts it on the same time base as cA_tz.
                         ' For example, index 1500 with cA_tz 250 gives cA_tdi 50.
                         K_FILE_8.Ktests(ni).cA_tdi = CSng(tvIgn1 / 5 - K_FILE_8.Ktests(ni).cA_tz)
                     End If
-                    If CShort(rawB - Pd2) > PS_setup And tvIgn2 = 0 Then
+                    If CShort(rawB - Pd2) > 100 And tvIgn2 = 0 Then
                         tvIgn2 = I_CAN.curve_ptr
                         K_FILE_8.Ktests(ni).cB_tdi = CSng(tvIgn2 / 5 - K_FILE_8.Ktests(ni).cB_tz)
                     End If

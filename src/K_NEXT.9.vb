@@ -157,11 +157,11 @@ Partial Friend Class K_NEXT
         ' Both channels must be under a limit, so the slower channel's tp picks the time axis:
         ' 200, 500, 1000, 2000 or 3000 ms.
         If Ktests(KLoad).cA_tp < 175 And Ktests(KLoad).cB_tp < 175 Then
-            Ktests(KLoad).Xmax_ms = PS_V1m3
+            Ktests(KLoad).Xmax_ms = 200
         ElseIf Ktests(KLoad).cA_tp < 450 And Ktests(KLoad).cB_tp < 450 Then
-            Ktests(KLoad).Xmax_ms = PS_values
+            Ktests(KLoad).Xmax_ms = 500
         ElseIf Ktests(KLoad).cA_tp < 800 And Ktests(KLoad).cB_tp < 800 Then
-            Ktests(KLoad).Xmax_ms = PS_clean310
+            Ktests(KLoad).Xmax_ms = 1000
         ElseIf Ktests(KLoad).cA_tp < 1600 And Ktests(KLoad).cB_tp < 1600 Then
             Ktests(KLoad).Xmax_ms = 2000
         Else
