@@ -60,7 +60,7 @@ Partial Friend Class K_NEXT
                     If ErrParam = "" Then 'retrieved params within limits
                         'check accumulators
                         If Show_SES(2) And Show_Igniters(3) And Show_FBleft(2) Then 'SES, igniters ok && bottles near!
-                            If BitisH(iUser, TORDAVEX_StateIn) Then 'no more WAIT command
+                            If BitisH(bit_FBRIGHT, TORDAVEX_StateIn) Then 'no more WAIT command
                                 Show_FBright(0)
                                 doOK = False
                                 Show_Remote(19) '  Testing . . .
@@ -646,10 +646,10 @@ Partial Friend Class K_NEXT
 
             Case 30 'status=off remote=off prompt to close Pv
                 Show_Status(0)
-                ' A zero commState is handled as a STOP command. The iUser bit is cleared before
-                ' the vessel is closed up.
+                ' A zero commState is handled as a STOP command. The right flap bit is cleared
+                ' before the vessel is closed up.
                 If I_CAN.commState = 0 Then 'interrupted by STOP command
-                    TORDAVEX_StateIn = ClrBit(iUser, TORDAVEX_StateIn)
+                    TORDAVEX_StateIn = ClrBit(bit_FBRIGHT, TORDAVEX_StateIn)
                     Show_FBright(2)
                     ProcStep += 1
                 Else 'go to RS_break if ES_FLAG (and WAIT) flags are 0

@@ -393,19 +393,19 @@ Partial Class K_NEXT
     End Function
 
     ''' <summary>
-    ''' Same scheme as the left flap on bit iUser (32).
+    ''' Same scheme as Show_FBleft, on the right flap bit bit_FBRIGHT (32).
     ''' </summary>
     Private Function Show_FBright(ByVal Status As Integer) As Boolean
         Dim result As Boolean = True
         If K_USER.uPnType = 1 Then
             If Status = 1 Then
-                result = ALL_GBL.BitisH(iUser, K_GBL.TORDAVEX_StateIn)
+                result = ALL_GBL.BitisH(bit_FBRIGHT, K_GBL.TORDAVEX_StateIn)
                 Pic_right_open_OK.Visible = result
                 Pic_right_closed_open.Visible = Not result
                 Pic_right_closed_OK.Visible = False
                 Pic_right_open_close.Visible = False
             ElseIf Status = 2 Then
-                result = ALL_GBL.BitisL(iUser, K_GBL.TORDAVEX_StateIn)
+                result = ALL_GBL.BitisL(bit_FBRIGHT, K_GBL.TORDAVEX_StateIn)
                 Pic_right_closed_OK.Visible = result
                 Pic_right_open_close.Visible = Not result
                 Pic_right_open_OK.Visible = False
@@ -418,19 +418,19 @@ Partial Class K_NEXT
             End If
         ElseIf K_USER.uPnType = 0 Then
             If Status = 1 Then
-                result = ALL_GBL.BitisH(iUser, K_GBL.TORDAVEX_StateIn)
+                result = ALL_GBL.BitisH(bit_FBRIGHT, K_GBL.TORDAVEX_StateIn)
                 Pic310_right_open_OK.Visible = result
                 Pic310_right_closed_open.Visible = Not result
                 Pic310_right_open_close.Visible = False
                 Pic310_right_closed_OK.Visible = False
             ElseIf Status = 2 Then
-                result = ALL_GBL.BitisL(iUser, K_GBL.TORDAVEX_StateIn)
+                result = ALL_GBL.BitisL(bit_FBRIGHT, K_GBL.TORDAVEX_StateIn)
                 Pic310_right_closed_OK.Visible = result
                 Pic310_right_open_close.Visible = Not result
                 Pic310_right_open_OK.Visible = False
                 Pic310_right_closed_open.Visible = False
             ElseIf Status = 0 Then
-                result = ALL_GBL.BitisH(iUser, K_GBL.TORDAVEX_StateIn)
+                result = ALL_GBL.BitisH(bit_FBRIGHT, K_GBL.TORDAVEX_StateIn)
                 Pic310_right_open_OK.Visible = False
                 Pic310_right_open_close.Visible = result
                 Pic310_right_closed_OK.Visible = False

@@ -382,8 +382,8 @@ Partial Friend Class K_NEXT
 
     ''' <summary>
     ''' Bits written here: 1 for the external switch (set means off), 64 for the igniters, 16 for
-    ''' FBleft and iUser (32) for FBright. A value of 0, or any value not listed, leaves that bit
-    ''' unchanged.
+    ''' FBleft and bit_FBRIGHT (32) for FBright. A value of 0, or any value not listed, leaves that
+    ''' bit unchanged.
     ''' </summary>
     Private Sub Simulate_StateIn(ByVal SES As Integer, ByVal Status As Integer, ByVal FBleft As Integer, ByVal FBright As Integer)
 
@@ -420,9 +420,9 @@ Partial Friend Class K_NEXT
         End If
 
         If FBright = 1 Then
-            K_GBL.TORDAVEX_StateIn = setbit(iUser, K_GBL.TORDAVEX_StateIn)
+            K_GBL.TORDAVEX_StateIn = setbit(bit_FBRIGHT, K_GBL.TORDAVEX_StateIn)
         ElseIf FBright = 2 Then
-            K_GBL.TORDAVEX_StateIn = clrbit(iUser, K_GBL.TORDAVEX_StateIn)
+            K_GBL.TORDAVEX_StateIn = clrbit(bit_FBRIGHT, K_GBL.TORDAVEX_StateIn)
         End If
     End Sub
 
