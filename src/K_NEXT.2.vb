@@ -524,7 +524,7 @@ Partial Class K_NEXT
 
     LbDis1.Text = xInfo(9) & " " & xInfo(325)
     LbVac1.Text = xInfo(576)
-    Lb1m3_PuH.Text = xInfo(iPrep310) & " " & xInfo(647)
+    Lb1m3_PuH.Text = xInfo(13) & " " & xInfo(647)
     Lb1m3_SES.Text = xInfo(456)
     Lb1m3_TuH.Text = xInfo(519)
 

@@ -382,7 +382,7 @@ Partial Friend Class K_NEXT
                 Else
                     If useEXIS And kxw_control = 3 Then
                         Show_Status(iReady)
-                        Bu1.Text = " " & xInfo(iPiFail)
+                        Bu1.Text = " " & xInfo(35)
                         Bu1.ImageIndex = 3
                     End If
                     ' The target is the current step itself, so only doOK moves on from here.
@@ -458,7 +458,7 @@ Partial Friend Class K_NEXT
                 Else
                     If useEXIS And kxw_control = 3 Then
                         Show_Status(iReady)
-                        Bu1.Text = " " & xInfo(iPiFail)
+                        Bu1.Text = " " & xInfo(35)
                         Bu1.ImageIndex = 3
                     End If
                     Check_Break(2, 3, 2, 0, 0, ProcStep)

@@ -305,7 +305,7 @@ Partial Friend Class K_NEXT
          '###########################################################
          ' 310
          Case 11 'Пуск 310 готов
-            Lb_Msg.Text = K_TRANS.xInfo(iEvac310)
+            Lb_Msg.Text = K_TRANS.xInfo(14)
             Lb_Msg.BackColor = ALL_GBL.gradientEnd
             Lb_Msg.ForeColor = ALL_GBL.white
             Lb_Msg.Visible = True
@@ -444,8 +444,6 @@ Partial Friend Class K_NEXT
             FloodTimer = True
          ' Сообщения об ошибках
          Case 30 ' Нн базе
-            ' Codes 30 to 35 equal iNA to iPiFail in value, but show other text indices. Those
-            ' constants serve as xInfo indices only in Show_Remote.
             Lb_Msg.Text = K_TRANS.xInfo(414)
             Lb_Msg.BackColor = ALL_GBL.LMixRed
             Lb_Msg.ForeColor = System.Drawing.Color.Black
@@ -537,15 +535,15 @@ Partial Friend Class K_NEXT
             Bu1.ImageIndex = 0
          ' Маска дистанционного управления установлена в 2
          Case 2
-            Bu3.Text = " " & K_TRANS.xInfo(iLimitPv)
+            Bu3.Text = " " & K_TRANS.xInfo(33)
             Bu3.ImageIndex = 1
             Bu2.Text = " " & K_TRANS.xInfo(36)
             Bu2.ImageIndex = 1
-            Bu1.Text = " " & K_TRANS.xInfo(iPiFail)
+            Bu1.Text = " " & K_TRANS.xInfo(35)
             Bu1.ImageIndex = 3
          ' Маска дистанционного управления установлена в 1
          Case 1
-            Bu3.Text = " " & K_TRANS.xInfo(iNA)
+            Bu3.Text = " " & K_TRANS.xInfo(30)
             Bu3.ImageIndex = 1
             Bu2.Text = ""
             Bu2.ImageIndex = 0
@@ -556,12 +554,12 @@ Partial Friend Class K_NEXT
             Bu3.ImageIndex = 0
             Bu2.Text = ""
             Bu2.ImageIndex = 0
-            Bu1.Text = " " & K_TRANS.xInfo(iPiFail)
+            Bu1.Text = " " & K_TRANS.xInfo(35)
             Bu1.ImageIndex = 3
          Case 6 'Настройка маски дистанционного управления на 6
             Bu3.Text = " " & K_TRANS.xInfo(37)
             Bu3.ImageIndex = 1
-            Bu2.Text = " " & K_TRANS.xInfo(iNA)
+            Bu2.Text = " " & K_TRANS.xInfo(30)
             Bu2.ImageIndex = 1
             ' Not binds more loosely than =, so this reads as useEXIS And kxw_control <> 3. Only
             ' then is Bu1 left blank.
@@ -569,7 +567,7 @@ Partial Friend Class K_NEXT
                Bu1.Text = ""
                Bu1.ImageIndex = 0
             Else
-               Bu1.Text = " " & K_TRANS.xInfo(iPiFail)
+               Bu1.Text = " " & K_TRANS.xInfo(35)
                Bu1.ImageIndex = 3
             End If
             ' PV setpoints are shown times 1000 as whole numbers (0.25 becomes "250"). PZ
@@ -582,19 +580,19 @@ Partial Friend Class K_NEXT
             Bu3.ImageIndex = 1
             Bu2.Text = ""
             Bu2.ImageIndex = 0
-            Bu1.Text = " " & K_TRANS.xInfo(iLimitPz)
+            Bu1.Text = " " & K_TRANS.xInfo(34)
             Bu1.ImageIndex = 2
             LPV_setpoint.Text = (1000 * K_FILE_8.Ktests(ni).PvSetVac).ToString("####0", K_TRANS.InfoCi)
          Case 17
-            Bu3.Text = " " & K_TRANS.xInfo(iNA)
+            Bu3.Text = " " & K_TRANS.xInfo(30)
             Bu3.ImageIndex = 1
             Bu2.Text = ""
             Bu2.ImageIndex = 0
-            Bu1.Text = " " & K_TRANS.xInfo(iLimitPz)
+            Bu1.Text = " " & K_TRANS.xInfo(34)
             Bu1.ImageIndex = 2
             LPV_setpoint.Text = (1000 * K_FILE_8.Ktests(ni).PvSetVac).ToString("####0", K_TRANS.InfoCi)
          Case 18
-            Bu3.Text = " " & K_TRANS.xInfo(iError)
+            Bu3.Text = " " & K_TRANS.xInfo(31)
             Bu3.ImageIndex = 1
             Bu2.Text = ""
             Bu2.ImageIndex = 0
@@ -604,27 +602,27 @@ Partial Friend Class K_NEXT
          Case 7
             Bu3.Text = " " & K_TRANS.xInfo(37)
             Bu3.ImageIndex = 1
-            Bu2.Text = " " & K_TRANS.xInfo(iUser)
+            Bu2.Text = " " & K_TRANS.xInfo(32)
             Bu2.ImageIndex = 1
-            Bu1.Text = " " & K_TRANS.xInfo(iLimitPz)
+            Bu1.Text = " " & K_TRANS.xInfo(34)
             Bu1.ImageIndex = 2
             LPV_setpoint.Text = (1000 * K_FILE_8.Ktests(ni).PvSetVac).ToString("####0", K_TRANS.InfoCi)
             LPZ_setpoint.Text = K_FILE_8.Ktests(ni).PzSetMix.ToString("###0.00", K_TRANS.InfoCi)
          Case 8
-            Bu3.Text = " " & K_TRANS.xInfo(iUser)
+            Bu3.Text = " " & K_TRANS.xInfo(32)
             Bu3.ImageIndex = 1
-            Bu2.Text = " " & K_TRANS.xInfo(iUser)
+            Bu2.Text = " " & K_TRANS.xInfo(32)
             Bu2.ImageIndex = 1
-            Bu1.Text = " " & K_TRANS.xInfo(iPiFail)
+            Bu1.Text = " " & K_TRANS.xInfo(35)
             Bu1.ImageIndex = 3
             LPV_setpoint.Text = (1000 * K_FILE_8.Ktests(ni).PvSetIgas).ToString("####0", K_TRANS.InfoCi)
             LPZ_setpoint.Text = K_FILE_8.Ktests(ni).PzSetMix.ToString("###0.00", K_TRANS.InfoCi)
          Case 9
-            Bu3.Text = " " & K_TRANS.xInfo(iUser)
+            Bu3.Text = " " & K_TRANS.xInfo(32)
             Bu3.ImageIndex = 1
-            Bu2.Text = " " & K_TRANS.xInfo(iNA)
+            Bu2.Text = " " & K_TRANS.xInfo(30)
             Bu2.ImageIndex = 1
-            Bu1.Text = " " & K_TRANS.xInfo(iPiFail)
+            Bu1.Text = " " & K_TRANS.xInfo(35)
             Bu1.ImageIndex = 3
             LPV_setpoint.Text = (1000 * K_FILE_8.Ktests(ni).PvSetIgas).ToString("####0", K_TRANS.InfoCi)
             LPZ_setpoint.Text = K_FILE_8.Ktests(ni).PzSetAir.ToString("###0.00", K_TRANS.InfoCi)
@@ -633,57 +631,57 @@ Partial Friend Class K_NEXT
             Bu3.ImageIndex = 1
             Bu2.Text = ""
             Bu2.ImageIndex = 0
-            Bu1.Text = " " & K_TRANS.xInfo(iLimitPz)
+            Bu1.Text = " " & K_TRANS.xInfo(34)
             Bu1.ImageIndex = 2
             LPV_setpoint.Text = (1000 * K_FILE_8.Ktests(ni).PvSetVac).ToString("####0", K_TRANS.InfoCi)
          Case 11
-            Bu3.Text = " " & K_TRANS.xInfo(iUser)
+            Bu3.Text = " " & K_TRANS.xInfo(32)
             Bu3.ImageIndex = 1
             Bu2.Text = ""
             Bu2.ImageIndex = 0
-            Bu1.Text = " " & K_TRANS.xInfo(iLimitPz)
+            Bu1.Text = " " & K_TRANS.xInfo(34)
             Bu1.ImageIndex = 2
             LPV_setpoint.Text = (1000 * K_FILE_8.Ktests(ni).PvSetIgas).ToString("####0", K_TRANS.InfoCi)
          Case 12
             Bu3.Text = ""
             Bu3.ImageIndex = 0
-            Bu2.Text = " " & K_TRANS.xInfo(iUser)
+            Bu2.Text = " " & K_TRANS.xInfo(32)
             Bu2.ImageIndex = 1
-            Bu1.Text = " " & K_TRANS.xInfo(iLimitPz)
+            Bu1.Text = " " & K_TRANS.xInfo(34)
             Bu1.ImageIndex = 2
             LPZ_setpoint.Text = K_FILE_8.Ktests(ni).PzSetMix.ToString("###0.00", K_TRANS.InfoCi)
          Case 13
             Bu3.Text = ""
             Bu3.ImageIndex = 0
-            Bu2.Text = " " & K_TRANS.xInfo(iNA)
+            Bu2.Text = " " & K_TRANS.xInfo(30)
             Bu2.ImageIndex = 1
-            Bu1.Text = " " & K_TRANS.xInfo(iPiFail)
+            Bu1.Text = " " & K_TRANS.xInfo(35)
             Bu1.ImageIndex = 3
             LPZ_setpoint.Text = K_FILE_8.Ktests(ni).PzSetAir.ToString("###0.00", K_TRANS.InfoCi)
          Case 14
             Bu3.Text = " " & K_TRANS.xInfo(37)
             Bu3.ImageIndex = 1
-            Bu2.Text = " " & K_TRANS.xInfo(iNA)
+            Bu2.Text = " " & K_TRANS.xInfo(30)
             Bu2.ImageIndex = 1
-            Bu1.Text = " " & K_TRANS.xInfo(iLimitPz)
+            Bu1.Text = " " & K_TRANS.xInfo(34)
             Bu1.ImageIndex = 2
             LPV_setpoint.Text = (1000 * K_FILE_8.Ktests(ni).PvSetVac).ToString("####0", K_TRANS.InfoCi)
             LPZ_setpoint.Text = K_FILE_8.Ktests(ni).PzSetAir.ToString("###0.00", K_TRANS.InfoCi)
          Case 15
-            Bu3.Text = " " & K_TRANS.xInfo(iError)
+            Bu3.Text = " " & K_TRANS.xInfo(31)
             Bu3.ImageIndex = 1
-            Bu2.Text = " " & K_TRANS.xInfo(iNA)
+            Bu2.Text = " " & K_TRANS.xInfo(30)
             Bu2.ImageIndex = 1
-            Bu1.Text = " " & K_TRANS.xInfo(iPiFail)
+            Bu1.Text = " " & K_TRANS.xInfo(35)
             Bu1.ImageIndex = 3
             LPV_setpoint.Text = (1000 * K_FILE_8.Ktests(ni).PvSetFuel).ToString("####0", K_TRANS.InfoCi)
             LPZ_setpoint.Text = K_FILE_8.Ktests(ni).PzSetAir.ToString("###0.00", K_TRANS.InfoCi)
          Case 3 'Настройка маски дистанционного управления на 3
-            Bu3.Text = " " & K_TRANS.xInfo(iNA)
+            Bu3.Text = " " & K_TRANS.xInfo(30)
             Bu3.ImageIndex = 1
             Bu2.Text = ""
             Bu2.ImageIndex = 0
-            Bu1.Text = " " & K_TRANS.xInfo(iPiFail)
+            Bu1.Text = " " & K_TRANS.xInfo(35)
             Bu1.ImageIndex = 3
       End Select
 
