@@ -15,10 +15,6 @@ Partial Friend Class K_NEXT
     Private Const PS_break As Integer = 1200
     Private Const PS_exit As Integer = 1300
 
-    ''' <summary>
-    ''' iReady, iImpuls, iNA and iError also serve as SetValve codes 10, 11, 30 and 31 in the tick
-    ''' handler. Changing them changes which output bit the Bu3 button drives.
-    ''' </summary>
     Private Const iReady As Integer = 10
     Private Const iImpuls As Integer = 11
     Private Const iNA As Integer = 30
@@ -129,8 +125,8 @@ Partial Friend Class K_NEXT
 
         Select Case IO_remote
             Case 2 : SetValve = 40      'self off
-            Case 1, 3, 17 : SetValve = iNA              'NA
-            Case 6, 7, 10, 14, 16 : SetValve = iReady   'Go
+            Case 1, 3, 17 : SetValve = 30               'NA
+            Case 6, 7, 10, 14, 16 : SetValve = 10       'Go
             Case 8, 9, 11, 12, 15, 18 : SetValve = 20   'Sstart
         End Select
     End Sub
@@ -139,8 +135,8 @@ Partial Friend Class K_NEXT
 
         Select Case IO_remote
             Case 2 : SetValve = 41
-            Case 1, 3, 17 : SetValve = iError
-            Case 6, 7, 10, 14, 16 : SetValve = iImpuls
+            Case 1, 3, 17 : SetValve = 31
+            Case 6, 7, 10, 14, 16 : SetValve = 11
             Case 8, 9, 11, 12, 15, 18 : SetValve = 21
         End Select
     End Sub
