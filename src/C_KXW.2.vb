@@ -94,12 +94,12 @@ Partial Friend Class C_KXW
         If TriggerBusy Then Exit Sub
         TriggerBusy = True
 
-        If commState = 2 Or commState = cIdle Then
+        If commState = 2 Or commState = 0 Then
             ' Reached only after a cancelled close. If either send fails, nothing is cleared and
             ' the whole sequence repeats on the next run.
             If reset_request Then
-                If SendFunTask(mi, 9300, cIdle) Then
-                    kxw_StateOut = cIdle
+                If SendFunTask(mi, 9300, 0) Then
+                    kxw_StateOut = 0
                     If SendCommand(mi, 3, 616, 0) Then
                         reset_request = False
                         exitmode = False
@@ -111,7 +111,7 @@ Partial Friend Class C_KXW
                 GoTo Trigger_False
             End If
 
-            If Sstep > cIdle Then
+            If Sstep > 0 Then
                 Select Case Sstep
                     Case 1
                         If ReadFunTask(mi, 4126) Then
@@ -249,7 +249,7 @@ Partial Friend Class C_KXW
 
                         End If
                     Case 17
-                        kxw_StateOut = cIdle
+                        kxw_StateOut = 0
                         If SendFunTask(mi, 9300, kxw_StateOut) Then
 
                             Chk_REL_CNO.Checked = False
@@ -269,22 +269,22 @@ Partial Friend Class C_KXW
                         End If
 
                     Case Else
-                        IO_valid = cIdle
+                        IO_valid = 0
                         Panels_enabled(True)
                         ' A negative Sstep stops the setup branch for good. From now on only the
                         ' Tstep branch runs.
                         Sstep = -1
-                        Tstep = cIdle + 1
+                        Tstep = 1
                 End Select
                 '##################################################################
-            ElseIf Tstep > cIdle Then
+            ElseIf Tstep > 0 Then
                 ' When status bit 64 is set, the extra code from 4131 is shown as well. Otherwise
-                ' cIdle is passed in its place.
+                ' 0 is passed in its place.
                 KXW_status = CByte(GetFunInt(88, 4193))
                 If BitisH(64, KXW_status) Then
                     If ReadFunTask(mi, 4131) Then Show_status(KXW_status, comShort)
                 Else
-                    Show_status(KXW_status, cIdle)
+                    Show_status(KXW_status, 0)
                 End If
 
                 ' When input bit 0 (K321 active) is low, a running calibration or spark sequence
@@ -317,7 +317,7 @@ Partial Friend Class C_KXW
                         If IO_valid < cCalibrate Then
                             IO_valid = IO_valid + 1
                         End If
-                        Tstep = cIdle + 1
+                        Tstep = 1
 
                         '#### Calibration
                     Case cCalibrate
@@ -354,7 +354,7 @@ Partial Friend Class C_KXW
 
                             Reset_caliState()
                             caliState = cIdle
-                            Tstep = cIdle + 1
+                            Tstep = 1
                         End If
 
                     Case 50
@@ -368,7 +368,7 @@ Partial Friend Class C_KXW
 
                             Reset_caliState()
                             caliState = cIdle
-                            Tstep = cIdle + 1
+                            Tstep = 1
                         End If
 
                         '############################ Reset ###################
@@ -404,7 +404,7 @@ Partial Friend Class C_KXW
                         If VMON_ctrl < 200 Or VMON_ctrl > 1000 Then
                             MsgBox("Range of setpoint: 200 ... 1000V", MsgBoxStyle.Information)
                             caliState = cIdle
-                            Tstep = cIdle + 1
+                            Tstep = 1
                         ElseIf SendFunTask(mi, 17829, VMON_ctrl) Then
                             Tstep = Tstep + 1
                         End If
@@ -433,7 +433,7 @@ Partial Friend Class C_KXW
                         CmdS_cancel.Visible = True
                         PnlIO.Enabled = False
                         ctime = Now.Ticks
-                        toggle = cIdle
+                        toggle = 0
                         If Control_Outputs() Then
                             Tstep = Tstep + 1
                         End If
@@ -490,7 +490,7 @@ Partial Friend Class C_KXW
                         Call Reset_caliState()
                         If Control_Outputs() Then
                             caliState = cIdle
-                            Tstep = cIdle + 1
+                            Tstep = 1
                         End If
 
                         '################## Write parameters ###################################
@@ -507,7 +507,7 @@ Partial Friend Class C_KXW
                             Tstep = Tstep + 1
                         End If
                     Case 802
-                        pp = cIdle
+                        pp = 0
                         DateBuf = GetDate(TxtDate_setup.Text)
                         If DateBuf <> Nothing Then
                             doublebuf = DateBuf.ToOADate()
@@ -520,7 +520,7 @@ Partial Friend Class C_KXW
                             Tstep = Tstep + 1
                         End If
                     Case 803
-                        pp = cIdle
+                        pp = 0
                         DateBuf = GetDate(TxtDate_cali.Text)
                         If DateBuf <> Nothing Then
                             doublebuf = DateBuf.ToOADate()
@@ -542,7 +542,7 @@ Partial Friend Class C_KXW
                             SetParamInt(C_GEN.KXW_Param, 13739, LongBuf)
                             write_K321 = False
                             MsgBox("Data written to K321 !", MsgBoxStyle.Information)
-                            Tstep = cIdle + 1
+                            Tstep = 1
                         End If
                     Case cWrite_Pcb
                         pp = GetInteger(Txt_rev.Text)
@@ -556,14 +556,14 @@ Partial Friend Class C_KXW
                             SetParamInt(C_GEN.KXW_Param, 8791, pp)
                             write_pcb = False
                             MsgBox("Data written to KXW81 !", MsgBoxStyle.Information)
-                            Tstep = cIdle + 1
+                            Tstep = 1
                         End If
                         '##################### Load parameters ###########################
                     Case cLoad_Param To 2999
                         ' Tstep carries the parameter index: Tstep - cLoad_Param is the next index
                         ' to read, so one parameter is loaded per run.
                         n2 = Tstep - cLoad_Param
-                        n1 = cIdle
+                        n1 = 0
                         Do
                             If C_GEN.KXW_Param(n2).defined Then
                                 LbKXW.Text = n2 & "  parameters loaded"
@@ -586,18 +586,18 @@ Partial Friend Class C_KXW
                                 ' Reaching index 1999 ends the scan; that index itself is never
                                 ' read.
                                 If n2 = 1999 Then
-                                    Tstep = cIdle + 1
+                                    Tstep = 1
                                     Exit Do
                                 End If
                             End If
 
                             If n1 > 50 Then
-                                Tstep = cIdle + 1
+                                Tstep = 1
                                 Exit Do
                             End If
                         Loop
 
-                        If Tstep = cIdle + 1 Then
+                        If Tstep = 1 Then
                             If n1 > 50 Then
                                 MsgBox("Cannot load the parameter:  " & C_GEN.KXW_Param(n2).ParMnemo, MsgBoxStyle.Exclamation)
                                 param_loaded = False
@@ -614,7 +614,7 @@ Partial Friend Class C_KXW
                     Case cSave_Param To 5999
                         ' Same indexing and retry rule as the load sequence above.
                         n2 = Tstep - cSave_Param
-                        n1 = cIdle
+                        n1 = 0
                         Do
                             If C_GEN.KXW_Param(n2).defined Then ' write Parameter
                                 getOK = False
@@ -636,18 +636,18 @@ Partial Friend Class C_KXW
                             Else ' not defined
                                 n2 = n2 + 1
                                 If n2 = 1999 Then ' parameter has been transferred all avilable parameter.  
-                                    Tstep = cIdle + 1
+                                    Tstep = 1
                                     Exit Do
                                 End If
                             End If
                             If n1 > 50 Then
-                                Tstep = cIdle + 1
+                                Tstep = 1
                                 Exit Do
                             End If
 
                         Loop
 
-                        If Tstep = cIdle + 1 Then  ' cancel editing
+                        If Tstep = 1 Then  ' cancel editing
                             If n1 > 50 Then
                                 MsgBox("Cannot write the parameter:  " & C_GEN.KXW_Param(n2).ParMnemo, MsgBoxStyle.Exclamation)
                             Else
@@ -759,7 +759,7 @@ Trigger_False:
 
             ' Output word 9300: b0 FAIL, b1 HVGN, b2 HVYE, b3 WIRE, b4 SES, b6 SNC, b7 CNO, b8
             ' GATE, b9 ENA. b5 is never set here.
-            OutPut = cIdle
+            OutPut = 0
             If Chk_LED_FAIL.Checked Then OutPut = SetBit(b0, OutPut)
             If Chk_LED_HVGN.Checked Then OutPut = SetBit(b1, OutPut)
             If Chk_LED_HVYE.Checked Then OutPut = SetBit(b2, OutPut)
