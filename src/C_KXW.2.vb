@@ -264,7 +264,7 @@ Partial Friend Class C_KXW
 
                             ' Any Sstep value not listed above is handled by Case Else on the next
                             ' run.
-                            Sstep = cCalibrate
+                            Sstep = 40
 
                         End If
 
@@ -311,10 +311,10 @@ Partial Friend Class C_KXW
                     Case 3
                         If Show_VMON() Then Tstep = Tstep + 1
                     Case 4
-                        ' IO_valid counts completed polling cycles up to cCalibrate. Show_Inputs
+                        ' IO_valid counts completed polling cycles up to 40. Show_Inputs
                         ' shows real inputs only once it exceeds 2, so the first cycles after
                         ' start show all inputs off.
-                        If IO_valid < cCalibrate Then
+                        If IO_valid < 40 Then
                             IO_valid = IO_valid + 1
                         End If
                         Tstep = 1
