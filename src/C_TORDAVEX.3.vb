@@ -55,7 +55,7 @@ Partial Friend Class C_TORDAVEX
                                 End If
                             End If
                         Case 2
-                            If I_CAN.SendCommand(mi, cCAN_export, cSRAM_test, cNo_Data) Then
+                            If I_CAN.SendCommand(mi, cCAN_export, cmd_enter_test, cNo_Data) Then
                                 ' exitmode stays True until a reset request is accepted.
                                 exitmode = True
                                 Sstep += 1
@@ -482,11 +482,11 @@ Partial Friend Class C_TORDAVEX
                                 Wait_ms(5000)
                                 Tstep += 1
                             End If
-                        ' Runs the memory test command again and re-enters the startup sequence at
+                        ' Sends the enter-test command again and re-enters the startup sequence at
                         ' step 3. Setting Tstep = 0 hands control back to Sstep, which waits for
                         ' the setup bit and then reads everything again.
                         Case 51
-                            If I_CAN.SendCommand(mi, cCAN_export, cSRAM_test, cNo_Data) Then
+                            If I_CAN.SendCommand(mi, cCAN_export, cmd_enter_test, cNo_Data) Then
                                 Sstep = 3
                                 Tstep = 0
                             End If
@@ -612,7 +612,7 @@ Partial Friend Class C_TORDAVEX
                                     End If
                                 Case 7
                                     IOL_command = cLV_offset
-                                    If I_CAN.SendCommand(mi, cCAN_export, cWrite_Pcb, IOL_command) Then
+                                    If I_CAN.SendCommand(mi, cCAN_export, cmd_IOL_function, IOL_command) Then
                                         ' Waits 1 s after the offset command before sampling
                                         ' begins.
                                         Wait_ms(1000)
@@ -641,7 +641,7 @@ Partial Friend Class C_TORDAVEX
                                     End If
                                 Case 30
                                     IOL_command = cLV_gain
-                                    If I_CAN.SendCommand(mi, cCAN_export, cWrite_Pcb, IOL_command) Then
+                                    If I_CAN.SendCommand(mi, cCAN_export, cmd_IOL_function, IOL_command) Then
                                         Wait_ms(1000)
                                         LV_step += 1
                                     End If
