@@ -629,7 +629,7 @@ Partial Friend Class C_TORDAVEX
                                         LV_cnt += 1
                                         LbCnt.Text = LV_cnt
                                         LbCnt.Refresh()
-                                        If LV_cnt < cCali_temp Then
+                                        If LV_cnt < 200 Then
                                             LV_step -= 1
                                         Else
                                             ' Each sum is divided by 100, giving the average of
@@ -756,7 +756,7 @@ Partial Friend Class C_TORDAVEX
 
                                         CmdLVcali_save.Visible = True
                                     End If
-                                    LV_step = cReset
+                                    LV_step = 50
                                 ' Steps 50 to 55 undo the setup of steps 1 to 4. Write support is
                                 ' turned off, the limit check is turned back on, and both sensors
                                 ' get back the sensitivity stored in the unit.

@@ -639,10 +639,10 @@ Partial Friend Class C_TORDAVEX
     End Sub
     '++
     Private Sub CmdLVcali_start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdLVcali_start.Click
-        ' A second click while calibrating jumps to the restoring sub-steps from cReset; otherwise
+        ' A second click while calibrating jumps to the restoring sub-steps from 50; otherwise
         ' calibration starts from sub-step 0.
         If Tstep = cCali_LV Then
-            LV_step = cReset
+            LV_step = 50
             Tstep = cCali_LV
         Else
             LV_step = 0
