@@ -956,7 +956,7 @@ Partial Friend Class C_TORDAVEX
                                 Tstep += 1
                             End If
                         Case 802
-                            tmp = CInt(0)
+                            tmp = 0
                             tmp_time = GetDate(TxtDate_setup.Text)
                             ' CInt rounds the OA value to a whole day, so the time of day is not
                             ' sent. If GetDate yields the default Date, 0 is sent, and the read
@@ -970,7 +970,7 @@ Partial Friend Class C_TORDAVEX
                                 Tstep += 1
                             End If
                         Case 803
-                            tmp = CInt(0)
+                            tmp = 0
                             tmp_time = GetDate(TxtDate_cali.Text)
                             If tmp_time <> Nothing Then
                                 tmp_single = tmp_time.ToOADate
