@@ -442,8 +442,8 @@ Partial Friend Class K_SETT
 			reduct = PnlUsers.Width / 497
 			.SuspendLayout()
 			.Rows.Clear()
-			' Rows 0 to 9 are addressed below, so cRights must be at least 10.
-			.Rows.Add(cRights)
+			' Rows 0 to 9 are addressed below, so 10 rows are added.
+			.Rows.Add(10)
 			.Columns(0).Width = 30 * reduct
 			.Columns(1).Width = 75 * reduct
 			.Columns(2).Width = 142 * reduct

@@ -1,10 +1,6 @@
 Partial Friend Class K_SETT
     Inherits System.Windows.Forms.Form
 
-   ''' <summary>
-   ''' In this file the value is used only as the xInfo index of the two Air 21 captions (LbAir21
-   ''' and Lb0Air21). Changing it changes those captions, not a count of rights.
-   ''' </summary>
    Private Const cRights As Integer = 10
 
    ''' <summary>
@@ -129,7 +125,7 @@ Partial Friend Class K_SETT
       LbTempCtrl.Text = xInfo(521)   ' Temp. Ctrl:
       LbPumpCtrl.Text = xInfo(421)   ' Pump Ctrl:
       LbInert21.Text = xInfo(249)   ' Inert 21:
-      LbAir21.Text = xInfo(cRights)   ' Air 21:
+      LbAir21.Text = xInfo(10)   ' Air 21:
       LbVacuum.Text = xInfo(576)   ' Vacuum:
       LbInertFuel.Text = xInfo(250)   ' Inert Fuel:
       LbAirPurge.Text = xInfo(11)   ' Air Purge:
@@ -141,7 +137,7 @@ Partial Friend Class K_SETT
       ' label groups always show the same words.
       Lb0Pv.Text = xInfo(648)   ' Pv:
       Lb0Pz.Text = xInfo(650)   ' Pz:
-      Lb0Air21.Text = xInfo(cRights)   ' Air 21:
+      Lb0Air21.Text = xInfo(10)   ' Air 21:
       Lb0Vacuum.Text = xInfo(576)  ' Vacuum:
       Lb0TempCtrl.Text = xInfo(521)  ' Temp Ctrl:
 

@@ -84,11 +84,7 @@ Partial Friend Class K_SETT
     ''' to 32.
     ''' </summary>
     Dim tmpAR(8, 32) As Boolean
-    ''' <summary>
-    ''' The upper bound is cRights - 1 = 9, which gives ten entries indexed 0 to 9. Changing cRights
-    ''' resizes this array, even though the constant also names a wizard step.
-    ''' </summary>
-    Dim tmpUser(cRights - 1) As UserStruct
+    Dim tmpUser(9) As UserStruct
     Dim tmpsIdty As String
     ''' <summary>
     ''' This holds 31 entries, indices 0 to 30.
