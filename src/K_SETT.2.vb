@@ -535,7 +535,7 @@ Partial Friend Class K_SETT
 				.Rows(i).Cells(4).Value = ImlSign.Images.Item("Empty")
 			End If
 			Select Case (tmpUser(ii).status)
-				Case cRights
+				Case cUserNew
 					If tmpUser(ii).activated Then
 						.Rows(i).Cells(5).Value = K_TRANS.xInfo(309)
 					Else
@@ -589,7 +589,7 @@ Partial Friend Class K_SETT
 		If Not tmp_status Then
 			tmpUser(ii).status = 0
 		ElseIf tmpUser(ii).username <> allUser(ii).username Then
-			tmpUser(ii).status = cRights
+			tmpUser(ii).status = cUserNew
 			tmpUser(ii).password = ""
 			tmpUser(ii).date_setup = Now
 			tmpUser(ii).automatic = True
@@ -597,7 +597,7 @@ Partial Friend Class K_SETT
 		ElseIf tmpUser(ii).status = 50 And Not tmpUser(ii).activated Then
 			tmpUser(ii).status = 30
 		ElseIf tmpUser(ii).password = "" Then
-			tmpUser(ii).status = cRights
+			tmpUser(ii).status = cUserNew
 		ElseIf Not tmpUser(ii).activated Then
 			tmpUser(ii).status = 30
 		ElseIf tmpUser(ii).activated Then
