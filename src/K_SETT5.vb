@@ -32,10 +32,10 @@ Partial Friend Class K_SETT
 		
 		FormLoaded = False
 		
-		' Any status other than 100 is replaced by cRights. Status 100 is the only value that
+		' Any status other than 100 is replaced by 10. Status 100 is the only value that
 		' turns off step-by-step mode below.
 		tmpStatus = K_USER.datStatus
-		If tmpStatus <> 100 Then tmpStatus = cRights
+		If tmpStatus <> 100 Then tmpStatus = 10
 		
 		Top = ALL_GBL.ParentTop
 		' This centres the form horizontally over the parent. For example, left 100, width 800 and
