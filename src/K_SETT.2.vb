@@ -359,7 +359,7 @@ Partial Friend Class K_SETT
 					CboDevice.Items.Add("      " & dd)
 				Next
 			End If
-			Dim pippo As Boolean = False
+			Dim found As Boolean = False
 			If CAN_cnt > 0 Then
 				Dim k As Integer
 				For k = 1 To CAN_cnt
@@ -368,10 +368,10 @@ Partial Friend Class K_SETT
 						' Combo item k-1 holds cboDevice_ID(k). The saved ID is reselected if
 						' found; otherwise the first device is selected.
 						CboDevice.SelectedIndex = k - 1
-						pippo = True
+						found = True
 					End If
 				Next
-				If Not pippo Then CboDevice.SelectedIndex = 0
+				If Not found Then CboDevice.SelectedIndex = 0
 				LbCAN.Visible = False
 				CboDevice.Visible = True
 				CmdID.Visible = True
