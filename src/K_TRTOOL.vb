@@ -25,7 +25,7 @@ Friend Class K_TRTOOL
         Dim id As Integer
 
         prev_psw = psw
-        psw = 180
+        psw = psw_trtool
         FormLoaded = False
         Me.Top = MainTop
         Me.Left = MainRight - Me.Width
