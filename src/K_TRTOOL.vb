@@ -189,7 +189,7 @@ Friend Class K_TRTOOL
         Save_Translation = False
         FgTr.EndEdit()
         For Each row As DataGridViewRow In FgTr.Rows
-            txt = (Replace(Replace(CStr(row.Cells(2).Value & ""), vbCr, " "), vbLf, " ") & "").Trim
+            txt = (Replace(Replace(row.Cells(2).Value & "", vbCr, " "), vbLf, " ") & "").Trim
             If txt = "" Then
                 MsgBox(xInfo(542) & "  " & CStr(row.Index + 1), MsgBoxStyle.Exclamation)   ' Empty field on row
                 FgTr.CurrentCell = row.Cells(2)
