@@ -82,7 +82,7 @@ Friend Class S_FLASH
     Private Sub Show_Flash()
         On Error Resume Next
         LbModule.Text = GetModuleName(myModule) & "   (" & CStr(myModule) & ")"
-        LbID.Text = xInfo(205) & ":   " & GetFlashID(GetFunInt(myModule, 8234)) & "   " & Hex(GetFunInt(myModule, 8235)) & "   →   " & Hex(File_Rev())
+        LbID.Text = xInfo(205) & ":   " & GetFlashID(GetFunInt(myModule, FUN_flash_ID)) & "   " & Hex(GetFunInt(myModule, FUN_flash_rev)) & "   →   " & Hex(File_Rev())
         LbFile.Text = FlashName
         CmdStart.Enabled = IO.File.Exists(FlashName) And Not Flash_busy
     End Sub
@@ -127,10 +127,10 @@ Friend Class S_FLASH
     Private Sub CmdStart_Click(sender As Object, e As EventArgs) Handles CmdStart.Click
         Dim modRev, fileRev As Integer
         If Not FormLoaded Or Flash_busy Then Exit Sub
-        modRev = GetFunInt(myModule, 8235)
+        modRev = GetFunInt(myModule, FUN_flash_rev)
         fileRev = File_Rev()
         ' A module in boot mode takes any file.
-        If fileRev > 0 And Not GetFlashID(GetFunInt(myModule, 8234)).Contains("BOOT") Then
+        If fileRev > 0 And Not GetFlashID(GetFunInt(myModule, FUN_flash_ID)).Contains("BOOT") Then
             If fileRev = modRev Then
                 MsgBox(xInfo(201), MsgBoxStyle.Information)     ' Flash is up to date
                 Exit Sub
