@@ -113,7 +113,7 @@ Friend Class S_FLASH
             sOpen.FileName = ""
             sOpen.InitialDirectory = myPath
         End If
-        Menu_Branch(1060)
+        Menu_Branch(psw_all_open)
         If sOpen.ok = True Then
             FlashName = sOpen.FileName
             If myModule \ 8 <> 11 And FlashFile <> FlashName Then
