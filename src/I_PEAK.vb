@@ -100,7 +100,7 @@ Module I_PEAK
                                 End If
                                 ' Logged even when the device number is out of range and no entry
                                 ' is added.
-                                Peak_Diagnostic("USB-PcanHandle: " & CStr(CInt(brtn)))
+                                Peak_Diagnostic("USB-PcanHandle: " & CStr(brtn))
                             End If
                         Else
                             Select Case brtn
@@ -134,7 +134,7 @@ Module I_PEAK
                                 CAN_search(ptr).uniqueID = myID
                                 CAN_search(ptr).Phandle = brtn
                             End If
-                            Peak_Diagnostic("PCI-PcanHandle: " & CStr(CInt(brtn)))
+                            Peak_Diagnostic("PCI-PcanHandle: " & CStr(brtn))
                         End If
 
                     End If
