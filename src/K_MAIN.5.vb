@@ -8,7 +8,7 @@ Partial Friend Class K_MAIN
 		
 		Dim bg_color As System.Drawing.Color
 		Dim locked As Boolean
-		Dim Cereal As String = ""
+		Dim serial As String = ""
 		
 		'current file
 		If (Kglobal.FileVersion = 6000) And (Kglobal.C6_exist = True) Then
@@ -109,14 +109,14 @@ Partial Friend Class K_MAIN
 		End Select
 		
 		'current Machine
-		Cereal = Get_Vessel_Serial
+		serial = Get_Vessel_Serial
 		' An empty serial adds no parentheses, leaving only the apparatus text and trailing
 		' spaces.
-		If Cereal <> "" Then Cereal = "(" & Cereal & ")"
+		If serial <> "" Then serial = "(" & serial & ")"
 		If Kequipm.Vessel_type = 0 Then
-			LbApparatus.Text = xInfo(4) & "  " & Cereal
+			LbApparatus.Text = xInfo(4) & "  " & serial
 		Else
-			LbApparatus.Text = xInfo(3) & "  " & Cereal
+			LbApparatus.Text = xInfo(3) & "  " & serial
 		End If
 		
 		'background
@@ -391,7 +391,7 @@ Partial Friend Class K_MAIN
     Private Sub FgTable_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles FgTable.CellClick
 
         Dim tno As Integer
-        Dim Cereal As String = ""
+        Dim cellText As String = ""
         Dim pno As Short
         Dim fValue As Single
 
@@ -441,7 +441,7 @@ Partial Friend Class K_MAIN
                         FormLoaded = True
 
                     Case 3 'serie No.
-                        If FgTable.Rows(iRow).Cells(3).Value IsNot Nothing Then Cereal = FgTable.Rows(iRow).Cells(3).Value.ToString
+                        If FgTable.Rows(iRow).Cells(3).Value IsNot Nothing Then cellText = FgTable.Rows(iRow).Cells(3).Value.ToString
 
                         sInput.check = True
                         sInput.top = 0
@@ -450,7 +450,7 @@ Partial Friend Class K_MAIN
                         ' Series numbers are limited to 1..9 by the entry window.
                         sInput.range_min = 1
                         sInput.range_max = 9
-                        sInput.value = GetSingle(Cereal)
+                        sInput.value = GetSingle(cellText)
                         sInput.header = xInfo(58)
 
                         Menu_Branch(1040) '1040 =numeric entry window
@@ -472,7 +472,7 @@ Partial Friend Class K_MAIN
                         End If
 
                     Case 4 'Concentration
-                        If FgTable.Rows(iRow).Cells(4).Value IsNot Nothing Then Cereal = FgTable.Rows(iRow).Cells(4).Value.ToString.Trim
+                        If FgTable.Rows(iRow).Cells(4).Value IsNot Nothing Then cellText = FgTable.Rows(iRow).Cells(4).Value.ToString.Trim
 
                         sInput.check = True
                         sInput.top = 0
@@ -481,7 +481,7 @@ Partial Friend Class K_MAIN
                         ' Concentration is accepted in the range 0..5000.
                         sInput.range_min = 0
                         sInput.range_max = 5000
-                        sInput.value = GetSingle(Cereal)
+                        sInput.value = GetSingle(cellText)
                         sInput.header = xInfo(56) & " " & xInfo(612)
 
                         Menu_Branch(1040) '1040 =numeric entry window
@@ -543,7 +543,7 @@ Partial Friend Class K_MAIN
         If Kglobal.locked Then Exit Sub
         If FormLoaded = False Then Exit Sub
 
-        Dim Cereal As String = ""
+        Dim cellText As String = ""
         Try
             If Edit_Test Then
                 ' The flag is cleared before the comparison, so a later end event cannot write the
@@ -553,10 +553,10 @@ Partial Friend Class K_MAIN
                 ' ignored.
                 If Edit_Row = e.RowIndex And Edit_Col = e.ColumnIndex Then
                     If FgTable.Rows(Edit_Row).Cells(13).Value IsNot Nothing Then
-                        Cereal = FgTable.Rows(Edit_Row).Cells(13).Value.ToString
+                        cellText = FgTable.Rows(Edit_Row).Cells(13).Value.ToString
                     End If
-                    If Edit_Txt <> Cereal Then
-                        Ktests(Edit_Tno).comment = Cereal
+                    If Edit_Txt <> cellText Then
+                        Ktests(Edit_Tno).comment = cellText
                         KeyFile_Update(, , , , , , , Edit_Tno)
                     End If
                 End If
