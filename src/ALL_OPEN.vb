@@ -102,7 +102,7 @@ Public Class ALL_OPEN
         Dim dd As New IO.DirectoryInfo(tmpPath)
         Dim nextFile As IO.FileInfo
         Dim countfile, r_file As Integer
-        Dim slash As Integer
+        Dim row As Integer
         Dim pattern As String = sOpen.Filter
         countfile = 0
 
@@ -114,17 +114,17 @@ Public Class ALL_OPEN
                 For Each nextFile In dd.GetFiles(pattern)
                     Try
                         .Rows.Add(1)
-                        slash = .Rows.Count - 1
+                        row = .Rows.Count - 1
 
-                        .Rows(slash).Height = row_height
+                        .Rows(row).Height = row_height
 
-                        .Rows(slash).Cells(0).Value = "  " & nextFile.Name
-                        .Rows(slash).Cells(1).Value = nextFile.LastWriteTime.ToString("d", InfoCi)
+                        .Rows(row).Cells(0).Value = "  " & nextFile.Name
+                        .Rows(row).Cells(1).Value = nextFile.LastWriteTime.ToString("d", InfoCi)
                         If nextFile.Length < 1000 Then
-                            .Rows(slash).Cells(2).Value = _
+                            .Rows(row).Cells(2).Value = _
                             FormatNumber(nextFile.Length / 1000, 3, , , True) & " " & xInfo(618) & " "
                         Else
-                            .Rows(slash).Cells(2).Value = _
+                            .Rows(row).Cells(2).Value = _
                             FormatNumber(Math.Round(nextFile.Length / 1000), 0, , , True) & " " & xInfo(618) & " "
                         End If
 
@@ -135,9 +135,9 @@ Public Class ALL_OPEN
 
                 .Sort(.Columns(1), System.ComponentModel.ListSortDirection.Descending)
                 If .Rows.Count > 0 Then
-                    For slash = 0 To .Rows.Count - 1
-                        If tmpFile = "" OrElse .Rows(slash).Cells(0).Value.ToString = "  " & tmpFile Then
-                            r_file = slash
+                    For row = 0 To .Rows.Count - 1
+                        If tmpFile = "" OrElse .Rows(row).Cells(0).Value.ToString = "  " & tmpFile Then
+                            r_file = row
                             .Rows(r_file).Cells(0).Selected = True
                             If r_file <= (.Height \ row_height) Then Exit For
                             .FirstDisplayedScrollingRowIndex = r_file
@@ -169,10 +169,10 @@ Public Class ALL_OPEN
                         Case 1
                             Dim d1 As Date = Date.Parse(e.CellValue1.ToString, InfoCi)
                             Dim d2 As Date = Date.Parse(e.CellValue2.ToString, InfoCi)
-                            Dim risk As Integer = 0
-                            If d1.Ticks > d2.Ticks Then risk = 1
-                            If d1.Ticks < d2.Ticks Then risk = -1
-                            e.SortResult = risk
+                            Dim result As Integer = 0
+                            If d1.Ticks > d2.Ticks Then result = 1
+                            If d1.Ticks < d2.Ticks Then result = -1
+                            e.SortResult = result
                         Case 2
                             Dim ns1 As String = Replace(e.CellValue1.ToString, xInfo(618), "", 1, -1, CompareMethod.Binary)
                             Dim ns2 As String = Replace(e.CellValue2.ToString, xInfo(618), "", 1, -1, CompareMethod.Binary)
