@@ -316,8 +316,9 @@ Public Class ALL_COPY
         fgUsrSelection = FgUsrFiles.CurrentCell IsNot Nothing
     End Sub
     Private Sub FgDefFiles_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FgDefFiles.SelectionChanged
-        ' After Init or a refresh, the first selection change is treated as automatic and undone.
-        ' Only later changes are kept as the user's choice.
+        ' A change is kept as the user's choice while fgDefSelection is set. A refresh sets it only
+        ' when the grid already has a current cell; otherwise the first change is treated as
+        ' automatic and undone, and sets the flag.
         If Not fgDefSelection Then
             fgDefSelection = True
             FgDefFiles.ClearSelection()
