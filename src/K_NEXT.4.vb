@@ -76,7 +76,7 @@ Partial Friend Class K_NEXT
                                 Show_Status(9) 'status: accumulators get charged
                             End If
                         Else 'return to settings
-                            If BitisH(16, TORDAVEX_StateIn) Then
+                            If BitisH(bit_FBLEFT, TORDAVEX_StateIn) Then
                                 Show_Status(0)
                                 doOK = False
                                 Show_Remote(19) '  Testing . . .

@@ -343,14 +343,14 @@ Partial Class K_NEXT
     End Function
 
     ''' <summary>
-    ''' Bit 16 is the left flap input. Status 1 expects it high and 2 expects it low. Type 2 has no
-    ''' branch and always returns True.
+    ''' Bit bit_FBLEFT (16) is the left flap input. Status 1 expects it high and 2 expects it low.
+    ''' Type 2 has no branch and always returns True.
     ''' </summary>
     Private Function Show_FBleft(ByVal Status As Integer) As Boolean
         Dim result As Boolean = True
         If K_USER.uPnType = 1 Then
             If Status = 1 Then
-                result = ALL_GBL.BitisH(16, K_GBL.TORDAVEX_StateIn)
+                result = ALL_GBL.BitisH(bit_FBLEFT, K_GBL.TORDAVEX_StateIn)
                 Pic_left_open_OK.Visible = result
                 ' The transition picture is shown when the state does not match. The two pictures
                 ' of the other state are hidden.
@@ -358,7 +358,7 @@ Partial Class K_NEXT
                 Pic_left_closed_OK.Visible = False
                 Pic_left_open_close.Visible = False
             ElseIf Status = 2 Then
-                result = ALL_GBL.BitisL(16, K_GBL.TORDAVEX_StateIn)
+                result = ALL_GBL.BitisL(bit_FBLEFT, K_GBL.TORDAVEX_StateIn)
                 Pic_left_closed_OK.Visible = result
                 Pic_left_open_close.Visible = Not result
                 Pic_left_open_OK.Visible = False
@@ -371,13 +371,13 @@ Partial Class K_NEXT
             End If
         ElseIf K_USER.uPnType = 0 Then
             If Status = 1 Then
-                result = ALL_GBL.BitisH(16, K_GBL.TORDAVEX_StateIn)
+                result = ALL_GBL.BitisH(bit_FBLEFT, K_GBL.TORDAVEX_StateIn)
                 Pic310_left_open_OK.Visible = result
                 Pic310_left_closed_open.Visible = Not result
                 Pic310_left_open_close.Visible = False
                 Pic310_left_closed_OK.Visible = False
             ElseIf Status = 2 Then
-                result = ALL_GBL.BitisL(16, K_GBL.TORDAVEX_StateIn)
+                result = ALL_GBL.BitisL(bit_FBLEFT, K_GBL.TORDAVEX_StateIn)
                 Pic310_left_closed_OK.Visible = result
                 Pic310_left_open_close.Visible = Not result
                 Pic310_left_open_OK.Visible = False

@@ -381,9 +381,9 @@ Partial Friend Class K_NEXT
     End Sub
 
     ''' <summary>
-    ''' Bits written here: 1 for the external switch (set means off), 64 for the igniters, 16 for
-    ''' FBleft and bit_FBRIGHT (32) for FBright. A value of 0, or any value not listed, leaves that
-    ''' bit unchanged.
+    ''' Bits written here: 1 for the external switch (set means off), 64 for the igniters,
+    ''' bit_FBLEFT (16) for FBleft and bit_FBRIGHT (32) for FBright. A value of 0, or any value not
+    ''' listed, leaves that bit unchanged.
     ''' </summary>
     Private Sub Simulate_StateIn(ByVal SES As Integer, ByVal Status As Integer, ByVal FBleft As Integer, ByVal FBright As Integer)
 
@@ -414,9 +414,9 @@ Partial Friend Class K_NEXT
         End Select
 
         If FBleft = 1 Then
-            K_GBL.TORDAVEX_StateIn = setbit(16, K_GBL.TORDAVEX_StateIn)
+            K_GBL.TORDAVEX_StateIn = setbit(bit_FBLEFT, K_GBL.TORDAVEX_StateIn)
         ElseIf FBleft = 2 Then
-            K_GBL.TORDAVEX_StateIn = clrbit(16, K_GBL.TORDAVEX_StateIn)
+            K_GBL.TORDAVEX_StateIn = clrbit(bit_FBLEFT, K_GBL.TORDAVEX_StateIn)
         End If
 
         If FBright = 1 Then
