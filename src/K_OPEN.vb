@@ -184,67 +184,67 @@ Public Class K_OPEN
                     TELTEFEN_NAME = ""
                     Try
 
-                    ' Files under 64000 bytes take the product name from their first 40 raw bytes.
-                    ' Larger K20 or 1m3 files hold a length-prefixed string that is read with
-                    ' ReadString. Large old-format files are never listed.
-                    If fi.Length < 64000 Then
+                        ' Files under 64000 bytes take the product name from their first 40 raw bytes.
+                        ' Larger K20 or 1m3 files hold a length-prefixed string that is read with
+                        ' ReadString. Large old-format files are never listed.
+                        If fi.Length < 64000 Then
 
-                        fsi = fi.OpenRead()
-                        nread = fsi.Read(iBuffer, 0, 40)
+                            fsi = fi.OpenRead()
+                            nread = fsi.Read(iBuffer, 0, 40)
 
-                        ' A read of one byte or none leaves the name empty, so that file is
-                        ' skipped.
-                        If nread > 1 Then
-                            For ip = 0 To nread - 1
-                                TELTEFEN_NAME = TELTEFEN_NAME + Chr(iBuffer(ip))
-                            Next
+                            ' A read of one byte or none leaves the name empty, so that file is
+                            ' skipped.
+                            If nread > 1 Then
+                                For ip = 0 To nread - 1
+                                    TELTEFEN_NAME = TELTEFEN_NAME + Chr(iBuffer(ip))
+                                Next
+                            End If
+
+                            ' Only files with a product name get a row. This name is not trimmed yet,
+                            ' so a name made only of spaces still gets a row.
+                            If TELTEFEN_NAME <> "" Then
+
+                                .Rows.Add(1)
+                                r = .Rows.Count - 1
+                                .Rows(r).Height = LbDefPath.Height
+                                .Rows(r).Cells(0).Value = "  " & fi.Name
+                                ' The date is stored as short-date text in InfoCi. FgFiles_SortCompare
+                                ' parses it back with the same culture, so both must change together.
+                                .Rows(r).Cells(1).Value = fi.LastWriteTime.ToString("d", K_TRANS.InfoCi)  'updated when file is changed
+                                .Rows(r).Cells(2).Value = TELTEFEN_NAME.Trim
+
+                            End If
+
+                            If Not fsi Is Nothing Then
+                                fsi.Close()
+                            End If
+
+                        ElseIf Opt_K20.Checked Or Opt_1m3.Checked Then
+
+                            fsi = fi.OpenRead()
+                            br = New BinaryReader(fsi)
+
+                            TELTEFEN_NAME = br.ReadString.Trim
+
+                            If TELTEFEN_NAME <> "" Then
+
+                                .Rows.Add(1)
+                                r = .Rows.Count - 1
+                                .Rows(r).Height = LbDefPath.Height
+                                .Rows(r).Cells(0).Value = "  " & fi.Name
+                                .Rows(r).Cells(1).Value = fi.LastWriteTime.ToString("d", K_TRANS.InfoCi)  'updated when file is changed
+                                .Rows(r).Cells(2).Value = TELTEFEN_NAME.Trim
+
+                            End If
+
+                            If Not br Is Nothing Then
+                                br.Close()
+                            End If
+                            If Not fsi Is Nothing Then
+                                fsi.Close()
+                            End If
+
                         End If
-
-                        ' Only files with a product name get a row. This name is not trimmed yet,
-                        ' so a name made only of spaces still gets a row.
-                        If TELTEFEN_NAME <> "" Then
-
-                            .Rows.Add(1)
-                            r = .Rows.Count - 1
-                            .Rows(r).Height = LbDefPath.Height
-                            .Rows(r).Cells(0).Value = "  " & fi.Name
-                            ' The date is stored as short-date text in InfoCi. FgFiles_SortCompare
-                            ' parses it back with the same culture, so both must change together.
-                            .Rows(r).Cells(1).Value = fi.LastWriteTime.ToString("d", K_TRANS.InfoCi)  'updated when file is changed
-                            .Rows(r).Cells(2).Value = TELTEFEN_NAME.Trim
-
-                        End If
-
-                        If Not fsi Is Nothing Then
-                            fsi.Close()
-                        End If
-
-                    ElseIf Opt_K20.Checked Or Opt_1m3.Checked Then
-
-                        fsi = fi.OpenRead()
-                        br = New BinaryReader(fsi)
-
-                        TELTEFEN_NAME = br.ReadString.Trim
-
-                        If TELTEFEN_NAME <> "" Then
-
-                            .Rows.Add(1)
-                            r = .Rows.Count - 1
-                            .Rows(r).Height = LbDefPath.Height
-                            .Rows(r).Cells(0).Value = "  " & fi.Name
-                            .Rows(r).Cells(1).Value = fi.LastWriteTime.ToString("d", K_TRANS.InfoCi)  'updated when file is changed
-                            .Rows(r).Cells(2).Value = TELTEFEN_NAME.Trim
-
-                        End If
-
-                        If Not br Is Nothing Then
-                            br.Close()
-                        End If
-                        If Not fsi Is Nothing Then
-                            fsi.Close()
-                        End If
-
-                    End If
 
                     Catch exFile As Exception
                     Finally
