@@ -5,7 +5,7 @@ Imports System.Net 'Ab .NET 2.0
 Friend Class ALL_UPD
     Inherits System.Windows.Forms.Form
 
-    Private Const DownloadServer As String = "ftp://downloader:<PASSWORD>@ftp.updates.example/"
+    Private Const DownloadServer As String = "ftp://ftp.updates.example/"
 
     Dim CurrentPosition As New Point
     Dim MouseButton As MouseButtons = MouseButtons.None
@@ -522,7 +522,8 @@ Friend Class ALL_UPD
             End If
         Catch ex As Exception
         End Try
-        Return r
+        ' Only the file name: a folder part would place the file outside the program folder.
+        Return System.IO.Path.GetFileName(r.Replace("\", "/"))
     End Function
 
     Private Function Get_version(ByVal line As String) As Short
