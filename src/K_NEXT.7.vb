@@ -622,8 +622,8 @@ Partial Class K_NEXT
         ' address 600.
         I_CAN.curve_ptr = 50 * packetNo
         I_CAN.curve_SRAM_addr = 4 * I_CAN.curve_ptr
-        ' A failed read leaves the pointer, address and count unchanged, so the same sample is
-        ' read again. The loop ends only after 50 successful reads.
+        ' A failed read ends the packet early with comm not 1, so step 61 sends the packet again
+        ' on a later tick. The loop ends after 50 successful reads.
         Do
             If I_CAN.ReadDataTask(80, I_CAN.curve_SRAM_addr) Then
                 ' Each 32-bit word holds both channels. On little-endian Windows the upper 16 bits
@@ -656,6 +656,8 @@ Partial Class K_NEXT
                 If count >= 50 Then
                     Exit Sub
                 End If
+            Else
+                Exit Sub
             End If
         Loop
     End Sub
