@@ -407,6 +407,21 @@ Public Class JobsTests
         Assert.Equal("Reason changed", Kinfo(5))
     End Sub
 
+    ' The report window left with Escape gives the password level back and keeps the ticked pages.
+    <Fact>
+    Public Sub Report_window_left_with_Escape_restores_the_password_level_and_keeps_the_ticks()
+        Started()
+        K_GBL.psw = 10
+        Dim f As K_REPORT = Global.TELTEFEN.My.MyProject.Forms.K_REPORT
+        f.Show()
+        Assert.Equal(90, K_GBL.psw)
+        f.Chk_Audit.Checked = Not K_USER.ChkAudit
+        Dim audit As Boolean = f.Chk_Audit.Checked
+        Raise(f, "OnKeyDown", New KeyEventArgs(Keys.Escape))
+        Assert.Equal(10, K_GBL.psw)
+        Assert.Equal(audit, K_USER.ChkAudit)
+    End Sub
+
     <Fact>
     Public Sub Update_from_an_intranet_folder_brings_the_newer_updater()
         Dim dir As String = Started()
