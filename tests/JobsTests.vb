@@ -343,7 +343,8 @@ Public Class JobsTests
             .password = "" : .status = ALL_GBL.cUserNew
         End With
         K_USER.auto_login = False
-        Dim answers As New Queue(Of String)({"bob", "", "pw4", "pw4"}), ok As Boolean
+        ' A password longer than the 14 characters User.dat keeps is refused, and the next try is asked.
+        Dim answers As New Queue(Of String)({"bob", "", "DustLab-2024-15", "bob", "", "pw4", "pw4"}), ok As Boolean
         Answering(Function(d)
                       Dim t As TextBox = d.Controls.OfType(Of TextBox).FirstOrDefault
                       If t Is Nothing Then Return False

@@ -74,11 +74,11 @@ Namespace My
             Return -1
         End Function
 
-        ' A new user, added in the settings without a password, sets one at the first login: entered
-        ' twice, then the user is active and User.dat keeps it.
+        ' A new user, added in the settings without a password, sets one at the first login: up to
+        ' 14 characters as in the settings, entered twice, then the user is active and User.dat keeps it.
         Friend Shared Function New_Password(ByVal ii As Integer) As Integer
             Dim pw As String = InputBox(K_TRANS.xInfo(K_TRANS.xKey.xiEnterNewPassword), K_TRANS.xInfo(294))
-            If pw = "" OrElse InputBox(K_TRANS.xInfo(K_TRANS.xKey.xiConfirmPassword), K_TRANS.xInfo(294)) <> pw Then Return -1
+            If pw = "" OrElse pw.Length > 14 OrElse InputBox(K_TRANS.xInfo(K_TRANS.xKey.xiConfirmPassword), K_TRANS.xInfo(294)) <> pw Then Return -1
             ALL_GBL.allUser(ii).password = pw
             ALL_GBL.allUser(ii).status = ALL_GBL.cUserActive
             K_USER.USER_Write_File()
