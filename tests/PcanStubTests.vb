@@ -32,6 +32,8 @@ Public Class PcanStubTests
         Open_StandIn()
         Try
             Assert.True(I_CAN.SendFunTask(80, 9300, CShort(1234)))
+            ' The local copy takes the whole number sent.
+            Assert.Equal(1234, I_CAN.GetFunInt(80, 9300))
             ' The local copy is cleared, so the value read comes from the module.
             I_CAN.SetFun(80, 9300, CShort(0))
             Assert.True(I_CAN.ReadFunTask(80, 9300))
